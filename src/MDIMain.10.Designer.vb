@@ -1,0 +1,54 @@
+Partial Class MDIMain
+    Inherits ComponentFactory.Krypton.Toolkit.KryptonForm
+
+    Friend WithEvents tsbCopia As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbIncolla As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator15 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbTrova As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbAnnulla As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbRipeti As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator16 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator17 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbEditorSimbolico As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbRiferimentiIncrociati As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbControllaDimensione As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbAutoLink As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbRimuoviLink As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator18 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripModifiche As System.Windows.Forms.ToolStrip
+    Friend WithEvents tslOggettoSelezionato As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents tsbInserisci As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbAggiungi As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbAggiungiX As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator19 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbTagliaPagina As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbCopiaPagina As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbIncollaPagina As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbVai As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator20 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbPrimo As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbPrecedente As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbSuccessivo As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbUltimo As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator21 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbCompila As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbCompilaInvia As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbInviaApplicazione As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbTrasmettiPagine As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbTrasmettiPLC As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator22 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbAggiornaBoot As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbAggiornaSistemaOperativo As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbAllineaSx As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbAllineaCentro As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbAllineaDx As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator23 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbInfomazioniProgetto As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbOpzioniPagina As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbOpzioniProgetto As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator24 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tslFlag As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents tscbLingua As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents ToolStripSeparator26 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbDebugger As System.Windows.Forms.ToolStripButton
+End Class

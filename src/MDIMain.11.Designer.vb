@@ -1,0 +1,53 @@
+Partial Class MDIMain
+    Inherits ComponentFactory.Krypton.Toolkit.KryptonForm
+
+    Friend WithEvents tsbModem As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator25 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tslZoom As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripSeparator27 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbMascheraIstruzione As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tscZoom As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents tsbInserisciLadder As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents tsbAggiungiLadder As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents tsbCancellaLadder As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents ToolStripSeparator28 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsmInsRowLadder As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmInsColLadder As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmAddRowLadder As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmAddColLadder As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmDelRowLadder As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmDelColLadder As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsbImpostaTabMOVT As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator29 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbGestioneNetwork As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbCheckErrori As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbListaIstruzioni As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator31 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tslGrafica As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents tsbAllineaGraficoSX As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbAllineaGraficoVERT As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbAllineaGraficoDX As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator32 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbAllineaGraficoSU As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbAllineaGraficoORIZ As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbAllineaGraficoGIU As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator33 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbPrimoPiano As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbSecondoPiano As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator34 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tslTool As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents tssToolSelezionato As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents ToolStripSeparator35 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tslLadder As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents tsmToolCursore As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmToolCancella As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmToolTesto As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmToolLinea As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmToolCerchioVuoto As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmToolCerchioPieno As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmToolRettangoloVuoto As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmToolRettangoloPieno As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmToolRettangoloArrotondatoVuoto As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmToolRettangoloArrotondatoPieno As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmToolCornice As System.Windows.Forms.ToolStripMenuItem
+End Class

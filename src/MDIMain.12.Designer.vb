@@ -1,0 +1,55 @@
+Partial Class MDIMain
+    Inherits ComponentFactory.Krypton.Toolkit.KryptonForm
+
+    Friend WithEvents tsmToolVariabile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmToolImmagine As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmToolListaImmagini As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmToolHIstogramma As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmToolVIstogramma As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmToolGrafico As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmToolPulsanteTouch As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmToolTachimetro As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmToolSlide As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmToolMenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tssToolLadder As System.Windows.Forms.ToolStripSplitButton
+    Friend WithEvents tsmToolContattoAperto As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmToolContattoNegato As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmToolUscita As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmToolUscitaNegata As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmToolBarraH As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmToolFunzione As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmToolTimer As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmToolContatore As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmToolBarraV As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmToolNegato As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmToolElimina As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tssLinguaPC As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents tssSeparator1 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents tssSelCOM As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents tssSeparator2 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents tssTastiera As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents tssSeparator3 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents tssIcone As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents tssSeparator4 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents tssTema As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents tssSeparator5 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents tssBaudRateOnline As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ImgCarCirillico As System.Windows.Forms.ImageList
+    Friend WithEvents ImgCarStandard As System.Windows.Forms.ImageList
+    Friend WithEvents ImageListBandiere As System.Windows.Forms.ImageList
+    Friend WithEvents TimerAutoSave As System.Windows.Forms.Timer
+    Friend WithEvents tsmInserisci As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmAggiungi As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmAggiungiX As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmCancella As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmInviaApplicazione As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmTrasmettiPagine As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmTrasmettiPLC As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator37 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsmRicevi As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmAggiornaBoot As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmAggiornaSistemaOperativo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmAggionamentiAutomatici As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator38 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator39 As System.Windows.Forms.ToolStripSeparator
+End Class

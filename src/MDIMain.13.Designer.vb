@@ -1,0 +1,53 @@
+Partial Class MDIMain
+    Inherits ComponentFactory.Krypton.Toolkit.KryptonForm
+
+    Friend WithEvents tsmMascheraIstruzione As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator52 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsmGrigliaLadder As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmMostraCommenti As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator53 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsmListaIstruzioni As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btnSpecPagine As ComponentFactory.Krypton.Toolkit.ButtonSpecHeaderGroup
+    Friend WithEvents btnSpecAllarmi As ComponentFactory.Krypton.Toolkit.ButtonSpecHeaderGroup
+    Friend WithEvents btnSpecPLC As ComponentFactory.Krypton.Toolkit.ButtonSpecHeaderGroup
+    Friend WithEvents SplitContainerGestioneProgetto As ComponentFactory.Krypton.Toolkit.KryptonSplitContainer
+    Friend WithEvents ImageListIcone16x16 As System.Windows.Forms.ImageList
+    Friend WithEvents ToolTipHelp As System.Windows.Forms.ToolTip
+    Friend WithEvents btnSpecDebugger As ComponentFactory.Krypton.Toolkit.ButtonSpecHeaderGroup
+    Friend WithEvents btnSpecCaratteriSpeciali As ComponentFactory.Krypton.Toolkit.ButtonSpecHeaderGroup
+    Friend WithEvents btnSpecTrova As ComponentFactory.Krypton.Toolkit.ButtonSpecHeaderGroup
+    Friend WithEvents btnSpecStrumenti As ComponentFactory.Krypton.Toolkit.ButtonSpecHeaderGroup
+    Friend WithEvents PanelDebugger As ComponentFactory.Krypton.Toolkit.KryptonPanel
+    Friend WithEvents SplitContainerDebugger As ComponentFactory.Krypton.Toolkit.KryptonSplitContainer
+    Friend WithEvents dgvDebugger As ComponentFactory.Krypton.Toolkit.KryptonDataGridView
+    Friend WithEvents btnExpand As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents btnAggiungiDebug As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents btnCancellaDebug As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents lblVelocitaScrittura As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Private WithEvents lwCaratteriSpeciali As System.Windows.Forms.ListView
+    Friend WithEvents PanelTrova As ComponentFactory.Krypton.Toolkit.KryptonPanel
+    Friend WithEvents btnTrova As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents btnSuccessivo As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents btnPrecedente As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents btnSostTutto As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents btnSostituisci As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents GroupFinestraProprieta As ComponentFactory.Krypton.Toolkit.KryptonHeaderGroup
+    Friend WithEvents lblCerca As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents lblSostituisci As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents lblTrova As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents txtTrova As ComponentFactory.Krypton.Toolkit.KryptonTextBox
+    Friend WithEvents txtSostituisci As ComponentFactory.Krypton.Toolkit.KryptonTextBox
+    Friend WithEvents cmbCerca As ComponentFactory.Krypton.Toolkit.KryptonComboBox
+    Friend WithEvents chkParoleIntere As ComponentFactory.Krypton.Toolkit.KryptonCheckBox
+    Friend WithEvents chkMaiuscole As ComponentFactory.Krypton.Toolkit.KryptonCheckBox
+    Friend WithEvents lblCntTrova As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents lblTotTrovati As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents lblLingua As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents tstMinAutoSave As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tscMinAutoSave As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents tsmCasellaStrumenti As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmFinestraGestioneProgetto As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PanelStrumenti As ComponentFactory.Krypton.Toolkit.KryptonPanel
+    Friend WithEvents gbColori As ComponentFactory.Krypton.Toolkit.KryptonGroupBox
+    Friend WithEvents lblBackColor As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,66 @@
+Partial Class MDIMain
+    Inherits ComponentFactory.Krypton.Toolkit.KryptonForm
+
+    Friend WithEvents lblForeColor As System.Windows.Forms.Label
+    Friend WithEvents lblTextForeColor As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents lblTextBackColor As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents gbFormaPulsanteTouch As ComponentFactory.Krypton.Toolkit.KryptonGroupBox
+    Friend WithEvents rbWinkey As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents CheckSetKey As ComponentFactory.Krypton.Toolkit.KryptonCheckSet
+    Friend WithEvents rbRecta As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents rbRoundRecta As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents rbRoundKey As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents TimerDebug As System.Windows.Forms.Timer
+    Friend WithEvents rbCancella As ComponentFactory.Krypton.Toolkit.KryptonRadioButton
+    Friend WithEvents rbCursore As ComponentFactory.Krypton.Toolkit.KryptonRadioButton
+    Friend WithEvents rbLinea As ComponentFactory.Krypton.Toolkit.KryptonRadioButton
+    Friend WithEvents rbTesto As ComponentFactory.Krypton.Toolkit.KryptonRadioButton
+    Friend WithEvents rbRettangoloArrPieno As ComponentFactory.Krypton.Toolkit.KryptonRadioButton
+    Friend WithEvents rbRettangoloArr As ComponentFactory.Krypton.Toolkit.KryptonRadioButton
+    Friend WithEvents rbRettangoloPieno As ComponentFactory.Krypton.Toolkit.KryptonRadioButton
+    Friend WithEvents rbRettangolo As ComponentFactory.Krypton.Toolkit.KryptonRadioButton
+    Friend WithEvents rbCerchioPieno As ComponentFactory.Krypton.Toolkit.KryptonRadioButton
+    Friend WithEvents rbCerchio As ComponentFactory.Krypton.Toolkit.KryptonRadioButton
+    Friend WithEvents rbHIsto As ComponentFactory.Krypton.Toolkit.KryptonRadioButton
+    Friend WithEvents rbImageList As ComponentFactory.Krypton.Toolkit.KryptonRadioButton
+    Friend WithEvents rbImmagine As ComponentFactory.Krypton.Toolkit.KryptonRadioButton
+    Friend WithEvents rbVariabile As ComponentFactory.Krypton.Toolkit.KryptonRadioButton
+    Friend WithEvents rbCornice As ComponentFactory.Krypton.Toolkit.KryptonRadioButton
+    Friend WithEvents rbVIsto As ComponentFactory.Krypton.Toolkit.KryptonRadioButton
+    Friend WithEvents rbMenu As ComponentFactory.Krypton.Toolkit.KryptonRadioButton
+    Friend WithEvents rbSlide As ComponentFactory.Krypton.Toolkit.KryptonRadioButton
+    Friend WithEvents rbTachimetro As ComponentFactory.Krypton.Toolkit.KryptonRadioButton
+    Friend WithEvents rbPulsante As ComponentFactory.Krypton.Toolkit.KryptonRadioButton
+    Friend WithEvents rbGrafico As ComponentFactory.Krypton.Toolkit.KryptonRadioButton
+    Friend WithEvents chkInGriglia As ComponentFactory.Krypton.Toolkit.KryptonCheckBox
+    Friend WithEvents rbDebugON As ComponentFactory.Krypton.Toolkit.KryptonRadioButton
+    Friend WithEvents rbDebugOFF As ComponentFactory.Krypton.Toolkit.KryptonRadioButton
+    Friend WithEvents GroupCasellaStrumenti As ComponentFactory.Krypton.Toolkit.KryptonHeaderGroup
+    Friend WithEvents PanelText As ComponentFactory.Krypton.Toolkit.KryptonPanel
+    Friend WithEvents PanelGraph As ComponentFactory.Krypton.Toolkit.KryptonPanel
+    Friend WithEvents lblDimensione As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents lblTipo As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents lblSimbolico As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents lblIndirizzo As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents lblVarSelezionata As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents picHelpVar As System.Windows.Forms.PictureBox
+    Friend WithEvents cmbRiga As ComponentFactory.Krypton.Toolkit.KryptonComboBox
+    Friend WithEvents lblRiga As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents cmbColonna As ComponentFactory.Krypton.Toolkit.KryptonComboBox
+    Friend WithEvents lblColonna As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents lblBoxColor As System.Windows.Forms.Label
+    Friend WithEvents lblSfondoColor As System.Windows.Forms.Label
+    Friend WithEvents lblColoreColor As System.Windows.Forms.Label
+    Friend WithEvents cmbOggettoSelezionato As ComponentFactory.Krypton.Toolkit.KryptonComboBox
+    Friend WithEvents lblOggetto As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents lblAltoG As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents lblSinistraG As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents lblAltezzaG As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents lblLarghezzaG As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents picBoxSpicchi As System.Windows.Forms.PictureBox
+    Friend WithEvents chkInvertiColori As ComponentFactory.Krypton.Toolkit.KryptonCheckBox
+    Friend WithEvents SplitContainerDisplay As ComponentFactory.Krypton.Toolkit.KryptonSplitContainer
+    Friend WithEvents picHelpPLC As System.Windows.Forms.PictureBox
+    Friend WithEvents rtbListaIstruzioni As System.Windows.Forms.RichTextBox
+
+End Class

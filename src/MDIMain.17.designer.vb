@@ -1,0 +1,56 @@
+Partial Class MDIMain
+    Inherits ComponentFactory.Krypton.Toolkit.KryptonForm
+
+    Friend WithEvents tslValRiga As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents tslValCol As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripSeparator56 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents PanelLadder As ComponentFactory.Krypton.Toolkit.KryptonPanel
+    Friend WithEvents tscGrigliaLadder As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents tsbSub As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsmToolSub As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmImpostaTabMOVT As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ColHeaderSimbolico As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColHeaderMin As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColHeaderMax As System.Windows.Forms.ColumnHeader
+    Friend WithEvents picLedC As System.Windows.Forms.PictureBox
+    Friend WithEvents picLedE As System.Windows.Forms.PictureBox
+    Friend WithEvents khgLadder As ComponentFactory.Krypton.Toolkit.KryptonHeaderGroup
+    Friend WithEvents SplitContainerNetwork As ComponentFactory.Krypton.Toolkit.KryptonSplitContainer
+    Friend WithEvents ButtonSpecImpostazioni As ComponentFactory.Krypton.Toolkit.ButtonSpecHeaderGroup
+    Friend WithEvents dgvNetwork As System.Windows.Forms.DataGridView
+    Friend WithEvents lblCommLineaTop As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents dgvCommLinea As System.Windows.Forms.DataGridView
+    Friend WithEvents KryptonContextMenuItems2 As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItems
+    Friend WithEvents cmiCopia As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItem
+    Friend WithEvents KryptonContextMenuItems4 As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItems
+    Friend WithEvents cmiIncolla As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItem
+    Friend WithEvents KryptonContextMenuSeparator1 As ComponentFactory.Krypton.Toolkit.KryptonContextMenuSeparator
+    Friend WithEvents KryptonContextMenuItems5 As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItems
+    Friend WithEvents cmiElimina As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItem
+    Friend WithEvents KryptonContextMenuItems1 As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItems
+    Friend WithEvents KryptonContextMenuItem1 As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItem
+    Friend WithEvents KryptonContextMenuItems3 As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItems
+    Friend WithEvents KryptonContextMenuItem3 As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItem
+    Friend WithEvents KryptonContextMenuItems7 As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItems
+    Friend WithEvents KryptonContextMenuItems8 As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItems
+    Public WithEvents ContextMenuGraph As ComponentFactory.Krypton.Toolkit.KryptonContextMenu
+    Friend WithEvents TreeViewSelezione As System.Windows.Forms.TreeView
+    Friend WithEvents lblBox As System.Windows.Forms.Label
+    Friend WithEvents lblSfondo As System.Windows.Forms.Label
+    Friend WithEvents lblColore As System.Windows.Forms.Label
+    Friend WithEvents lblPosizione As System.Windows.Forms.Label
+    Friend WithEvents ColCommLinea As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents rtbListaIstruzioniSmall As System.Windows.Forms.RichTextBox
+    Friend WithEvents tsmLingua As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmAggiungiLingua As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmEliminaLingua As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmRinominaLingua As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmVai As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator36 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsmPrimo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmPrecedente As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmSuccessivo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmUltimo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmQuestion As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmFile As System.Windows.Forms.ToolStripMenuItem
+End Class

@@ -1,0 +1,55 @@
+Partial Class MDIMain
+    Inherits ComponentFactory.Krypton.Toolkit.KryptonForm
+
+    Friend WithEvents tsbSimulatore As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsmRTC As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmAnalogica As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents txtVelocitaScrittura As System.Windows.Forms.TextBox
+    Friend WithEvents ToolStripSeparator67 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsmWeekProgs As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmGestioneModem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmDebugGPRS As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator65 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsmModem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator58 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsmModemScript As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmConfigModem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator68 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsmConfigSerInp As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmEraseFlash As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator69 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsmHTML As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmCompilaPagineHTML As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator71 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsmTxPagineHTML As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator72 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsmConfigurazioneEth As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator66 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsmSetDefault As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PanelSerRem As ComponentFactory.Krypton.Toolkit.KryptonPanel
+    Friend WithEvents tsmCreaPagineHTML As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator73 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsmModeEth As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator70 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsmDownloadLogEEprom As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmGestioneLog As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmShowConfEth As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmLibreriaImmaginiKernel As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmEnaWeekProgs As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents rbMenuTendina As ComponentFactory.Krypton.Toolkit.KryptonRadioButton
+    Friend WithEvents tsmToolMenuTendina As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmControllaDimensione As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator44 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsmImpostaNetAddr As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator74 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsmFastLoadPages As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator75 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsmDocModem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmHelp_ETH_GPRS As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmGestioneFont As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator76 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsmConfigurazioneWiFi As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator77 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ColHeaderDimensione As System.Windows.Forms.ColumnHeader
+    Friend WithEvents tsmFinestraProprieta As System.Windows.Forms.ToolStripMenuItem
+End Class

@@ -1,0 +1,4 @@
+Partial Public Class MDIMain
+    Inherits ComponentFactory.Krypton.Toolkit.KryptonForm
+
+End Class

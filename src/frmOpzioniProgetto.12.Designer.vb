@@ -1,0 +1,64 @@
+Partial Class frmOpzioniProgetto
+    Inherits ComponentFactory.Krypton.Toolkit.KryptonForm
+
+    Friend WithEvents lblUDMAlarmScroll As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents lblUDM_TCiclo As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents cmbMainCOM As ComponentFactory.Krypton.Toolkit.KryptonComboBox
+    Friend WithEvents cmbPaginaIniziale As ComponentFactory.Krypton.Toolkit.KryptonComboBox
+    Friend WithEvents cmbAlarmScroll As ComponentFactory.Krypton.Toolkit.KryptonComboBox
+    Friend WithEvents cmbTCiclo As ComponentFactory.Krypton.Toolkit.KryptonComboBox
+    Friend WithEvents txtTimePaginaIniziale As ComponentFactory.Krypton.Toolkit.KryptonTextBox
+    Friend WithEvents txtDescrizioneProgetto As ComponentFactory.Krypton.Toolkit.KryptonTextBox
+    Friend WithEvents lblPaginaIniziale As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents lblAlarmScroll As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents lblTCiclo As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents lblMainCOM As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents lblDescrizioneProgetto As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents CheckButtonConfCAN As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents CheckButtonNodiCAN As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents CheckButtonVarEsterne As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents CheckButtonSeriali As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents CheckButtonGenerale As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents lblProgrammazione As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents lblNomeTerminale As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents lblTipoProgrammazione As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents lblTerminaleSelezionato As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents btnAnnulla As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents btnOK As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents GroupBoxSeriali As ComponentFactory.Krypton.Toolkit.KryptonGroupBox
+    Friend WithEvents GroupBoxExpa As ComponentFactory.Krypton.Toolkit.KryptonGroupBox
+    Friend WithEvents btnConfigEspansioni As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents cmbNumEspansioni As ComponentFactory.Krypton.Toolkit.KryptonComboBox
+    Friend WithEvents lblNumEspansioni As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents GroupBoxPipeline As ComponentFactory.Krypton.Toolkit.KryptonGroupBox
+    Friend WithEvents lblPlc10 As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents lblPlc01 As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents txtTimer1 As ComponentFactory.Krypton.Toolkit.KryptonTextBox
+    Friend WithEvents txtNumber1 As ComponentFactory.Krypton.Toolkit.KryptonTextBox
+    Friend WithEvents txtPlc1Start1 As ComponentFactory.Krypton.Toolkit.KryptonTextBox
+    Friend WithEvents txtPlc0Start1 As ComponentFactory.Krypton.Toolkit.KryptonTextBox
+    Friend WithEvents lblTimerPipeline As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents lblNumPipeline As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents lblPlc1Start As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents lblPlc0Start As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents txtTimer0 As ComponentFactory.Krypton.Toolkit.KryptonTextBox
+    Friend WithEvents txtNumber0 As ComponentFactory.Krypton.Toolkit.KryptonTextBox
+    Friend WithEvents txtPlc1Start0 As ComponentFactory.Krypton.Toolkit.KryptonTextBox
+    Friend WithEvents txtPlc0Start0 As ComponentFactory.Krypton.Toolkit.KryptonTextBox
+    Friend WithEvents GroupBoxImpSeriali As ComponentFactory.Krypton.Toolkit.KryptonGroupBox
+    Friend WithEvents lblNrPlc As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents txtNrPlcCom3 As ComponentFactory.Krypton.Toolkit.KryptonTextBox
+    Friend WithEvents txtNrPlcCom2 As ComponentFactory.Krypton.Toolkit.KryptonTextBox
+    Friend WithEvents txtNrPlcCom1 As ComponentFactory.Krypton.Toolkit.KryptonTextBox
+    Friend WithEvents txtNrPlcCom0 As ComponentFactory.Krypton.Toolkit.KryptonTextBox
+    Friend WithEvents cmbVTAddrCom3 As ComponentFactory.Krypton.Toolkit.KryptonComboBox
+    Friend WithEvents cmbVTAddrCom2 As ComponentFactory.Krypton.Toolkit.KryptonComboBox
+    Friend WithEvents cmbVTAddrCom1 As ComponentFactory.Krypton.Toolkit.KryptonComboBox
+    Friend WithEvents lblVtAddr As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents cmbVTAddrCom0 As ComponentFactory.Krypton.Toolkit.KryptonComboBox
+    Friend WithEvents cmbPlcAddrCom3 As ComponentFactory.Krypton.Toolkit.KryptonComboBox
+    Friend WithEvents cmbPlcAddrCom2 As ComponentFactory.Krypton.Toolkit.KryptonComboBox
+    Friend WithEvents cmbPlcAddrCom1 As ComponentFactory.Krypton.Toolkit.KryptonComboBox
+    Friend WithEvents lblPlcAddr As ComponentFactory.Krypton.Toolkit.KryptonLabel
+
+End Class
