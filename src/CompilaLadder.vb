@@ -147,7 +147,7 @@ Module CompilaLadder
                         For y As Integer = IniRowRamo To Network(x).Dimensione_Y - 1
                             FlgMultiRamo = False
                             For z As Integer = 0 To Network(x).Dimensione_X - 1
-                                If Network(x).Componenti(y, z).Contact_Bottom Then FlgMultiRamo = True : Exit For
+                                If Network(x).Componenti(y)(z).Contact_Bottom Then FlgMultiRamo = True : Exit For
                             Next
                             If Not FlgMultiRamo Then
                                 EndCheck = y
@@ -266,7 +266,7 @@ Module CompilaLadder
 
         For i As Integer = 0 To YComp - 1
             For j As Integer = 0 To XComp - 1
-                Dim TmpComp As StrutturaComponente = If(SV = 2, Network(id).Componenti(i, j), FunctionBlock(id).Componenti(i, j))
+                Dim TmpComp As StrutturaComponente = If(SV = 2, Network(id).Componenti(i)(j), FunctionBlock(id).Componenti(i)(j))
 
                 If TmpComp.Strumento > 0 And Not TmpComp.Mascherato Then
                     'Verifica che le continuità tra i componenti siano disposte in modo corretto
@@ -275,7 +275,7 @@ Module CompilaLadder
 
                     Dim boolCompLeft As Boolean = False
                     If j > 0 And TmpComp.Contact_Left Then
-                        Dim CompLeft As StrutturaComponente = If(SV = 2, Network(id).Componenti(i, j - 1), FunctionBlock(id).Componenti(i, j - 1))
+                        Dim CompLeft As StrutturaComponente = If(SV = 2, Network(id).Componenti(i)(j - 1), FunctionBlock(id).Componenti(i)(j - 1))
                         boolCompLeft = CompLeft.Contact_Right
                     Else
                         boolCompLeft = True
@@ -286,7 +286,7 @@ Module CompilaLadder
                         If j = XComp - 1 Then    'se è l'ultimo componente a dx
                             boolCompRight = False
                         Else
-                            Dim CompRight As StrutturaComponente = If(SV = 2, Network(id).Componenti(i, j + 1), FunctionBlock(id).Componenti(i, j + 1))
+                            Dim CompRight As StrutturaComponente = If(SV = 2, Network(id).Componenti(i)(j + 1), FunctionBlock(id).Componenti(i)(j + 1))
                             boolCompRight = CompRight.Contact_Left
                         End If
                     Else
@@ -295,7 +295,7 @@ Module CompilaLadder
 
                     Dim boolCompTop As Boolean = False
                     If i > 0 And TmpComp.Contact_Top Then
-                        Dim CompTop As StrutturaComponente = If(SV = 2, Network(id).Componenti(i - 1, j), FunctionBlock(id).Componenti(i - 1, j))
+                        Dim CompTop As StrutturaComponente = If(SV = 2, Network(id).Componenti(i - 1)(j), FunctionBlock(id).Componenti(i - 1)(j))
                         boolCompTop = CompTop.Contact_Bottom
                     Else
                         boolCompTop = True
@@ -306,7 +306,7 @@ Module CompilaLadder
                         If i = YComp - 1 Then    'se è l'ultimo componente a sotto
                             boolCompBottom = False
                         Else
-                            Dim CompBottom As StrutturaComponente = If(SV = 2, Network(id).Componenti(i + 1, j), FunctionBlock(id).Componenti(i + 1, j))
+                            Dim CompBottom As StrutturaComponente = If(SV = 2, Network(id).Componenti(i + 1)(j), FunctionBlock(id).Componenti(i + 1)(j))
                             boolCompBottom = CompBottom.Contact_Top
                         End If
                     Else
@@ -335,10 +335,10 @@ Module CompilaLadder
                                     ' Posizione is used as an index back into Network or
                                     ' FunctionBlock, so it must equal the element's own index.
                                     IdNet = Network(id).Posizione
-                                    If StrLadder_4_Caselle(Network(IdNet).Componenti(CursoreLadder.Row, CursoreLadder.Col).Strumento) Then CursoreLadder.DimRow = 2 : CursoreLadder.DimCol = 2
+                                    If StrLadder_4_Caselle(Network(IdNet).Componenti(CursoreLadder.Row)(CursoreLadder.Col).Strumento) Then CursoreLadder.DimRow = 2 : CursoreLadder.DimCol = 2
                                 Else
                                     IdFB = FunctionBlock(id).Posizione
-                                    If StrLadder_4_Caselle(FunctionBlock(IdFB).Componenti(CursoreLadder.Row, CursoreLadder.Col).Strumento) Then CursoreLadder.DimRow = 2 : CursoreLadder.DimCol = 2
+                                    If StrLadder_4_Caselle(FunctionBlock(IdFB).Componenti(CursoreLadder.Row)(CursoreLadder.Col).Strumento) Then CursoreLadder.DimRow = 2 : CursoreLadder.DimCol = 2
                                 End If
 
                                 PagineAllarmiPLC(SV)
@@ -365,7 +365,7 @@ Module CompilaLadder
 
         For y As Integer = 0 To (If(SV = 2, Network(IdN).Dimensione_X, FunctionBlock(IdN).Dimensione_X) - 1)
 
-            Dim TmpComp As StrutturaComponente = If(SV = 2, Network(IdN).Componenti(CompileLine, y), FunctionBlock(IdN).Componenti(CompileLine, y))
+            Dim TmpComp As StrutturaComponente = If(SV = 2, Network(IdN).Componenti(CompileLine)(y), FunctionBlock(IdN).Componenti(CompileLine)(y))
 
             'Se si ha un componente gia' processato, oppure disponibile solo per la cancellazione esci
             If TmpComp.BitMap <= 1 Then Exit Sub
@@ -759,7 +759,7 @@ Module CompilaLadder
                         For f As Integer = IniRowRamo To FunctionBlock(i).Dimensione_Y - 1
                             FlgMultiRamo = False
                             For c As Integer = 0 To FunctionBlock(i).Dimensione_X - 1
-                                If FunctionBlock(i).Componenti(f, c).Contact_Bottom Then FlgMultiRamo = True : Exit For
+                                If FunctionBlock(i).Componenti(f)(c).Contact_Bottom Then FlgMultiRamo = True : Exit For
                             Next
                             If Not FlgMultiRamo Then
                                 EndCheck = f
@@ -1224,7 +1224,7 @@ Module CompilaLadder
 
             'Controlla tutta la riga (non abbiamo incontrato un #)
             For w As Integer = 0 To DimX - 1
-                TmpComp = If(SV = 2, Network(n).Componenti(i, w), FunctionBlock(n).Componenti(i, w))
+                TmpComp = If(SV = 2, Network(n).Componenti(i)(w), FunctionBlock(n).Componenti(i)(w))
 
                 ' Rows made only of BitMap 1 and 44 cells get no entry.
                 If TmpComp.BitMap <> 1 And TmpComp.BitMap <> 44 Then
@@ -1251,7 +1251,7 @@ Module CompilaLadder
 
                     Dim flg30 As Boolean = True
                     For y As Integer = IniCheck To EndCheck
-                        TmpComp = If(SV = 2, Network(n).Componenti(y, j), FunctionBlock(n).Componenti(y, j))
+                        TmpComp = If(SV = 2, Network(n).Componenti(y)(j), FunctionBlock(n).Componenti(y)(j))
                         ' A column that is BitMap 1 or 30 in every row of the group is skipped
                         ' entirely.
                         If TmpComp.BitMap <> 1 And TmpComp.BitMap <> 30 Then
@@ -1263,7 +1263,7 @@ Module CompilaLadder
                     If Not flg30 Then 'Devi mettere il 30 nello schema
 
                         'start switch case X ogni componente devono essere aggiunti i contatti attivi Left, Right, Top Bottom ai componenti possibili
-                        TmpComp = If(SV = 2, Network(n).Componenti(i, j), FunctionBlock(n).Componenti(i, j)) 'tolgo multiramo non interferenza
+                        TmpComp = If(SV = 2, Network(n).Componenti(i)(j), FunctionBlock(n).Componenti(i)(j)) 'tolgo multiramo non interferenza
 
                         'Abbiamo sicuramente un contatto e se non è un link
                         If TmpComp.BitMap <> 1 And TmpComp.CasellaFunzione <> 3 And TmpComp.CasellaFunzione <> 4 Then
@@ -1315,9 +1315,9 @@ Module CompilaLadder
                                             Do
                                                 Cnt1CompBar = 0
                                                 If SV = 2 Then
-                                                    TmpComp = Network(n).Componenti(i, x + 1)
+                                                    TmpComp = Network(n).Componenti(i)(x + 1)
                                                 Else
-                                                    TmpComp = FunctionBlock(n).Componenti(i, x + 1)
+                                                    TmpComp = FunctionBlock(n).Componenti(i)(x + 1)
                                                 End If
                                                 If TmpComp.Contact_Left Then Cnt1CompBar += 1
                                                 If TmpComp.Contact_Right Then Cnt1CompBar += 1
@@ -1620,7 +1620,7 @@ Module CompilaLadder
         ' An output cell needs one connected side, and its right side is taken as connected; other
         ' cells need two. Code 030 is never stored. The code is padded to three digits, so 31
         ' becomes "031".
-        Dim TmpComp As StrutturaComponente = If(SV = 2, Network(n).Componenti(r, c), FunctionBlock(n).Componenti(r, c))
+        Dim TmpComp As StrutturaComponente = If(SV = 2, Network(n).Componenti(r)(c), FunctionBlock(n).Componenti(r)(c))
         Dim CodInc As String = String.Empty
 
         'Aggiunge la giusta icona per l'incrocio
@@ -1790,7 +1790,7 @@ Module CompilaLadder
                                                 ' joined with ORLD or OR_LD.
                                                 Dim CntFlagOr As Integer = 0
                                                 For y As Integer = IniCol To FinCol
-                                                    Dim TmpComp As StrutturaComponente = If(SV = 2, Network(n).Componenti(IdY, y), FunctionBlock(n).Componenti(IdY, y))
+                                                    Dim TmpComp As StrutturaComponente = If(SV = 2, Network(n).Componenti(IdY)(y), FunctionBlock(n).Componenti(IdY)(y))
                                                     If Not TmpComp.Mascherato Then
                                                         Select Case TmpComp.Strumento
                                                             Case 1, 2
@@ -1800,7 +1800,7 @@ Module CompilaLadder
                                                 Next
                                                 FlgFirstComp = True
                                                 For y As Integer = IniCol To FinCol
-                                                    Dim TmpComp As StrutturaComponente = If(SV = 2, Network(n).Componenti(IdY, y), FunctionBlock(n).Componenti(IdY, y))
+                                                    Dim TmpComp As StrutturaComponente = If(SV = 2, Network(n).Componenti(IdY)(y), FunctionBlock(n).Componenti(IdY)(y))
                                                     'Se si ha un componente disabilitato passa al successivo
                                                     If Not TmpComp.Mascherato Then
                                                         If CntFlagOr <= 1 Then
@@ -1816,7 +1816,7 @@ Module CompilaLadder
                                             ElseIf SubStrOrAnd = "AND" Then
 
                                                 For y As Integer = IniCol To FinCol
-                                                    Dim TmpComp As StrutturaComponente = If(SV = 2, Network(n).Componenti(IdY, y), FunctionBlock(n).Componenti(IdY, y))
+                                                    Dim TmpComp As StrutturaComponente = If(SV = 2, Network(n).Componenti(IdY)(y), FunctionBlock(n).Componenti(IdY)(y))
                                                     'Se si ha un componente disabilitato passa al successivo
                                                     If Not TmpComp.Mascherato Then
                                                         ' AND joins every unmasked cell of the span.
@@ -1828,7 +1828,7 @@ Module CompilaLadder
                                                 ' the first cell and AND on the rest.
                                                 FlgFirstComp = True
                                                 For y As Integer = IniCol To FinCol
-                                                    Dim TmpComp As StrutturaComponente = If(SV = 2, Network(n).Componenti(IdY, y), FunctionBlock(n).Componenti(IdY, y))
+                                                    Dim TmpComp As StrutturaComponente = If(SV = 2, Network(n).Componenti(IdY)(y), FunctionBlock(n).Componenti(IdY)(y))
                                                     'Se si ha un componente disabilitato passa al successivo
                                                     If Not TmpComp.Mascherato Then
                                                         CompilaComponente(If(FlgFirstComp, "LD", "AND"), TmpComp)  'non aggiungere altre condizioni piu' legate ai ramri precedenti ma solo ai successivi
@@ -1865,7 +1865,7 @@ Module CompilaLadder
                 ResourcesLang(913)
                 TitCompila = ResourcesLang(427)
                 ' The shapes that matched nothing are written to ErrCompila.txt for analysis.
-                FileWriter = New StreamWriter(WorkDirectory & "\...\ErrCompila.txt")
+                FileWriter = New StreamWriter(WorkDirectory & "\ErrCompila.txt")
                 'riporta gli errori in un file di controllo per le analisi
                 For y1 As Integer = 0 To TipoStrumenti.Count - 1
                     FileWriter.WriteLine(TipoStrumenti(y1))

@@ -488,6 +488,7 @@ Partial Module Funzioni_Programma
     ''' </summary>
     Sub InizializzaUndo()
 
+        IO.Directory.CreateDirectory(WorkDirectory & "\Resources\FileUndo")
         ActualID = 0
         IdUndo = 0
         NumOpUndo = 0

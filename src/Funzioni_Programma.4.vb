@@ -338,7 +338,7 @@ Partial Module Funzioni_Programma
                                 ' old Data(0) shifts up. For example, Data(0)="X" and Data(1)="Y"
                                 ' becomes Indirizzo "Y" and Data(1) "X". Data(0) then gets the
                                 ' symbolic name, or is left empty if the operand is unknown.
-                                .Indirizzo = .Data.Item(1)
+                                .Indirizzo = .Data(1)
                                 .Data(1) = .Data(0)
                                 .Data(0) = If(IdOperandi.ContainsKey(.Indirizzo), ElencoOperandi(IdOperandi(.Indirizzo)).Simbolico, String.Empty)
 

@@ -115,7 +115,7 @@ Partial Module Funzioni_Programma
             ElseIf FileLine.Substring(0, Pos).Contains("_CasellaFunzione") Then
                 FunctionBlock.Item(ApplicazioneFB).Componenti(NRiga)(NComponenti).CasellaFunzione = Valore
             End If
-        ElseIf FileLine.Substring(0, Pos).Contains("_Fixed_") Then
+        ElseIf FileLine.Substring(0, Pos).Contains("_Fixed") Then
             FunctionBlock.Item(ApplicazioneFB).Fixed = Check_True(Valore)
         ElseIf FileLine.Substring(0, Pos).Contains("NUM_VAR_FB") Then
             ' The list is rebuilt with Valore empty entries. "NUM_VAR_FB" must be read before any

@@ -40,7 +40,7 @@ Partial Public Class MDIMain
                             Oggetto.Testo(SelLang).Dim_Lang = Oggetto.Testo(0).Dim_Lang
                         Case StrutturaOggetto.TipoOggetto.Key_Touch
                             For Each Pulsante In Oggetto.KeyTouch
-                                For Each Testo In Pulsante.TextTouch
+                                For Each Testo As StrutturaTestoKeyTouch In Pulsante.TextTouch
                                     Testo.Testo.Add(SelLang, New StrutturaTestoGraph)
                                     Testo.Testo(SelLang).Testo = Testo.Testo(0).Testo
                                     Testo.Testo(SelLang).ForeColor = Testo.Testo(0).ForeColor
@@ -134,7 +134,7 @@ Partial Public Class MDIMain
                             Oggetto.Testo.Remove(Lingue.Count)
                         Case StrutturaOggetto.TipoOggetto.Key_Touch
                             For Each Pulsante In Oggetto.KeyTouch
-                                For Each Testo In Pulsante.TextTouch
+                                For Each Testo As StrutturaTestoKeyTouch In Pulsante.TextTouch
                                     For i As Integer = SelLang To Lingue.Count - 1
                                         Testo.Testo(i) = Testo.Testo(i + 1)
                                     Next

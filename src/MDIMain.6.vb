@@ -265,21 +265,4 @@ Partial Public Class MDIMain
 
 #End Region
 
-    Private Sub tsmSfondo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmSfondo.Click
-        FormSfondo.Show()
-
-    End Sub
-
-    Private Sub OpzioniPagina_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmOpzioniPagina.Click
-        AggiornaDisplay()
-        FrmOpzioniPagina.Show()
-
-
-    End Sub
-
-    Private Sub OpzioniProgetto_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmOpzioniProgetto.Click
-        FormOpzioniProgetto.Show()
-
-    End Sub
-
 End Class

@@ -5,10 +5,6 @@ Imports System.IO
 Partial Public Class frmCompila
     Inherits ComponentFactory.Krypton.Toolkit.KryptonForm
 
-    ''' <summary>
-    ''' This is 2^24 bytes, the size of each memory boundary checked.
-    ''' </summary>
-    Private Const MB_16 As Long = 16777216      'Variabili utilizzate nella divisione memoria se supero i 16MB
 
 
     'scrive i dati di defult per le comunicazioni seriali premiate 

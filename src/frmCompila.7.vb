@@ -47,7 +47,7 @@ Partial Public Class frmCompila
             ' The texts of all languages go one after another into the same byte string, with no
             ' separator.
             For x = 0 To Variabili_Costanti.Lingue.Count - 1
-                For s = 0 To Variabili_Costanti.AllarmeText(i).Testo(x).Length - 1
+                For s As Integer = 0 To Variabili_Costanti.AllarmeText(i).Testo(x).Length - 1
                     If Variabili_Costanti.Terminale.Plc Then
                         TmpByte = Asc(CorrezioneCaratteri(Variabili_Costanti.AllarmeText(i).Testo(x).Substring(s, 1)))
                     Else

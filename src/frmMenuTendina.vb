@@ -171,7 +171,7 @@ Partial Public Class frmMenuTendina
 
     End Sub
 
-    Private Sub CambioMacroSelezionata(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CambioMacroSelezionata(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbMacroP.SelectedIndexChanged
         Dim ComboBox As ComponentFactory.Krypton.Toolkit.KryptonComboBox
         ComboBox = CType(sender, ComponentFactory.Krypton.Toolkit.KryptonComboBox)
         VisualizzaOggetti()
@@ -244,7 +244,7 @@ Partial Public Class frmMenuTendina
 
     End Sub
 
-    Private Sub Riga_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Riga_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbRiga1.CheckedChanged, rbRiga2.CheckedChanged, rbRiga3.CheckedChanged, rbRiga4.CheckedChanged, rbRiga5.CheckedChanged, rbRiga6.CheckedChanged, rbRiga7.CheckedChanged, rbRiga8.CheckedChanged
         Dim rbRiga As ComponentFactory.Krypton.Toolkit.KryptonRadioButton
 
         ' Nothing is saved or loaded while the form is loading or before an object is set.
@@ -263,7 +263,7 @@ Partial Public Class frmMenuTendina
         End If
     End Sub
 
-    Private Sub frmMenuGraph_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub frmMenuGraph_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         ' These keys only work when the character set is 1.
         If Terminale.SetCaratteri = 1 Then
             Select Case e.KeyCode
@@ -289,7 +289,7 @@ Partial Public Class frmMenuTendina
 
     End Sub
 
-    Private Sub txtTesto_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txtTesto_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtTesto.KeyPress
         If Me.rbTastieraCirillico.Checked = True Then
             Dim ch As Integer
             ' Asc and Chr use the system ANSI code page, so Converti_Cirillico receives and
@@ -299,7 +299,7 @@ Partial Public Class frmMenuTendina
         End If
     End Sub
 
-    Private Sub rbTastieraStandard_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub rbTastieraStandard_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbTastieraStandard.CheckedChanged, rbTastieraCirillico.CheckedChanged
         If rbTastieraStandard.Checked = True Then
             My.Settings.Tastiera = 0
         End If
@@ -311,15 +311,15 @@ Partial Public Class frmMenuTendina
         My.Settings.Save()
         AggiornaStatusStripMain()
     End Sub
-    Private Sub btnTastCirillico_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnTastCirillico_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnTastCirillico.Click
         frmTabellaCirillico.Show()
     End Sub
 
-    Private Sub cmbNumSotto_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmbNumSotto_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbNumSotto1.SelectedIndexChanged, cmbNumSotto2.SelectedIndexChanged, cmbNumSotto3.SelectedIndexChanged, cmbNumSotto4.SelectedIndexChanged, cmbNumSotto5.SelectedIndexChanged, cmbNumSotto6.SelectedIndexChanged
         AggiornaNumeroSottomenu()
     End Sub
 
-    Private Sub rbTitolo_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub rbTitolo_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbTitolo1.CheckedChanged, rbTitolo2.CheckedChanged, rbTitolo3.CheckedChanged, rbTitolo4.CheckedChanged, rbTitolo5.CheckedChanged, rbTitolo6.CheckedChanged
         If SelObj Is Nothing Then Exit Sub
         If FlgOnLoad Then Exit Sub
 
@@ -396,7 +396,7 @@ Partial Public Class frmMenuTendina
         End If
     End Sub
 
-    Private Sub cmbNumElementi_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmbNumElementi_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbNumElementi.SelectedIndexChanged
         AggiornaNumeroElementi()
     End Sub
     Private Sub AggiornaNumeroElementi()

@@ -318,6 +318,18 @@ Partial Class frmOpzioniProgetto
         Me.ToolTipHelp.ShowAlways = True
         Me.ToolTipHelp.ToolTipIcon = System.Windows.Forms.ToolTipIcon.Info
         Me.ToolTipHelp.ToolTipTitle = "Help :"
+        Me.lblCOM0Melratia = New ComponentFactory.Krypton.Toolkit.KryptonLabel
+        Me.lblCOM1Melratia = New ComponentFactory.Krypton.Toolkit.KryptonLabel
+        Me.lblCOM2Melratia = New ComponentFactory.Krypton.Toolkit.KryptonLabel
+        Me.txtPlcAreaCom0Melratia = New ComponentFactory.Krypton.Toolkit.KryptonTextBox
+        Me.txtPlcAreaCom1Melratia = New ComponentFactory.Krypton.Toolkit.KryptonTextBox
+        Me.txtPlcAreaCom2Melratia = New ComponentFactory.Krypton.Toolkit.KryptonTextBox
+        Me.GroupBoxImpSeriali.Panel.Controls.Add(Me.lblCOM0Melratia)
+        Me.GroupBoxImpSeriali.Panel.Controls.Add(Me.lblCOM1Melratia)
+        Me.GroupBoxImpSeriali.Panel.Controls.Add(Me.lblCOM2Melratia)
+        Me.GroupBoxImpSeriali.Panel.Controls.Add(Me.txtPlcAreaCom0Melratia)
+        Me.GroupBoxImpSeriali.Panel.Controls.Add(Me.txtPlcAreaCom1Melratia)
+        Me.GroupBoxImpSeriali.Panel.Controls.Add(Me.txtPlcAreaCom2Melratia)
         '
         'lblCOM2Melratia
         '
@@ -612,5 +624,12 @@ Partial Class frmOpzioniProgetto
         Me.ResumeLayout(False)
 
     End Sub
+
+    Friend WithEvents lblCOM0Melratia As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents lblCOM1Melratia As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents lblCOM2Melratia As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents txtPlcAreaCom0Melratia As ComponentFactory.Krypton.Toolkit.KryptonTextBox
+    Friend WithEvents txtPlcAreaCom1Melratia As ComponentFactory.Krypton.Toolkit.KryptonTextBox
+    Friend WithEvents txtPlcAreaCom2Melratia As ComponentFactory.Krypton.Toolkit.KryptonTextBox
 
 End Class

@@ -231,8 +231,8 @@ Partial Public Class frmOpzioniProgetto
                     For k = 0 To MaxK
                         With PaginaText.Item(i).Pulsanti.Item(k)
                             ' Each button has two port slots, and both are checked separately.
-                            If .PortaCOM.Item(0) = OldCom Then .PortaCOM.Item(0) = cmbMainCOM.Text
-                            If .PortaCOM.Item(1) = OldCom Then .PortaCOM.Item(1) = cmbMainCOM.Text
+                            If .PortaCOM(0) = OldCom Then .PortaCOM(0) = cmbMainCOM.Text
+                            If .PortaCOM(1) = OldCom Then .PortaCOM(1) = cmbMainCOM.Text
                         End With
                     Next
                 Next
@@ -250,8 +250,8 @@ Partial Public Class frmOpzioniProgetto
                                 If .Tipo = TipoOggetto.TouchScreen_INV OrElse .Tipo = TipoOggetto.TouchScreen Then
                                     MaxK = .KeyTouch.Count - 1
                                     For k = 0 To MaxK
-                                        If .KeyTouch.Item(k).PortaCOM.Item(0) = OldCom Then .KeyTouch.Item(k).PortaCOM.Item(0) = cmbMainCOM.Text
-                                        If .KeyTouch.Item(k).PortaCOM.Item(1) = OldCom Then .KeyTouch.Item(k).PortaCOM.Item(1) = cmbMainCOM.Text
+                                        If .KeyTouch.Item(k).PortaCOM(0) = OldCom Then .KeyTouch.Item(k).PortaCOM(0) = cmbMainCOM.Text
+                                        If .KeyTouch.Item(k).PortaCOM(1) = OldCom Then .KeyTouch.Item(k).PortaCOM(1) = cmbMainCOM.Text
                                     Next
                                 End If
                             End With
@@ -260,8 +260,8 @@ Partial Public Class frmOpzioniProgetto
                         MaxK = PaginaGraph.Item(x).Pulsanti.Count - 1
                         For k = 0 To MaxK
                             With PaginaGraph.Item(x).Pulsanti.Item(k)
-                                If .PortaCOM.Item(0) = OldCom Then .PortaCOM.Item(0) = cmbMainCOM.Text
-                                If .PortaCOM.Item(1) = OldCom Then .PortaCOM.Item(1) = cmbMainCOM.Text
+                                If .PortaCOM(0) = OldCom Then .PortaCOM(0) = cmbMainCOM.Text
+                                If .PortaCOM(1) = OldCom Then .PortaCOM(1) = cmbMainCOM.Text
                             End With
                         Next
                     End If

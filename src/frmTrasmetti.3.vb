@@ -6,7 +6,6 @@ Partial Public Class frmTrasmetti
     Inherits KryptonForm
 
 #Region "Dichiarazioni Variabili"
-    Const APPLI_START As Integer = &H10000
 
 #End Region
 #Region "Form"

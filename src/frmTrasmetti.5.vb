@@ -4,7 +4,6 @@ Partial Public Class frmTrasmetti
     Inherits ComponentFactory.Krypton.Toolkit.KryptonForm
 
     Private Const LOAD_LEN As Integer = 128
-    Private Const STM_NAK As Integer = 31
 
     '========================================================================================
     'LOAD FILE .S20 Se c'è, ne trova il limite minimo e massimo più o meno la frazione che

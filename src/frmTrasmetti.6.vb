@@ -17,8 +17,6 @@ Partial Public Class frmTrasmetti
 
 #Region " Trasmissione Applicativo S19 [UART] - 36109 "
 
-    Private Const APPLI_START As Integer = 65536      '&H10000 Offset address of the external SRAM
-    Private Const PAGES_START As Integer = 98304      '&H18000 Offset Address of SRAM that contains the Pages
 
     Public Sub TxApplication36109()
         Dim ReadFile As StreamReader = Nothing

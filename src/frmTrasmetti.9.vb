@@ -12,7 +12,6 @@ Imports System.Threading
 Partial Public Class frmTrasmetti
     Inherits ComponentFactory.Krypton.Toolkit.KryptonForm
 
-    Private Const APPLI_START As Integer = &H10000
 
 
     ''' <summary>

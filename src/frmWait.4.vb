@@ -5,14 +5,6 @@ Imports ComponentFactory.Krypton.Toolkit
 Partial Public Class frmWait
     Inherits KryptonForm
 
-    ''' <summary>
-    ''' Used as the number base for Convert.ToInt32, so every parse in this form is hexadecimal.
-    ''' </summary>
-    Public Const VARS_INT As Integer = 16
-    ''' <summary>
-    ''' Index into ResourcesLang for the title of the error box.
-    ''' </summary>
-    Public Const VARS_OBJ As Integer = 112
 
 
 #Region "DOWNLOAD"
