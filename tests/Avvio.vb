@@ -24,8 +24,20 @@ Public Class Avvio
                                   Programma.Ris("pulsanti", S.btnNuovo.Text & "|" & S.btnApri.Text & "|" & S.btnEsci.Text)
                                   Programma.Ris("lista", File.Exists(Lista))
                                   Console.Out.Flush()
-                                  S.GetType().GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(S, {New KeyEventArgs(Keys.E)})
+                                  Programma.Premi(S, Keys.E)
                                   Return True
                               End Function)
+    End Sub
+
+    ''' <summary>New [N] makes a project for the chosen terminal model and opens its first page.</summary>
+    <Fact>
+    Public Sub NuovoProgettoApreLaPrimaPagina()
+        Dim R = Programma.Esegui(AddressOf ScenarioNuovo)
+        Assert.Equal("GTS_240|1|0", R("progetto"))
+    End Sub
+
+    Public Shared Sub ScenarioNuovo()
+        Programma.NuovoProgetto("GTS_240")
+        Programma.Lavoro = Sub() Programma.Ris("progetto", Terminale.Nome & "|" & PaginaGraph.Count & "|" & IdPag)
     End Sub
 End Class

@@ -65,6 +65,28 @@ Public Module Programma
                                           End Sub))
     End Sub
 
+    ''' <summary>Answers the start dialog with New [N], picks Terminale in frmNuovo and accepts the project options, as a user
+    ''' making a new project does.</summary>
+    Public Sub NuovoProgetto(Terminale As String)
+        Gestori.Add(Function(F)
+                        Select Case True
+                            Case TypeOf F Is LogicPaint.frmSceltaIniziale : Premi(F, Keys.N)
+                            Case TypeOf F Is LogicPaint.frmNuovo
+                                Dim N = DirectCast(F, LogicPaint.frmNuovo)
+                                N.cmbTerminali.SelectedItem = Terminale
+                                N.btnOK.PerformClick()
+                            Case TypeOf F Is LogicPaint.frmOpzioniProgetto : DirectCast(F, LogicPaint.frmOpzioniProgetto).btnOK.PerformClick()
+                            Case Else : Return False
+                        End Select
+                        Return True
+                    End Function)
+    End Sub
+
+    ''' <summary>A key pressed on a form (its KeyDown handlers run as for a real key press).</summary>
+    Public Sub Premi(F As Control, Tasto As Keys)
+        F.GetType().GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F, {New KeyEventArgs(Tasto)})
+    End Sub
+
     ''' <summary>Parent side: runs the scenario in a new process of this assembly and returns its results.</summary>
     Public Function Esegui(Scenario As Action, Optional Secondi As Integer = 120) As Dictionary(Of String, String)
         Dim Info As New ProcessStartInfo("mono", """" & Assembly.GetExecutingAssembly().Location & """") With {
