@@ -247,6 +247,7 @@ Module SerRem
                 Thread.Sleep(100) 'Come evitare il troppo veloce e la bufferizzazione della sola coda del messaggio
                 ComRS232.DiscardInBuffer()
                 ComRS232.ReadTimeout = 10000
+                Risposta = String.Empty
                 ComRS232.Write("ATE0&C0&D0&S0&R1&H0&I0" + vbCr)
                 Do
                     frmWait.lblInfo.Text = String.Empty
@@ -294,6 +295,7 @@ Module SerRem
             ComRS232.ReadTimeout = 10000
             ' "+++" is the escape sequence and takes no carriage return. The modem must be back in
             ' command mode before ATH0.
+            Risposta = String.Empty
             ComRS232.Write("+++")
             Do
                 frmWait.lblInfo.Text = String.Empty
@@ -302,6 +304,7 @@ Module SerRem
             Thread.Sleep(1000)
             ComRS232.DiscardInBuffer()
             ComRS232.ReadTimeout = 10000
+            Risposta = String.Empty
             ComRS232.Write("ATH0" + vbCr)
             Do
                 frmWait.lblInfo.Text = String.Empty
@@ -331,6 +334,7 @@ Module SerRem
             Thread.Sleep(100)
             ComRS232.DiscardInBuffer()
             ComRS232.ReadTimeout = 10000
+            Risposta = String.Empty
             ComRS232.Write("ATB0E1F1L2M1Q0V1X4Y1" + vbCr)
             Do
                 frmWait.lblInfo.Text = String.Empty
@@ -339,6 +343,7 @@ Module SerRem
             Thread.Sleep(1000)
             ComRS232.DiscardInBuffer()
             ComRS232.ReadTimeout = 10000
+            Risposta = String.Empty
             ComRS232.Write("AT&A1&B1&C0&D0&H0&I0&K1&M4&N0&P0&R1&S0&T5&U0&Y1" + vbCr)
             Do
                 frmWait.lblInfo.Text = String.Empty
@@ -371,6 +376,7 @@ Module SerRem
                 ComRS232.DiscardInBuffer()
                 ComRS232.ReadTimeout = 10000
                 ' Z1 restores stored profile 1 after hanging up.
+                Risposta = String.Empty
                 ComRS232.Write("ATH0Z1" + vbCr)
                 Do
                     frmWait.lblInfo.Text = String.Empty

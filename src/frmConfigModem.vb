@@ -157,7 +157,7 @@ Public Class frmConfigModem
                         frmWait.Refresh()
                         Thread.Sleep(1)
                         ComRS232.Write(RispostaByte, 0, 1)
-                        Risposta &= ComRS232.ReadExisting
+                        If ComRS232.BytesToRead > 0 Then Risposta &= ComRS232.ReadExisting
                     End While
                     Sf.Close()
                     ' An empty command only waits for the final OK after the last byte.

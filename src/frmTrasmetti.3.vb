@@ -187,7 +187,7 @@ Partial Public Class frmTrasmetti
                 ' This polls about once a second for STX ACK ETX, for at most ERASE_TIME (50)
                 ' rounds. Counter is a Byte, which holds 50.
                 While (Counter <= ERASE_TIME)
-                    sTmp = ComRS232.ReadExisting()
+                    sTmp = If(ComRS232.BytesToRead > 0, ComRS232.ReadExisting(), String.Empty)
                     If sTmp.Contains(System.Convert.ToChar(2) & System.Convert.ToChar(6) & System.Convert.ToChar(3)) Then Exit While
                     LabelStato = ResourcesLang(410) & " " & Counter.ToString & " sec."
                     Threading.Thread.Sleep(1000)

@@ -127,7 +127,7 @@ Partial Public Class frmTrasmetti
         Try
             ComRS232.Encoding = System.Text.Encoding.Default
             Do
-                str &= ComRS232.ReadExisting()
+                If ComRS232.BytesToRead > 0 Then str &= ComRS232.ReadExisting()
                 If FlgAnnulla Then Throw New ApplicationException(ResourcesLang(316))
             Loop Until (((Now.Ticks - DataInizioAttesa) >= (TimeOutAttesa * 10000)) OrElse (str.Contains(CheckRisp)))
 
@@ -194,7 +194,7 @@ Partial Public Class frmTrasmetti
         Try
             ComRS232.Encoding = System.Text.Encoding.Default
             Do
-                str &= ComRS232.ReadExisting()
+                If ComRS232.BytesToRead > 0 Then str &= ComRS232.ReadExisting()
                 ' The whole buffer is scanned. On a match only that one character is kept and
                 ' anything received before it is dropped. With no match, everything received is
                 ' returned after the timeout.

@@ -343,7 +343,7 @@ Try_Again:
             End If
             Do
                 ' Leggo il primo valore che trovo.
-                Risposta = Risposta & ComRS232.ReadExisting()
+                If ComRS232.BytesToRead > 0 Then Risposta = Risposta & ComRS232.ReadExisting()
                 If Risposta.Contains(Convert.ToChar(STM_NAK)) Then
                     ' With NumStmAck = 1, a NAK clears the reply and resends the command within
                     ' the same 500 polls. With any other count, a NAK fails at once.

@@ -326,7 +326,7 @@ Partial Public Class frmWait
 
             Do
                 ' inizio ricerca d'ingresso
-                OldString &= Trim(ComRS232.ReadExisting)
+                If ComRS232.BytesToRead > 0 Then OldString &= Trim(ComRS232.ReadExisting)
                 OldString = OldString.Replace(Chr(0), String.Empty)
                 If OldString.StartsWith(Chr(2)) And OldString.EndsWith(Chr(3)) Then
                     OldString = OldString.Substring(1, OldString.Length - 2)
