@@ -248,7 +248,7 @@ Module Funzioni_Ladder
         If Comp.Strumento <= 0 OrElse Comp.Strumento = 5 OrElse Comp.Strumento = 9 Then
             ' a wire cell takes the horizontal links its neighbours offer
             Comp.Contact_Left = Comp.Strumento = 5 OrElse (c > 0 AndAlso CellaLadder(SelectView, Id, r, c - 1).Contact_Right AndAlso (Comp.Contact_Top Or Comp.Contact_Bottom))
-            If Comp.Strumento <> 5 Then Comp.Contact_Right = False
+            Comp.Contact_Right = Comp.Strumento = 5
             Comp.Strumento = If(Comp.Strumento = 5, 5, If(Comp.Contact_Top Or Comp.Contact_Bottom, 9, -1))
         End If
         Comp.BitMap = BitMapComponente(Comp)

@@ -7,13 +7,15 @@ Partial Public Class frmDebug
     Private UltimaRigaLog As String
 
     ''' <summary>
-    ''' Reads one word (WORD_WIDE) or two (LONG_WIDE) from the decimal word address Indirizzo: frame
-    ''' STX "00d" addr(4 hex) count(2 hex) CK ETX, reply STX + 4 hex digits per word + CK ETX. Returns
-    ''' the hex digits, or "Read Error" on a NAK (0x0F), a short or a non-hex reply.
+    ''' Reads one word (WORD_WIDE) or two (LONG_WIDE) at a word address (decimal, as CheckIdVarFromAddress
+    ''' gives it, or a DATA operand, which it returns unchanged on terminals without PLC): frame STX "00d"
+    ''' addr(hex, at least 4 digits: RTF words from 1000000 take 5) count(2 hex) CK ETX, reply STX + 4 hex
+    ''' digits per word + CK ETX. Returns the hex digits, or "Read Error" on a NAK (0x0F), a short or a
+    ''' non-hex reply.
     ''' </summary>
     Public Function ReadAddress(ByVal Indirizzo As String, ByVal Dimensione As String) As String
-        Dim Addr As Integer
-        If Not Integer.TryParse(Indirizzo, Addr) Then Return "Read Error"
+        Dim Addr As Integer = NumeroIndirizzo(Indirizzo)
+        If Addr < 0 Then Return "Read Error"
         Dim NumWord As Integer = If(Dimensione = "LONG_WIDE", 2, 1)
         Dim Cmd As String = "00d" & Hex(Addr).PadLeft(4, "0"c) & NumWord.ToString("X2")
         Dim Risp As String = SendString(Convert.ToChar(STX) & Cmd & CalcolaCheck(Cmd) & Convert.ToChar(ETX))
@@ -23,15 +25,34 @@ Partial Public Class frmDebug
         Return If(FlgErrorDebug, "Read Error", Risp.Substring(Inizio, NumWord * 4))
     End Function
 
+    ''' <summary>Word address of a decimal address or of a DATA operand ("DATA_05", "DATA.124"); -1 for anything else.</summary>
+    Private Function NumeroIndirizzo(ByVal Indirizzo As String) As Integer
+        Dim Addr As Integer
+        If Integer.TryParse(Indirizzo, Addr) Then Return Addr
+        Dim M As System.Text.RegularExpressions.Match = System.Text.RegularExpressions.Regex.Match(Indirizzo, "^DATA\D(\d+)$")
+        Return If(M.Success, CInt(M.Groups(1).Value), -1)
+    End Function
+
     ''' <summary>
-    ''' Writes Valore into a DATA operand ("DATA_05", "DATA.124"): frame STX "00D" addr(4 hex)
-    ''' value(4 hex per word) EOT CK ETX, answered by ACK.
+    ''' Writes Valore into the operand of a debug row, resolved as the read resolves it: frame STX "00D"
+    ''' addr value(4 hex per word) EOT CK ETX, answered by ACK. A bit operand (FLAG/INP/OUT/SYS/TIM/CNT/RTF
+    ''' and its bit number) sets or clears its bit in the word read first, as WriteINPSimulator does.
     ''' </summary>
     Public Sub WriteAddress(ByVal Indirizzo As String, ByVal Dimensione As String, ByVal Valore As Long)
-        Dim Num As String = System.Text.RegularExpressions.Regex.Match(Indirizzo, "\d+$").Value
-        If Not Indirizzo.StartsWith("DATA") OrElse Num = String.Empty Then Throw New ArgumentException(ResourcesLang(1048) & " : " & Indirizzo)
-        Dim NumWord As Integer = If(Dimensione = "LONG_WIDE", 2, 1)
-        ScriviParola(CInt(Num), Hex(Valore And If(NumWord = 2, &HFFFFFFFFL, &HFFFFL)).PadLeft(NumWord * 4, "0"c))
+        Dim Addr As Integer = NumeroIndirizzo(Indirizzo)
+        If Addr < 0 Then Addr = NumeroIndirizzo(CheckIdVarFromAddress(Indirizzo))
+        If Addr < 0 Then Throw New ArgumentException(ResourcesLang(1048) & " : " & Indirizzo)
+        Dim Sep As Integer = Indirizzo.IndexOf(Separatore)
+        If Sep > 0 AndAlso {"FLAG", "INP", "OUT", "SYS", "TIM", "CNT", "RTF"}.Contains(Indirizzo.Substring(0, Sep).ToUpper) Then
+            Dim Letta As String = ReadAddress(Addr.ToString, "WORD_WIDE")
+            If FlgErrorDebug Then Exit Sub
+            Dim Maschera As Long = 1L << (CInt(Indirizzo.Substring(Sep + 1)) Mod 16)
+            Dim Parola As Long = Convert.ToInt64(Letta, 16)
+            ScriviParola(Addr, Hex(If(Valore <> 0, Parola Or Maschera, Parola And Not Maschera)).PadLeft(4, "0"c))
+        Else
+            Dim NumWord As Integer = If(Dimensione = "LONG_WIDE", 2, 1)
+            ScriviParola(Addr, Hex(Valore And If(NumWord = 2, &HFFFFFFFFL, &HFFFFL)).PadLeft(NumWord * 4, "0"c))
+        End If
     End Sub
 
     ''' <summary>

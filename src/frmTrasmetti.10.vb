@@ -238,7 +238,7 @@ Partial Public Class frmTrasmetti
     Public Sub CheckLoadedPages()
         Try
             LabelStato = Variabili_Costanti.ResourcesLang(1446) + " ...."
-
+            Variabili_Costanti.FlgRemote = False ' serial only: Ker_Command would otherwise write to the closed TCP link
             SerRem.SettingPort(115200)
 
             If Not Variabili_Costanti.ComRS232.IsOpen Then

@@ -27,6 +27,14 @@ Namespace My
 #End If
 #End Region
 
+        ' Mono saves a setting that still holds its default value as an empty value, which reads back as Color.Empty or
+        ' fails: each setting is given its own value again, so that it is saved as it is.
+        Private Sub MySettings_SettingsSaving(sender As Object, e As Global.System.ComponentModel.CancelEventArgs) Handles Me.SettingsSaving
+            For Each P As Global.System.Configuration.SettingsProperty In Me.Properties
+                Me(P.Name) = Me(P.Name)
+            Next
+        End Sub
+
         Public Shared ReadOnly Property [Default]() As MySettings
             Get
 #If _MyType = "WindowsForms" Then

@@ -124,13 +124,14 @@ Public Class Collegamento
                 Case Else
                     Dim A As String = Cmd.Substring(1)
                     Select Case Cmd.Substring(0, 1)
-                        Case "d" : Ok = Parole(Convert.ToInt32(A.Substring(4, 2), 16), Function(i) LeggiRegistro(Convert.ToInt32(A.Substring(0, 4), 16) + i))
+                        Case "d" : Ok = Parole(Convert.ToInt32(A.Substring(A.Length - 2), 16), Function(i) LeggiRegistro(Convert.ToInt32(A.Substring(0, A.Length - 2), 16) + i))
                         Case "e" : Ok = Parole(Convert.ToInt32(A.Substring(4, 2), 16), Function(i) EEprom(Convert.ToInt32(A.Substring(0, 4), 16) + i))
                         Case "f" : Ok = Parole(Convert.ToInt32(A.Substring(8, 2), 16), Function(i) Parola(Pagine, Convert.ToInt64(A.Substring(0, 8), 16) + 2 * i))
                         Case "q" : Ok = Parole(Convert.ToInt32(A.Substring(8, 2), 16), Function(i) Parola(Flash, Convert.ToInt64(A.Substring(0, 8), 16) + 2 * i))
-                        Case "D", "E"
-                            Dim Addr As Integer = Convert.ToInt32(A.Substring(0, 4), 16)
-                            Dim V As String = A.Substring(4).TrimEnd(EOT)
+                        Case "D", "E"                             ' address of 4 hex digits, 5 for the RTF words from 1000000
+                            Dim LA As Integer = 4 + A.TrimEnd(EOT).Length Mod 4
+                            Dim Addr As Integer = Convert.ToInt32(A.Substring(0, LA), 16)
+                            Dim V As String = A.Substring(LA).TrimEnd(EOT)
                             If V.Length = 0 OrElse V.Length Mod 4 <> 0 Then Throw New FormatException()
                             For i As Integer = 0 To V.Length \ 4 - 1
                                 Dim W As Integer = Convert.ToInt32(V.Substring(i * 4, 4), 16)

@@ -5,6 +5,7 @@ Public Module Memoria
     Public ReadOnly Blocco As New Object
     Public Registri(&HFFFF) As Integer
     Public EEprom(&HFFFF) As Integer
+    Public Rtf(&HFFFF) As Byte                               ' remote flags (CanOpen): the word at RTF_ADDR+k reads bytes k (low) and k+1 (high)
     Public Pagine As New SortedDictionary(Of Long, Byte)      ' pages memory (records of pages.s20, SA blocks, "PAG")
     Public Flash As New SortedDictionary(Of Long, Byte)       ' application / PLC program / flash logs ("00F", SB blocks, "GOD")
     Public Sistema As New SortedDictionary(Of Long, Byte)     ' operating system ("CLS"/"boot" records, "SYS")
@@ -14,6 +15,7 @@ Public Module Memoria
     Public Const RTC_ADDR As Integer = &H1F          ' day, day of week, month, year, hour, minute, second
     Public Const LOG_DESCR As Integer = 372          ' 8 logs x (first DATA, last DATA, records written, area size)
     Public Const START_LOG As Integer = &H6000       ' EEPROM word where the log areas begin
+    Public Const RTF_ADDR As Integer = 1000000
 
     ''' <summary>Power-on contents: erased EEPROM, node address 1, network set to 127.0.0.1 and the TCP port.</summary>
     Public Sub Inizializza()
@@ -29,6 +31,7 @@ Public Module Memoria
     End Function
 
     Public Function LeggiRegistro(ByVal Addr As Integer) As Integer
+        If Addr >= RTF_ADDR Then Return Rtf(Addr - RTF_ADDR) Or (CInt(Rtf(Addr - RTF_ADDR + 1)) << 8)
         If Addr < RTC_ADDR OrElse Addr > RTC_ADDR + 6 Then Return Registri(Addr)
         Dim T As DateTime = Ora()
         Dim Campi As Integer() = {T.Day, If(GiornoSettimana >= 0, GiornoSettimana, (CInt(T.DayOfWeek) + 6) Mod 7), T.Month, T.Year, T.Hour, T.Minute, T.Second}
@@ -36,7 +39,9 @@ Public Module Memoria
     End Function
 
     Public Sub ScriviRegistro(ByVal Addr As Integer, ByVal Valore As Integer)
-        If Addr >= RTC_ADDR AndAlso Addr <= RTC_ADDR + 6 Then
+        If Addr >= RTF_ADDR Then
+            Rtf(Addr - RTF_ADDR) = CByte(Valore And 255) : Rtf(Addr - RTF_ADDR + 1) = CByte((Valore >> 8) And 255)
+        ElseIf Addr >= RTC_ADDR AndAlso Addr <= RTC_ADDR + 6 Then
             ImpostaCampoOra(Addr - RTC_ADDR, Valore)
         Else
             Registri(Addr) = Valore And &HFFFF

@@ -1,0 +1,322 @@
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports LogicPaint.Variabili_Costanti
+
+''' <summary>Ladder jobs (jobs.md 29-36): networks drawn with the ladder tools, check, instruction list, export/import,
+''' function blocks, rows and masking, run in a new project for a terminal with PLC.</summary>
+Public Class Ladder
+    Private Shared ReadOnly Property M As LogicPaint.MDIMain
+        Get
+            Return LogicPaint.My.MyProject.Forms.MDIMain
+        End Get
+    End Property
+
+    ' ---- helpers (child side) ----
+    Private Shared Indirizzo As String
+    Private Shared FileSub As String = Path.Combine(Path.GetTempPath(), "lp_ladder_" & Guid.NewGuid().ToString("N") & ".sub")
+
+    Private Shared Function Tutti(C As Control) As IEnumerable(Of Control)
+        Return C.Controls.Cast(Of Control).SelectMany(Function(x) {x}.Concat(Tutti(x)))
+    End Function
+
+    ''' <summary>New project for Terminale, main window made large (as a user maximises it), ladder view; the
+    ''' component dialogs are answered with the operand in Indirizzo, a timer with preset 100, the FB call with INP_03/OUT_03.</summary>
+    Private Shared Sub Prepara(Terminale As String, Lavoro As Action)
+        Programma.NuovoProgetto(Terminale)
+        Programma.Gestori.Add(AddressOf Rispondi)
+        Programma.Lavoro = Sub()
+                               M.Bounds = New Drawing.Rectangle(0, 0, 1280, 1000)
+                               LogicPaint.Funzioni_Programma.PagineAllarmiPLC(2)
+                               Application.DoEvents()
+                               Lavoro()
+                           End Sub
+    End Sub
+
+    Private Shared Function Rispondi(F As Form) As Boolean
+        Select Case True
+            Case TypeOf F Is LogicPaint.FrmInsertComp
+                Dim I = DirectCast(F, LogicPaint.FrmInsertComp)
+                I.TabIndirizzo.SelectedTab = I.TabPageOther
+                I.txtIndirizzo.Text = Indirizzo
+                I.btnOK.PerformClick()
+            Case TypeOf F Is LogicPaint.frmTimCnt
+                Dim T = DirectCast(F, LogicPaint.frmTimCnt)
+                T.txtIndirizzo_0.Text = "1"
+                T.TabValore.SelectedTab = T.TabPageConst
+                T.txtCostante.Text = "100"
+                T.btnOK.PerformClick()
+            Case TypeOf F Is LogicPaint.frmSceltaFB
+                DirectCast(F, LogicPaint.frmSceltaFB).cmbElencoFB.SelectedIndex = 0
+                DirectCast(F, LogicPaint.frmSceltaFB).btnOK.PerformClick()
+            Case TypeOf F Is LogicPaint.frmParametroFB
+                Dim P = DirectCast(F, LogicPaint.frmParametroFB)
+                P.TabDato_0.SelectedTab = P.TabOperand_0
+                P.txtIndirizzo.Text = If(FunctionBlock(IdFBInsert).ElencoVarFB(IdVarFBIns).Tipo = "INPUT", "INP_03", "OUT_03")
+                P.btnOK.PerformClick()
+            Case TypeOf F Is LogicPaint.frmEsportaNet : DirectCast(F, LogicPaint.frmEsportaNet).btnOK.PerformClick()
+            Case TypeOf F Is LogicPaint.frmImportaNet : DirectCast(F, LogicPaint.frmImportaNet).btnOK.PerformClick()
+            Case F.GetType() Is GetType(Form) AndAlso Tutti(F).OfType(Of TextBox).Any()
+                ' InputBox: the name of a new function-block variable
+                Tutti(F).OfType(Of TextBox).First().Text = If(M.rbOut.Checked, "USCITA", "INGRESSO")
+                Tutti(F).OfType(Of Button).First(Function(b) b.Text = "OK").PerformClick()
+            Case F.GetType().FullName.StartsWith("System.Windows.Forms.") AndAlso F.AcceptButton IsNot Nothing AndAlso Tutti(F).OfType(Of ComboBox).Any()
+                ' file dialog: the name of the .sub file
+                Tutti(F).OfType(Of ComboBox).Last(Function(x) x.GetType() Is GetType(ComboBox)).Text = FileSub
+                F.AcceptButton.PerformClick()
+            Case Else : Return False
+        End Select
+        F.Tag = Nothing ' the program reuses its dialogs: let the next opening be answered too
+        Return True
+    End Function
+
+    ''' <summary>A left click of the mouse on cell r, c of the ladder grid.</summary>
+    Private Shared Sub Clicca(r As Integer, c As Integer)
+        Dim g = M.dgvNetwork
+        Dim x = g.RowHeadersWidth + c * CInt(60 * nZoom) + 10 - g.HorizontalScrollingOffset
+        Dim y = g.ColumnHeadersHeight + r * CInt(30 * nZoom) + 10 - g.VerticalScrollingOffset
+        g.GetType().GetMethod("OnMouseDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(g, {New MouseEventArgs(MouseButtons.Left, 1, x, y, 0)})
+    End Sub
+
+    ''' <summary>Picks a tool of the ladder toolbar and clicks cell r, c; Operando answers the component dialog.</summary>
+    Private Shared Sub Metti(Tool As ToolStripButton, r As Integer, c As Integer, Optional Operando As String = "")
+        Indirizzo = Operando.Replace(".", Separatore)
+        Tool.PerformClick()
+        Clicca(r, c)
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>The network of the jobs: INP_00 -- OUT_00 on row 0, INP_01 into timer TIM_01 (preset 100) on rows 2-3.</summary>
+    Private Shared Sub Rete()
+        Metti(M.tsbContAperto, 0, 0, "INP.00")
+        Metti(M.tsbHBar, 0, 1) : Metti(M.tsbHBar, 0, 2)
+        Metti(M.tsbUscita, 0, 3, "OUT.00")
+        Metti(M.tsbContAperto, 2, 0, "INP.01")
+        Metti(M.tsbTimer, 2, 1)
+        M.tsbCursore.PerformClick()
+    End Sub
+
+    ''' <summary>The used cells of Network(n): "r,c:tool/BitMap/place/address/Data(1)".</summary>
+    Private Shared Function Celle(n As Integer) As String
+        Dim s As New List(Of String)
+        With Network(n)
+            For r = 0 To .Dimensione_Y - 1
+                For c = 0 To .Dimensione_X - 1
+                    Dim k = .Componenti(r)(c)
+                    If k.Strumento > 0 Then s.Add($"{r},{c}:{k.Strumento}/{k.BitMap}/{k.CasellaFunzione}/{k.Indirizzo}/{k.Data(1)}")
+                Next
+            Next
+        End With
+        Return String.Join(" ", s)
+    End Function
+
+    Private Shared Function Istruzioni() As String
+        Return String.Join(";", Elenco_Istruzioni.Where(Function(i) Not i.StartsWith(";")).Select(Function(i) System.Text.RegularExpressions.Regex.Replace(i.Trim, "\s+", " ")))
+    End Function
+
+    Private Const RETE_CELLE As String = "0,0:1/2/0/INP_00/ 0,1:5/30/0// 0,2:5/30/0// 0,3:3/16/0/OUT_00/ 2,0:1/2/0/INP_01/ " &
+        "2,1:7/43/1/TIM_01/100 2,2:7/47/2/TIM_01/100 3,1:7/42/3/TIM_01/100 3,2:7/46/4/TIM_01/100"
+
+    ' ---- jobs ----
+
+    ''' <summary>Job 29: contact, bars, coil and timer go to the clicked cells and the grid shows their drawn cell.</summary>
+    <Theory, InlineData("GTS_240"), InlineData("KS_667")>
+    Public Sub ReteDisegnataDoveIlCursore(Terminale As String)
+        Dim R = Programma.Esegui(If(Terminale = "GTS_240", CType(AddressOf ScenarioDisegno, Action), AddressOf ScenarioDisegnoKS))
+        Assert.Equal(RETE_CELLE, R("celle"))
+        Assert.Equal("True|True", R("griglia"))
+    End Sub
+
+    Public Shared Sub ScenarioDisegnoKS()
+        Disegno("KS_667")
+    End Sub
+    Public Shared Sub ScenarioDisegno()
+        Disegno("GTS_240")
+    End Sub
+    Private Shared Sub Disegno(Terminale As String)
+        Prepara(Terminale, Sub()
+                               Rete()
+                               Programma.Ris("celle", Celle(IdNet))
+                               Programma.Ris("griglia", (M.dgvNetwork(0, 0).Value Is Network(IdNet).Componenti(0)(0).CompImage AndAlso M.dgvNetwork(0, 0).Value IsNot Nothing) & "|" &
+                                             (M.dgvNetwork(2, 3).Value Is Network(IdNet).Componenti(3)(2).CompImage))
+                           End Sub)
+    End Sub
+
+    ''' <summary>Job 29: the delete tool on any cell of a timer empties its four cells; on a bar it empties that cell.</summary>
+    <Fact>
+    Public Sub CancellaLiberaLeCelle()
+        Dim R = Programma.Esegui(AddressOf ScenarioCancella)
+        Assert.Equal("0,0:1/2/0/INP_00/ 0,2:5/30/0// 0,3:3/16/0/OUT_00/ 2,0:1/2/0/INP_01/", R("celle"))
+    End Sub
+
+    Public Shared Sub ScenarioCancella()
+        Prepara("GTS_240", Sub()
+                               Rete()
+                               Metti(M.tsbElimina, 3, 2)
+                               Metti(M.tsbElimina, 0, 1)
+                               Programma.Ris("celle", Celle(IdNet))
+                           End Sub)
+    End Sub
+
+    ''' <summary>Job 33: the check passes on the network, then names the row and column of a coil with no contact.</summary>
+    <Fact>
+    Public Sub ControlloReteENomeDelGuasto()
+        Dim R = Programma.Esegui(AddressOf ScenarioControllo)
+        Assert.Equal("Nessun errore trovato!", R("primo"))
+        Assert.Contains("componente non collegato - Riga : 4 - Colonna : 3", R("secondo"))
+    End Sub
+
+    Public Shared Sub ScenarioControllo()
+        Prepara("GTS_240", Sub()
+                               Rete()
+                               M.tsbCheckErrori.PerformClick()
+                               Programma.Ris("primo", Programma.Visti.Last())
+                               Metti(M.tsbUscita, 4, 3, "OUT.01")
+                               M.tsbCursore.PerformClick()
+                               M.tsbCheckErrori.PerformClick()
+                               Programma.Ris("secondo", Programma.Visti.Last())
+                           End Sub)
+    End Sub
+
+    ''' <summary>Job 33: the instruction list shows what the network compiles to.</summary>
+    <Fact>
+    Public Sub ListaIstruzioniDellaRete()
+        Dim R = Programma.Esegui(AddressOf ScenarioLista)
+        Assert.StartsWith("LD INP_00;OUT OUT_00;LD INP_01;TIM 1,#100;END;", R("il"))
+        Assert.Equal("True", R("finestra"))
+    End Sub
+
+    Public Shared Sub ScenarioLista()
+        Prepara("KS_667", Sub()
+                              Rete()
+                              M.tsbListaIstruzioni.PerformClick()
+                              Programma.Ris("il", Istruzioni())
+                              Dim F = LogicPaint.My.MyProject.Forms.frmIstruzioni
+                              Programma.Ris("finestra", F.Visible AndAlso F.dgvIstruzioni.RowCount = Elenco_Istruzioni.Count)
+                          End Sub)
+    End Sub
+
+    ''' <summary>Job 34: a network exported to a .sub file and imported again comes back with the same cells.</summary>
+    <Fact>
+    Public Sub EsportaImportaStesseCelle()
+        Dim R = Programma.Esegui(AddressOf ScenarioEsportaImporta)
+        Assert.Equal("4", R("reti"))
+        Assert.Equal(RETE_CELLE, R("importata"))
+    End Sub
+
+    Public Shared Sub ScenarioEsportaImporta()
+        Prepara("GTS_240", Sub()
+                               Rete()
+                               LogicPaint.My.MyProject.Forms.frmEsportaNet.ShowDialog()
+                               LogicPaint.My.MyProject.Forms.frmImportaNet.ShowDialog()
+                               File.Delete(FileSub)
+                               Programma.Ris("reti", Network.Count)
+                               Programma.Ris("importata", Celle(Network.Count - 1))
+                           End Sub)
+    End Sub
+
+    ''' <summary>Job 35 and 29: a function block gets an input and an output variable and its own ladder; a network calls
+    ''' it with INP_03/OUT_03 and compiles.</summary>
+    <Fact>
+    Public Sub BloccoFunzioneCreatoEUsato()
+        Dim R = Programma.Esegui(AddressOf ScenarioBlocco)
+        Assert.Equal("INGRESSO/INPUT/FLAG,USCITA/OUTPUT/FLAG", R("variabili"))
+        Assert.Equal("1/FLAG_206 5/ 3/FLAG_207", R("blocco"))
+        Assert.Equal("13/FB..0/I:INP_03,/O:OUT_03,|1,2,3,4", R("chiamata"))
+        Assert.Equal("True", R("compila"))
+    End Sub
+
+    Public Shared Sub ScenarioBlocco()
+        Prepara("GTS_240", Sub()
+                               LogicPaint.Funzioni_Programma.PagineAllarmiPLC(3)
+                               M.btnAggiungiVarFB.PerformClick()
+                               M.rbOut.Checked = True
+                               M.btnAggiungiVarFB.PerformClick()
+                               M.rbAll.Checked = True
+                               For Riga = 0 To 1
+                                   M.dgvVarFB.CurrentCell = M.dgvVarFB(4, Riga)
+                                   M.dgvVarFB(4, Riga).Value = "FLAG"
+                               Next
+                               Dim V = FunctionBlock(0).ElencoVarFB
+                               Programma.Ris("variabili", String.Join(",", V.Select(Function(x) x.Indirizzo & "/" & x.Tipo & "/" & x.Operando.Split(CChar(Separatore))(0))))
+                               Metti(M.tsbContAperto, 0, 0, V(0).Operando)
+                               Metti(M.tsbHBar, 0, 1)
+                               Metti(M.tsbUscita, 0, 2, V(1).Operando)
+                               Programma.Ris("blocco", String.Join(" ", FunctionBlock(0).Componenti.SelectMany(Function(rr) rr).Where(Function(q) q.Strumento > 0).Select(Function(q) q.Strumento & "/" & q.Indirizzo)))
+                               LogicPaint.Funzioni_Programma.PagineAllarmiPLC(2)
+                               Metti(M.tsbContAperto, 0, 0, "INP.02")
+                               Metti(M.tsbFunctionBlock, 0, 1)
+                               M.tsbCursore.PerformClick()
+                               Dim Net = Network(IdNet)
+                               Dim K = Net.Componenti(0)(1)
+                               Programma.Ris("chiamata", K.Strumento & "/" & K.Indirizzo & "/" & K.Data(0) & "/" & K.Data(1) & "|" &
+                                             String.Join(",", {Net.Componenti(0)(1), Net.Componenti(0)(2), Net.Componenti(1)(1), Net.Componenti(1)(2)}.Select(Function(x) If(x.Strumento = 13, x.CasellaFunzione, -1))))
+                               Programma.Ris("compila", LogicPaint.CompilaLadder.CompilazioneLadder(False))
+                           End Sub)
+    End Sub
+
+    ''' <summary>Jobs 30 and 32: a row inserted at the cursor moves the components down; masking toggles a contact.</summary>
+    <Fact>
+    Public Sub RigaInseritaEMascheratura()
+        Dim R = Programma.Esegui(AddressOf ScenarioRigheMaschera)
+        Assert.Equal("10|1,0:1/2/0/INP_00/", R("riga"))
+        Assert.Equal("True|False", R("maschera"))
+    End Sub
+
+    Public Shared Sub ScenarioRigheMaschera()
+        Prepara("GTS_240", Sub()
+                               Metti(M.tsbContAperto, 0, 0, "INP.00")
+                               M.tsbCursore.PerformClick()
+                               M.tsmInsRowLadder.PerformClick()
+                               Programma.Ris("riga", Network(IdNet).Dimensione_Y & "|" & Celle(IdNet))
+                               Clicca(1, 0)
+                               M.tsbMascheraIstruzione.PerformClick()
+                               Dim Prima = Network(IdNet).Componenti(1)(0).Mascherato
+                               M.tsbMascheraIstruzione.PerformClick()
+                               Programma.Ris("maschera", Prima & "|" & Network(IdNet).Componenti(1)(0).Mascherato)
+                           End Sub)
+    End Sub
+
+    ' ---- rules the jobs rest on ----
+
+    ''' <summary>Compiler patterns: contacts in series give AND, a branch closed by a vertical bar gives OR, a closed
+    ''' contact LD_NOT.</summary>
+    <Fact>
+    Public Sub CompilatoreSerieParalleloNegato()
+        Dim R = Programma.Esegui(AddressOf ScenarioSchemi)
+        Assert.Equal("LD INP_00;AND INP_01;OR INP_02;OUT OUT_00", R("schema"))
+        Assert.Equal("LD_NOT INP_00;OUT OUT_00", R("negato"))
+    End Sub
+
+    Public Shared Sub ScenarioSchemi()
+        Prepara("GTS_240", Sub()
+                               Metti(M.tsbContAperto, 0, 0, "INP.00")
+                               Metti(M.tsbContAperto, 0, 1, "INP.01")
+                               Metti(M.tsbHBar, 0, 2)
+                               Metti(M.tsbUscita, 0, 3, "OUT.00")
+                               Metti(M.tsbContAperto, 1, 0, "INP.02")
+                               Metti(M.tsbHBar, 1, 1)
+                               Metti(M.tsbVBar, 0, 2)
+                               M.tsbCursore.PerformClick()
+                               LogicPaint.CompilaLadder.CompilazioneLadder(False)
+                               Programma.Ris("schema", Istruzioni().Split(";"c).TakeWhile(Function(i) i <> "END").Aggregate(Function(a, b) a & ";" & b))
+                               For Each c In {(1, 0), (1, 1), (0, 1), (0, 2)}
+                                   Metti(M.tsbElimina, c.Item1, c.Item2)
+                               Next
+                               Metti(M.tsbHBar, 0, 1) : Metti(M.tsbHBar, 0, 2)
+                               Metti(M.tsbNegato, 0, 0)
+                               M.tsbCursore.PerformClick()
+                               LogicPaint.CompilaLadder.CompilazioneLadder(False)
+                               Programma.Ris("negato", Istruzioni().Split(";"c).TakeWhile(Function(i) i <> "END").Aggregate(Function(a, b) a & ";" & b))
+                           End Sub)
+    End Sub
+
+    ''' <summary>Cell shapes: every wire BitMap gives back its four links, and a drawn contact has ink where its bars are.</summary>
+    <Fact>
+    Public Sub FormeDelleCelle()
+        For n = 1 To 15
+            Dim Comp As New LogicPaint.StrutturaComponente
+            LogicPaint.Funzioni_Ladder.Set_Flags(LogicPaint.Funzioni_Ladder.SceltaCompV_BAR_OTHERS((n And 1) > 0, (n And 2) > 0, (n And 4) > 0, (n And 8) > 0), Comp)
+            Assert.Equal(n, If(Comp.Contact_Left, 1, 0) Or If(Comp.Contact_Right, 2, 0) Or If(Comp.Contact_Top, 4, 0) Or If(Comp.Contact_Bottom, 8, 0))
+        Next
+    End Sub
+End Class
