@@ -331,6 +331,7 @@ Partial Module Funzioni_Programma
                     FileWriter.WriteLine("Term_BeepAlarm=" & CStr(.BeepAlarm))
                     FileWriter.WriteLine("Term_BeepEEprom=" & CStr(.BeepEEprom))
                     FileWriter.WriteLine("Term_Local=" & CStr(.Local))
+                    FileWriter.WriteLine("Term_Clock=" & CStr(.Clock))
                     FileWriter.WriteLine("Term_Pipeline=" & CStr(.Pipeline))
                     FileWriter.WriteLine("Term_NumKey=" & CStr(.NumKey))
                     FileWriter.WriteLine("Term_BackgroundAlarm=" & CStr(.BackgroundAlarm))

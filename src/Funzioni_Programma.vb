@@ -150,6 +150,7 @@ Partial Module Funzioni_Programma
          Loop
 
          Tr.Close()
+         If Not ApriFileTrovato Then Throw New Exception(ResourcesLang(1105) & " : " & FileName)
 
          frmWait.lblMessaggio.Text = ResourcesLang(865)
          frmWait.Show()

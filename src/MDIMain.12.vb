@@ -263,10 +263,10 @@ Partial Public Class MDIMain
                         ' Floors the point to the grid cell in canvas pixels, with the cell
                         ' size rounded to an integer. Example: Griglia_X 8, zoom 1.5 gives a
                         ' 12 px cell, so e.X 50 becomes 48.
-                        Variabili_Costanti.StartPoint.X = CInt(e.X \ CInt((Variabili_Costanti.Terminale.Griglia_X * Variabili_Costanti.nZoom)) * CInt((Variabili_Costanti.Terminale.Griglia_X * Variabili_Costanti.nZoom)))
-                        Variabili_Costanti.StartPoint.Y = CInt(e.Y \ CInt((Variabili_Costanti.Terminale.Griglia_Y * Variabili_Costanti.nZoom)) * CInt((Variabili_Costanti.Terminale.Griglia_Y * Variabili_Costanti.nZoom)))
-                        Variabili_Costanti.EndPoint.X = CInt(e.X \ CInt((Variabili_Costanti.Terminale.Griglia_X * Variabili_Costanti.nZoom)) * CInt((Variabili_Costanti.Terminale.Griglia_X * Variabili_Costanti.nZoom)))
-                        Variabili_Costanti.EndPoint.Y = CInt(e.Y \ CInt((Variabili_Costanti.Terminale.Griglia_Y * Variabili_Costanti.nZoom)) * CInt((Variabili_Costanti.Terminale.Griglia_Y * Variabili_Costanti.nZoom)))
+                        Variabili_Costanti.StartPoint.X = CInt((e.X \ CInt((Variabili_Costanti.Terminale.Griglia_X * Variabili_Costanti.nZoom))) * CInt((Variabili_Costanti.Terminale.Griglia_X * Variabili_Costanti.nZoom)))
+                        Variabili_Costanti.StartPoint.Y = CInt((e.Y \ CInt((Variabili_Costanti.Terminale.Griglia_Y * Variabili_Costanti.nZoom))) * CInt((Variabili_Costanti.Terminale.Griglia_Y * Variabili_Costanti.nZoom)))
+                        Variabili_Costanti.EndPoint.X = CInt((e.X \ CInt((Variabili_Costanti.Terminale.Griglia_X * Variabili_Costanti.nZoom))) * CInt((Variabili_Costanti.Terminale.Griglia_X * Variabili_Costanti.nZoom)))
+                        Variabili_Costanti.EndPoint.Y = CInt((e.Y \ CInt((Variabili_Costanti.Terminale.Griglia_Y * Variabili_Costanti.nZoom))) * CInt((Variabili_Costanti.Terminale.Griglia_Y * Variabili_Costanti.nZoom)))
                     Else
                         Variabili_Costanti.StartPoint.X = e.X : Variabili_Costanti.StartPoint.Y = e.Y : Variabili_Costanti.EndPoint.X = e.X : Variabili_Costanti.EndPoint.Y = e.Y
                     End If
@@ -291,8 +291,8 @@ Partial Public Class MDIMain
                     End If
                     If Not Variabili_Costanti.Terminale.DisplayColori OrElse
                         (Variabili_Costanti.Terminale.DisplayColori AndAlso Not chkInGriglia.Checked) Then
-                        Variabili_Costanti.StartPoint.X = CInt(Variabili_Costanti.StartPoint.X \ CInt((Variabili_Costanti.Terminale.Griglia_X)) * CInt((Variabili_Costanti.Terminale.Griglia_X)))
-                        Variabili_Costanti.StartPoint.Y = CInt(Variabili_Costanti.StartPoint.Y \ CInt((Variabili_Costanti.Terminale.Griglia_Y)) * CInt((Variabili_Costanti.Terminale.Griglia_Y)))
+                        Variabili_Costanti.StartPoint.X = CInt((Variabili_Costanti.StartPoint.X \ CInt((Variabili_Costanti.Terminale.Griglia_X))) * CInt((Variabili_Costanti.Terminale.Griglia_X)))
+                        Variabili_Costanti.StartPoint.Y = CInt((Variabili_Costanti.StartPoint.Y \ CInt((Variabili_Costanti.Terminale.Griglia_Y))) * CInt((Variabili_Costanti.Terminale.Griglia_Y)))
                     End If
                     Variabili_Costanti.EndPoint.X = Variabili_Costanti.StartPoint.X : Variabili_Costanti.EndPoint.Y = Variabili_Costanti.StartPoint.Y
                     If Variabili_Costanti.Tool = Variabili_Costanti.TESTO Then
@@ -310,8 +310,8 @@ Partial Public Class MDIMain
                         Dim XObjImage As Integer = CInt(e.X / Variabili_Costanti.nZoom) : Dim YObjImage As Integer = CInt(e.Y / Variabili_Costanti.nZoom)
                         If Not Variabili_Costanti.Terminale.DisplayColori OrElse
                     (Variabili_Costanti.Terminale.DisplayColori AndAlso Not chkInGriglia.Checked) Then
-                            XObjImage = CInt(XObjImage \ CInt((Variabili_Costanti.Terminale.Griglia_X)) * CInt((Variabili_Costanti.Terminale.Griglia_X)))
-                            YObjImage = CInt(YObjImage \ CInt((Variabili_Costanti.Terminale.Griglia_Y)) * CInt((Variabili_Costanti.Terminale.Griglia_Y)))
+                            XObjImage = CInt((XObjImage \ CInt((Variabili_Costanti.Terminale.Griglia_X))) * CInt((Variabili_Costanti.Terminale.Griglia_X)))
+                            YObjImage = CInt((YObjImage \ CInt((Variabili_Costanti.Terminale.Griglia_Y))) * CInt((Variabili_Costanti.Terminale.Griglia_Y)))
                         End If
                         ' An empty name means the dialog was cancelled. The list is refreshed,
                         ' and nothing is added.

@@ -215,6 +215,7 @@ Partial Public Class MDIMain
         End If
 
         'Apro la form che rchiede il numero dell pagina
+        Risposta = String.Empty
         frmGoTo.ShowDialog()
         ' ShowDialog blocks until frmGoTo closes, so Risposta holds its answer here; an empty
         ' answer leaves the current item and the display unchanged.

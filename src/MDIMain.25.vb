@@ -265,7 +265,7 @@ Partial Public Class MDIMain
                     ComRS232.DiscardInBuffer()
                     ' Index of the last backslash. Substring(Inizio + 1) gives the bare file name.
                     ' With no backslash, Inizio is -1 and the whole name is kept.
-                    Dim Inizio As Integer = OpenFileDialog1.FileName.LastIndexOf("\")
+                    Dim Inizio As Integer = OpenFileDialog1.FileName.LastIndexOfAny({"\"c, "/"c})
                     ' Builds AT#WSCRIPT="name",size followed by a carriage return. For example,
                     ' "C:\scripts\main.py" of 1234 bytes gives AT#WSCRIPT="main.py",1234. The
                     ' modem then expects exactly that many bytes.

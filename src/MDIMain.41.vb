@@ -352,7 +352,7 @@ Partial Public Class MDIMain
                 SalvaUndo(2, True)
                 ' The grid row index is used directly as the ElencoVarFB index, so grid order must
                 ' match the list.
-                FunctionBlock(IdFB).ElencoVarFB.RemoveAt(dgvVarFB.CurrentCellAddress.Y)
+                FunctionBlock(IdFB).ElencoVarFB.RemoveAt(CInt(dgvVarFB.Rows(dgvVarFB.CurrentCellAddress.Y).HeaderCell.Value))
                 AggiornaElencoVarFB()
                 CercaIstanzeBloccoFunzione(1, IdFB)
                 SalvaUndo(2, False)

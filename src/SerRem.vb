@@ -373,6 +373,7 @@ Module SerRem
                 SettingPort(9600)
                 ComRS232.Open()
                 Thread.Sleep(1000)
+                ComRS232.Write("+++") : Thread.Sleep(1500)        ' escape to command mode (guard time both sides) before ATH
                 ComRS232.DiscardInBuffer()
                 ComRS232.ReadTimeout = 10000
                 ' Z1 restores stored profile 1 after hanging up.
@@ -449,7 +450,7 @@ Module SerRem
             Dim DefBaudRate As Integer() = {9600, 19200, 38400, 115200}
             SettingPort(DefBaudRate(My.Settings.BaudRateOnLine))
             ComRS232.Open()
-            Thread.Sleep(100)
+            Thread.Sleep(1000)                          ' guard time before the +++ escape
             ComRS232.DiscardInBuffer()
             ComRS232.ReadTimeout = 1000
             ComRS232.Write("+++")

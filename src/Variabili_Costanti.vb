@@ -285,7 +285,7 @@ Public Module Variabili_Costanti
     Public SelectKey As Integer = -1
     Public CursoreDisplay As New StrutturaCursoreDisplay
     Public SelVarInPage As Integer = -1
-    Public nZoom As Integer = 1
+    Public nZoom As Single = 1
     Public ZoomPagine As Integer = 0
     Public ZoomPlc As Integer = 0
     Public StartPoint As Point
@@ -339,10 +339,10 @@ Public Module Variabili_Costanti
     Public FlgInFondo As Boolean = False
 
     ' Graphic tools, numbered as the Tag of the tool menu items (MDIMain.7.Designer.vb).
-    Public Const FRECCIA As Integer = 0
+    Public Const FRECCIA As Integer = 1
     Public Const SELEZIONA As Integer = 0
-    Public Const GOMMA As Integer = 1
-    Public Const PENNA As Integer = 1
+    Public Const GOMMA As Integer = 5
+    Public Const PENNA As Integer = 4
     Public Const TESTO As Integer = 2
     Public Const LINEA As Integer = 3
     Public NomiTools() As String = {"Cursore", "Cancella", "Testo", "Linea", "Cerchio", "Cerchio Pieno", "Rettangolo",

@@ -89,6 +89,7 @@ Public Class frmGestioneNetwork
 
     Private Sub tsbElimina_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbElimina.Click
 
+        IdNet = TreeNetwork.SelectedNode.Index
         MDIMain.CancellaNetwork(TreeNetwork.SelectedNode.Index, False)
 
         AggiornaAlbero()

@@ -13,6 +13,8 @@ Public Class Ladder
 
     ' ---- helpers (child side) ----
     Private Shared Indirizzo As String
+    ''' <summary>Answer of frmRichiesta/frmGoTo; Conferma: YesNo boxes get Yes; Azione: what the user does in a dialog of its own.</summary>
+    Private Shared Risposta As String, Conferma As Boolean, Azione As Action(Of Form)
     Private Shared FileSub As String = Path.Combine(Path.GetTempPath(), "lp_ladder_" & Guid.NewGuid().ToString("N") & ".sub")
 
     Private Shared Function Tutti(C As Control) As IEnumerable(Of Control)
@@ -53,6 +55,19 @@ Public Class Ladder
                 P.TabDato_0.SelectedTab = P.TabOperand_0
                 P.txtIndirizzo.Text = If(FunctionBlock(IdFBInsert).ElencoVarFB(IdVarFBIns).Tipo = "INPUT", "INP_03", "OUT_03")
                 P.btnOK.PerformClick()
+            Case TypeOf F Is LogicPaint.frmRichiesta
+                DirectCast(F, LogicPaint.frmRichiesta).txtRisposta.Text = Risposta
+                DirectCast(F, LogicPaint.frmRichiesta).btnOK.PerformClick()
+            Case TypeOf F Is LogicPaint.frmGoTo
+                DirectCast(F, LogicPaint.frmGoTo).txtNumRiga.Text = Risposta
+                DirectCast(F, LogicPaint.frmGoTo).btnOK.PerformClick()
+            Case TypeOf F Is LogicPaint.frmImpostazioniNetwork
+                Dim I = DirectCast(F, LogicPaint.frmImpostazioniNetwork)
+                I.txtTitolo.Text = "Avvio" : I.txtCommento.Text = "Motore"
+                I.btnOK.PerformClick()
+            Case TypeOf F Is LogicPaint.frmGestioneNetwork OrElse TypeOf F Is LogicPaint.frmTabelleMOVT : Azione(F)
+            Case Conferma AndAlso F.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance) IsNot Nothing
+                F.DialogResult = DialogResult.Yes
             Case TypeOf F Is LogicPaint.frmEsportaNet : DirectCast(F, LogicPaint.frmEsportaNet).btnOK.PerformClick()
             Case TypeOf F Is LogicPaint.frmImportaNet : DirectCast(F, LogicPaint.frmImportaNet).btnOK.PerformClick()
             Case F.GetType() Is GetType(Form) AndAlso Tutti(F).OfType(Of TextBox).Any()
@@ -273,6 +288,181 @@ Public Class Ladder
                                Dim Prima = Network(IdNet).Componenti(1)(0).Mascherato
                                M.tsbMascheraIstruzione.PerformClick()
                                Programma.Ris("maschera", Prima & "|" & Network(IdNet).Componenti(1)(0).Mascherato)
+                           End Sub)
+    End Sub
+
+    ''' <summary>Job 10: a new project programmed by instruction list loads an IL file picked with New instruction list.</summary>
+    <Fact>
+    Public Sub ListaIstruzioniInveceDelLadder()
+        Dim R = Programma.Esegui(AddressOf ScenarioNuovaLista)
+        Assert.Equal("False|True", R("modo"))
+        Assert.Equal("LD INP_00 OUT OUT_00", R("testo"))
+    End Sub
+
+    Public Shared Sub ScenarioNuovaLista()
+        File.WriteAllText(FileSub, "LD INP_00" & vbCrLf & "OUT OUT_00" & vbCrLf)
+        Programma.Gestori.Add(Function(F)
+                                  If TypeOf F Is LogicPaint.frmNuovo Then DirectCast(F, LogicPaint.frmNuovo).cmbProgrammazione.SelectedIndex = 1
+                                  Return False
+                              End Function)
+        Prepara("GTS_240", Sub()
+                               Programma.Ris("modo", Terminale.Programmazione & "|" & M.tsmNuovaLista.Available)
+                               M.tsmNuovaLista.PerformClick()
+                               File.Delete(FileSub)
+                               Programma.Ris("testo", M.rtbListaIstruzioni.Text.Replace(vbCr, "").Trim())
+                           End Sub)
+    End Sub
+
+    ''' <summary>Job 30: a column inserted at the cursor moves the contact right and deleting it brings it back; 3 rows
+    ''' added at the end and one deleted at the cursor.</summary>
+    <Fact>
+    Public Sub ColonneERigheDellaRete()
+        Dim R = Programma.Esegui(AddressOf ScenarioColonneRighe)
+        Assert.Equal("7x9|0,1:1/2/0/INP_00/", R("inserita"))
+        Assert.Equal("6x9|0,0:1/2/0/INP_00/", R("cancellata"))
+        Assert.Equal("6x12|6x11|0,0:1/2/0/INP_01/", R("righe"))
+    End Sub
+
+    Public Shared Sub ScenarioColonneRighe()
+        Conferma = True : Risposta = "3"
+        Prepara("GTS_240", Sub()
+                               Metti(M.tsbContAperto, 0, 0, "INP.00")
+                               Metti(M.tsbContAperto, 1, 0, "INP.01")
+                               M.tsbCursore.PerformClick()
+                               Clicca(0, 0)
+                               M.tsmInsColLadder.PerformClick()
+                               Dim Dim_ = Function() Network(IdNet).Dimensione_X & "x" & Network(IdNet).Dimensione_Y
+                               Programma.Ris("inserita", Dim_() & "|" & Celle(IdNet).Split(" "c)(0))
+                               M.tsmDelColLadder.PerformClick()
+                               Programma.Ris("cancellata", Dim_() & "|" & Celle(IdNet).Split(" "c)(0))
+                               M.tsmAddXRowLadder.PerformClick()
+                               Dim Dopo = Dim_()
+                               M.tsmDelRowLadder.PerformClick()
+                               Programma.Ris("righe", Dopo & "|" & Dim_() & "|" & Celle(IdNet))
+                           End Sub)
+    End Sub
+
+    ''' <summary>Job 30: network settings give title and comment to the heading, a line comment is kept for its row,
+    ''' go-to row moves the cursor, the grid choice is saved.</summary>
+    <Fact>
+    Public Sub ImpostazioniCommentiVaiARiga()
+        Dim R = Programma.Esegui(AddressOf ScenarioAnnotazioni)
+        Assert.Equal("Avvio|Motore|Net.0 : Avvio", R("impostazioni"))
+        Assert.Equal("Pompa", R("commento"))
+        Assert.Equal("5", R("riga"))
+        Assert.Equal("1", R("griglia"))
+    End Sub
+
+    Public Shared Sub ScenarioAnnotazioni()
+        Risposta = "5"
+        Prepara("GTS_240", Sub()
+                               M.ButtonSpecImpostazioni.PerformClick()
+                               Programma.Ris("impostazioni", Network(IdNet).Titolo & "|" & Network(IdNet).Commento & "|" & M.khgLadder.ValuesPrimary.Heading)
+                               M.dgvCommLinea.CurrentCell = M.dgvCommLinea(0, 2)
+                               M.dgvCommLinea.BeginEdit(False)
+                               M.dgvCommLinea.EditingControl.Text = "Pompa"
+                               M.dgvCommLinea.EndEdit()
+                               Programma.Ris("commento", Network(IdNet).CommentiLinea(2))
+                               M.tsmVaiRiga.PerformClick()
+                               Programma.Ris("riga", CursoreLadder.Row)
+                               M.tscGrigliaLadder.SelectedIndex = 1
+                               Programma.Ris("griglia", LogicPaint.My.MySettings.Default.GrigliaLadder)
+                           End Sub)
+    End Sub
+
+    ''' <summary>Job 31: the network manager inserts a network before Net.0, renames it, moves it down, appends one and
+    ''' deletes the selected one.</summary>
+    <Fact>
+    Public Sub GestoreDelleReti()
+        Dim R = Programma.Esegui(AddressOf ScenarioGestore)
+        Assert.Equal("Net.0:Avvio,Net.1:Fine programma,Net.2:Subroutine di inizializzazione,Net.3:Net", R("reti"))
+        Assert.Contains("'Net.0 : Programma principale'", R("domanda"))
+    End Sub
+
+    Public Shared Sub ScenarioGestore()
+        Conferma = True
+        Azione = Sub(F)
+                     Dim G = DirectCast(F, LogicPaint.frmGestioneNetwork)
+                     Dim Nodo = Function(i As Integer) G.TreeNetwork.Nodes(0).Nodes(0).Nodes(i)
+                     G.TreeNetwork.SelectedNode = Nodo(0)
+                     G.tsbInserisci.PerformClick()
+                     G.tsbRinomina.PerformClick()
+                     G.tsbSpostaGiu.PerformClick()
+                     G.tsbAggiungi.PerformClick()
+                     G.TreeNetwork.SelectedNode = Nodo(0)
+                     G.tsbElimina.PerformClick()
+                     Programma.Ris("domanda", Programma.Visti.Last())
+                     G.tsbEsci.PerformClick()
+                 End Sub
+        Prepara("GTS_240", Sub()
+                               M.tsbGestioneNetwork.PerformClick()
+                               Programma.Ris("reti", String.Join(",", Network.Select(Function(n) n.Nome & ":" & n.Titolo)))
+                           End Sub)
+    End Sub
+
+    ''' <summary>Job 36: a new MOVT table (one value) given two more values, the second set to 123, is kept when the dialog is confirmed.</summary>
+    <Fact>
+    Public Sub TabelleMOVT()
+        Dim R = Programma.Esegui(AddressOf ScenarioMOVT)
+        Assert.Equal("INGRESSO:0,123,0", R("tabelle"))
+    End Sub
+
+    Public Shared Sub ScenarioMOVT()
+        Azione = Sub(F)
+                     Dim T = DirectCast(F, LogicPaint.frmTabelleMOVT)
+                     T.btnAddTable.PerformClick()
+                     T.btnAddValue.PerformClick()
+                     T.btnAddValue.PerformClick()
+                     T.dgvValori(1, 1).Value = "123"
+                     T.btnOK.PerformClick()
+                 End Sub
+        Prepara("GTS_240", Sub()
+                               M.tsbImpostaTabMOVT.PerformClick()
+                               Programma.Ris("tabelle", String.Join(";", ElencoTabelleMOVT.Select(Function(t) t.Nome & ":" & String.Join(",", t.Valore))))
+                           End Sub)
+    End Sub
+
+    ''' <summary>Job 35: with the outputs filter on, the grid lists only the output, and deleting it removes the output.</summary>
+    <Fact>
+    Public Sub VariabiliBloccoFiltroECancella()
+        Dim R = Programma.Esegui(AddressOf ScenarioVarFB)
+        Assert.Equal("1|USCITA", R("filtro"))
+        Assert.Equal("INGRESSO/INPUT", R("rimaste"))
+    End Sub
+
+    Public Shared Sub ScenarioVarFB()
+        Conferma = True
+        Prepara("GTS_240", Sub()
+                               LogicPaint.Funzioni_Programma.PagineAllarmiPLC(3)
+                               M.btnAggiungiVarFB.PerformClick()
+                               M.rbOut.Checked = True
+                               M.btnAggiungiVarFB.PerformClick()
+                               Programma.Ris("filtro", M.dgvVarFB.RowCount & "|" & CStr(M.dgvVarFB(0, 0).Value))
+                               M.dgvVarFB.CurrentCell = M.dgvVarFB(0, 0)
+                               M.btnCancellaVarFB.PerformClick()
+                               Programma.Ris("rimaste", String.Join(",", FunctionBlock(IdFB).ElencoVarFB.Select(Function(v) v.Indirizzo & "/" & v.Tipo)))
+                           End Sub)
+    End Sub
+
+    ''' <summary>Job 29: with the ladder grid focused, key A puts a contact and key U a coil at the cursor.</summary>
+    <Fact>
+    Public Sub TastiDelLadder()
+        Dim R = Programma.Esegui(AddressOf ScenarioTasti)
+        Assert.Equal("0,0:1/2/0/INP_00/ 0,1:3/16/0/OUT_00/", R("celle"))
+    End Sub
+
+    Public Shared Sub ScenarioTasti()
+        Prepara("GTS_240", Sub()
+                               For Each T In {("A", "INP.00", 0), ("U", "OUT.00", 1)}
+                                   M.tsbCursore.PerformClick()
+                                   Clicca(0, T.Item3)
+                                   M.Activate() : M.dgvNetwork.Focus()
+                                   Application.DoEvents()
+                                   Indirizzo = T.Item2.Replace(".", Separatore)
+                                   M.GetType().GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(M, {New KeyPressEventArgs(CChar(T.Item1))})
+                                   Application.DoEvents()
+                               Next
+                               Programma.Ris("celle", Celle(IdNet))
                            End Sub)
     End Sub
 

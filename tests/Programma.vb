@@ -40,6 +40,8 @@ Public Module Programma
     Private Sub Controlla(sender As Object, e As EventArgs)
         Dim Aperti As List(Of Form) = Application.OpenForms.Cast(Of Form).ToList()
         For Each F As Form In Aperti
+            ' The program reuses its forms: one that has been hidden is answered again when it shows again.
+            If Not F.Visible AndAlso F.Tag Is "visto" Then F.Tag = Nothing
             If Not F.Visible OrElse Not F.Modal OrElse F.Tag Is "visto" Then Continue For
             F.Tag = "visto"
             Dim Campo As FieldInfo = F.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
