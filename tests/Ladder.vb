@@ -351,6 +351,7 @@ Public Class Ladder
         Assert.Equal("Pompa", R("commento"))
         Assert.Equal("5", R("riga"))
         Assert.Equal("1", R("griglia"))
+        Assert.Equal("True|False", R("commenti"))
     End Sub
 
     Public Shared Sub ScenarioAnnotazioni()
@@ -367,6 +368,11 @@ Public Class Ladder
                                Programma.Ris("riga", CursoreLadder.Row)
                                M.tscGrigliaLadder.SelectedIndex = 1
                                Programma.Ris("griglia", LogicPaint.My.MySettings.Default.GrigliaLadder)
+                               Dim Prima As Integer = M.SplitContainerNetwork.SplitterDistance
+                               M.tsbMostraCommenti.PerformClick()
+                               Dim Nascosti As Boolean = M.SplitContainerNetwork.IsSplitterFixed
+                               M.tsbMostraCommenti.PerformClick()
+                               Programma.Ris("commenti", Nascosti & "|" & (M.SplitContainerNetwork.SplitterDistance <> Prima))
                            End Sub)
     End Sub
 

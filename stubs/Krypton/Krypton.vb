@@ -412,7 +412,7 @@ Namespace ComponentFactory.Krypton.Toolkit
         Public Sub New()
             _p1 = New KryptonSplitterPanel(MyBase.Panel1)
             _p2 = New KryptonSplitterPanel(MyBase.Panel2)
-            AddHandler MyBase.SplitterMoved, Sub(sender, e) If Not _initializing Then RaiseEvent SplitterMoved(Me, e)
+            AddHandler MyBase.SplitterMoved, Sub(sender, e) If Not _initializing AndAlso Not _daCodice Then RaiseEvent SplitterMoved(Me, e)
         End Sub
         Public Shadows ReadOnly Property Panel1 As KryptonSplitterPanel
             Get
@@ -423,6 +423,21 @@ Namespace ComponentFactory.Krypton.Toolkit
             Get
                 Return _p2
             End Get
+        End Property
+        ' As the toolkit's splitter, it raises SplitterMoved when the user moves it, not when code sets the distance.
+        Private _daCodice As Boolean
+        Public Shadows Property SplitterDistance As Integer
+            Get
+                Return MyBase.SplitterDistance
+            End Get
+            Set(value As Integer)
+                _daCodice = True
+                Try
+                    MyBase.SplitterDistance = value
+                Finally
+                    _daCodice = False
+                End Try
+            End Set
         End Property
         Public Property SeparatorStyle As SeparatorStyle
         Public Property ContainerBackStyle As PaletteBackStyle

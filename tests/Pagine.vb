@@ -1,0 +1,181 @@
+Imports System.Drawing
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports LogicPaint.Variabili_Costanti
+
+''' <summary>Graphic and text pages: drawing tools, object editors, variables on pages, typing, print preview.</summary>
+Public Class Pagine
+    ''' <summary>Text typed into the dialog that asks for one (InputBox, frmInputTesto).</summary>
+    Public Shared Testo As String = "ABC"
+    Public Shared Si As Boolean = True
+
+    Private Shared Function Tutti(F As Control) As List(Of Control)
+        Dim L As New List(Of Control) From {F}
+        For Each C As Control In F.Controls : L.AddRange(Tutti(C)) : Next
+        Return L
+    End Function
+
+    ''' <summary>A mouse press/move/release on a control, as its handlers receive it.</summary>
+    Public Shared Sub Mouse(C As Control, Metodo As String, X As Integer, Y As Integer, Optional Clic As Integer = 1)
+        C.GetType().GetMethod(Metodo, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(C, {New MouseEventArgs(MouseButtons.Left, Clic, X, Y, 0)})
+    End Sub
+
+    ''' <summary>Drags on the page canvas from (X0,Y0) to (X1,Y1), page pixels.</summary>
+    Public Shared Sub Trascina(X0 As Integer, Y0 As Integer, X1 As Integer, Y1 As Integer)
+        Dim P = LogicPaint.My.MyProject.Forms.MDIMain.picPagineGraph
+        Mouse(P, "OnMouseDown", CInt(X0 * nZoom), CInt(Y0 * nZoom))
+        Mouse(P, "OnMouseMove", CInt(X1 * nZoom), CInt(Y1 * nZoom))
+        Mouse(P, "OnMouseUp", CInt(X1 * nZoom), CInt(Y1 * nZoom))
+    End Sub
+
+    ''' <summary>Answers the dialogs as a user accepting them: types Testo into a text prompt, saves a new variable,
+    ''' picks the last variable offered, presses Yes (when Si) and OK.</summary>
+    Public Shared Function Rispondi(F As Form) As Boolean
+        ' A form hidden and shown again within one step of the scenario gets answered again.
+        AddHandler F.VisibleChanged, Sub() If Not F.Visible Then F.Tag = Nothing
+        If TypeOf F Is LogicPaint.frmInputTesto Then DirectCast(F, LogicPaint.frmInputTesto).txtTesto.Text = Testo
+        If TypeOf F Is LogicPaint.frmVariabile Then
+            Dim V = DirectCast(F, LogicPaint.frmVariabile)
+            If V.txtIndirizzoVar.Visible AndAlso V.txtIndirizzoVar.Text = "" Then V.txtIndirizzoVar.Text = "10"
+            V.tsbSalva.PerformClick()
+            Return True
+        End If
+        If TypeOf F Is LogicPaint.frmSceltaVariabile Then
+            Dim S = DirectCast(F, LogicPaint.frmSceltaVariabile)
+            If S.lwVariabili.Items.Count > 0 Then S.lwVariabili.Items(S.lwVariabili.Items.Count - 1).Selected = True
+        End If
+        Dim Ok = F.GetType().GetProperty("btnOK", BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance)
+        If Ok IsNot Nothing Then DirectCast(Ok.GetValue(F), Control).GetType().GetMethod("PerformClick").Invoke(Ok.GetValue(F), Nothing) : Return True
+        Dim Pulsanti = Tutti(F).OfType(Of Button)()
+        Dim B = Pulsanti.FirstOrDefault(Function(X) X.Text.Replace("&", "") = If(Si, "Yes", "No"))
+        If B Is Nothing AndAlso Tutti(F).OfType(Of TextBox).Any() Then
+            Tutti(F).OfType(Of TextBox).First().Text = Testo
+            B = Pulsanti.FirstOrDefault(Function(X) X.Text.Replace("&", "") = "OK")
+        End If
+        If B Is Nothing Then Return False
+        B.PerformClick()
+        Return True
+    End Function
+
+    Private Shared Function Oggetti() As List(Of LogicPaint.StrutturaOggetto)
+        Return PaginaGraph(IdPag).Oggetto
+    End Function
+
+    ''' <summary>Each shape tool adds its object where the mouse drags, and the page image shows it.</summary>
+    <Fact>
+    Public Sub StrumentiDisegnanoDoveSiTrascina()
+        Dim R = Programma.Esegui(AddressOf ScenarioStrumenti)
+        Assert.Equal("3:10,10,60,30|4:90,20,40,40|5:160,20,40,40|6:10,50,50,20|7:70,50,50,20|10:130,50,50,20", R("oggetti"))
+        Assert.Equal("True|True|True|False", R("pixel"))
+    End Sub
+
+    Public Shared Sub ScenarioStrumenti()
+        Programma.NuovoProgetto("GTS_240")
+        Programma.Lavoro = Sub()
+                               Dim M = LogicPaint.My.MyProject.Forms.MDIMain
+                               M.tsmToolLinea.PerformClick() : Trascina(10, 10, 60, 30)
+                               M.tsmToolCerchioVuoto.PerformClick() : Trascina(110, 40, 122, 56)
+                               M.tsmToolCerchioPieno.PerformClick() : Trascina(180, 40, 192, 56)
+                               M.tsmToolRettangoloVuoto.PerformClick() : Trascina(10, 50, 60, 70)
+                               M.tsmToolRettangoloPieno.PerformClick() : Trascina(70, 50, 120, 70)
+                               M.tsmToolCornice.PerformClick() : Trascina(130, 50, 180, 70)
+                               Programma.Ris("oggetti", String.Join("|", Oggetti().Select(Function(O) O.Tipo & ":" & O.X & "," & O.Y & "," & O.Width & "," & O.Height)))
+                               Dim Img = DirectCast(M.picPagineGraph.Image, Bitmap)
+                               Dim Nero = Function(X As Integer, Y As Integer) Img.GetPixel(CInt(X * nZoom), CInt(Y * nZoom)).ToArgb = LogicPaint.My.Settings.ForeColor_BW.ToArgb
+                               ' Middle of the line, centre of the filled circle, inside the filled rectangle; inside the empty one.
+                               Programma.Ris("pixel", Nero(35, 20) & "|" & Nero(180, 40) & "|" & Nero(95, 60) & "|" & Nero(35, 60))
+                           End Sub
+    End Sub
+
+    ''' <summary>The text tool asks for the text where it is clicked; a double-click on the text opens the same editor,
+    ''' and the changed text replaces it on the page.</summary>
+    <Fact>
+    Public Sub TestoSiInserisceESiModificaColDoppioClic()
+        Dim R = Programma.Esegui(AddressOf ScenarioTesto)
+        Assert.Equal("2 ABC 24,16", R("nuovo"))
+        Assert.Equal("1 XYZ", R("modificato"))
+    End Sub
+
+    Public Shared Sub ScenarioTesto()
+        Programma.NuovoProgetto("GTS_240")
+        Programma.Gestori.Add(AddressOf Rispondi)
+        Programma.Lavoro = Sub()
+                               Dim M = LogicPaint.My.MyProject.Forms.MDIMain
+                               M.tsmToolTesto.PerformClick() : Trascina(25, 17, 25, 17)
+                               Dim O = Oggetti()(0)
+                               Programma.Ris("nuovo", O.Tipo & " " & O.Testo(SelLang).Testo & " " & O.X & "," & O.Y)
+                               M.tsmToolCursore.PerformClick() : Testo = "XYZ"
+                               For Each Evento In {"OnMouseDown", "OnMouseUp", "OnMouseDoubleClick"}
+                                   Mouse(M.picPagineGraph, Evento, CInt((O.X + 2) * nZoom), CInt((O.Y + 2) * nZoom))
+                               Next
+                               Programma.Ris("modificato", Oggetti().Count & " " & Oggetti()(0).Testo(SelLang).Testo)
+                           End Sub
+    End Sub
+
+    ''' <summary>The variable list adds a variable named in the prompt, refuses an empty name (nothing added),
+    ''' the variable tool drops it on the page, and deleting it after Yes also takes its object off the page.</summary>
+    <Fact>
+    Public Sub ElencoVariabiliAggiungeRifiutaNomeVuotoECancella()
+        Dim R = Programma.Esegui(AddressOf ScenarioVariabili)
+        Assert.Equal("1 VAR_A", R("aggiunta"))
+        Assert.Equal("1", R("vuoto"))
+        Assert.Equal("11 0 48,24", R("sulla pagina"))
+        Assert.Equal("0 0", R("cancellata"))
+    End Sub
+
+    Public Shared Sub ScenarioVariabili()
+        Programma.NuovoProgetto("GTS_240")
+        Programma.Gestori.Add(AddressOf Rispondi)
+        Programma.Lavoro = Sub()
+                               Dim M = LogicPaint.My.MyProject.Forms.MDIMain
+                               Testo = "VAR_A" : M.btnAggiungiVar.PerformClick()
+                               Programma.Ris("aggiunta", ElencoVariabili.Count & " " & ElencoVariabili(0).Nome)
+                               Testo = "" : M.btnAggiungiVar.PerformClick()
+                               Programma.Ris("vuoto", ElencoVariabili.Count)
+                               M.tsmToolVariabile.PerformClick() : Trascina(50, 25, 50, 25)
+                               Dim O = Oggetti()(0)
+                               Programma.Ris("sulla pagina", O.Tipo & " " & O.IdVar & " " & O.X & "," & O.Y)
+                               M.lwVariabili.Items(0).Selected = True
+                               M.btnCancellaVar.PerformClick()
+                               Programma.Ris("cancellata", ElencoVariabili.Count & " " & Oggetti().Count)
+                           End Sub
+    End Sub
+
+    ''' <summary>On a text terminal, typed characters go into the page text at the cursor.</summary>
+    <Fact>
+    Public Sub PaginaDiTestoPrendeICaratteri()
+        Dim R = Programma.Esegui(AddressOf ScenarioTastiera)
+        Assert.Equal("Ok", R("inizio"))
+    End Sub
+
+    Public Shared Sub ScenarioTastiera()
+        Programma.NuovoProgetto("VTM_804")
+        Programma.Lavoro = Sub()
+                               Dim M = LogicPaint.My.MyProject.Forms.MDIMain
+                               For Each C As Char In "Ok"
+                                   M.GetType().GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(M, {New KeyPressEventArgs(C)})
+                               Next
+                               Programma.Ris("inizio", PaginaText(IdPag).Testo(SelLang).Substring(0, 2))
+                           End Sub
+    End Sub
+
+    ''' <summary>At zoom 50 % (the first zoom entry) the canvas is half the display and an object drawn there
+    ''' keeps its page coordinates.</summary>
+    <Fact>
+    Public Sub ZoomMezzoDimezzaLaTela()
+        Dim R = Programma.Esegui(AddressOf ScenarioZoom)
+        Assert.Equal("120x64 6:20,20,40,20", R("tela"))
+    End Sub
+
+    Public Shared Sub ScenarioZoom()
+        Programma.NuovoProgetto("GTS_240")
+        Programma.Lavoro = Sub()
+                               Dim M = LogicPaint.My.MyProject.Forms.MDIMain
+                               M.tscZoom.SelectedIndex = 0
+                               M.tsmToolRettangoloVuoto.PerformClick() : Trascina(20, 20, 60, 40)
+                               Dim O = Oggetti()(0)
+                               Programma.Ris("tela", M.picPagineGraph.Width & "x" & M.picPagineGraph.Height & " " & O.Tipo & ":" & O.X & "," & O.Y & "," & O.Width & "," & O.Height)
+                           End Sub
+    End Sub
+
+End Class
