@@ -200,7 +200,7 @@ Module CompilaLadder
             End If
 
             'Scrive file istruzioni nell'ordine corretto
-            FileWriter = New System.IO.StreamWriter(SysDlcDirectory & Terminale.PathSys.Substring(0, Terminale.PathSys.LastIndexOf("\")) & "\Plc.plc")
+            FileWriter = New System.IO.StreamWriter(SysDlcDirectory & Terminale.PathSys.Substring(0, Terminale.PathSys.LastIndexOf("\")) & "\plc.plc")
             For z As Integer = 0 To Elenco_Istruzioni.Count - 1
                 ' Comment lines go out at column 0 and instructions are indented by one tab. Only
                 ' Elenco_Istruzioni is written.

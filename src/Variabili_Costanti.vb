@@ -418,7 +418,7 @@ Public Module Variabili_Costanti
         TLEDOR = 9
         TLEDAND = 10
         TNUM = 11
-        TIMAGE = 12
+        TIMAGE = 2
         TGRAFICA = 16
         TTOUCH = 17
     End Enum

@@ -20,10 +20,13 @@ Partial Public Class frmCompila
             ' I record filtri/timer/counter (i primi, solo PLC) vanno in setup.asm
             Dim Salta As Integer = 0
             If Terminale.Plc Then Salta = Math.Max(1, CInt(Math.Ceiling(Terminale.SetFiltri.Count / 16))) + 2
+            ' I record delle seriali (indirizzo a 6 cifre, fuori dal campo S1) cadono oltre l'inizio del corpo: li scrive setup.asm
+            Dim InizioCorpo As Long = Convert.ToInt64(ArrayListS20.ORG, 16) - Base
             For Each Riga As String In File.ReadAllLines(WorkDirectory & "\pages.s20")
                 If Not Riga.StartsWith("S1") Then Continue For
                 If Salta > 0 Then Salta -= 1 : Continue For
                 Dim Offset As Long = (Convert.ToInt64(Riga.Substring(4, 4), 16) - Base) And &HFFFF&
+                If Offset >= InizioCorpo Then Continue For
                 Blocchi(Offset) = Riga.Substring(8, Riga.Length - 10)
             Next
             ' Tabella puntatori e corpo (CreaS20 non la scrive per il ladder interpretato)
@@ -38,7 +41,7 @@ Partial Public Class frmCompila
                 Corpo &= ArrayListS20.PtrLang(L)
             Next
             Corpo &= If(Terminale.Display = "TEXT", ScriviPagineS20(), ScriviPagineS20Grafico())
-            Blocchi(Convert.ToInt64(ArrayListS20.ORG, 16) - Base) = Corpo
+            Blocchi(InizioCorpo) = Corpo
 
             FileWriter = New StreamWriter(NomeFile & "\pages.asm", False, System.Text.Encoding.Default)
             FileWriter.WriteLine("       .h8300s")

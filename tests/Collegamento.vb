@@ -100,14 +100,15 @@ Public Class Collegamento
         Return Fatto()
     End Function
 
-    ''' <summary>An application file as the compile leaves it (plc.s20): a Set_Up section of two S3 records and the end.</summary>
-    Private Shared Sub ScriviApplicazione()
-        Dim Righe As New List(Of String) From {Record("S0", {0, 0, 83, 101, 116, 95, 85, 112})}
+    ''' <summary>A file of the compile (plc.s20 by default) in the system folder: section Sezione of two S3 records of 16 bytes
+    ''' at Base (bytes Primo, Primo+1 ...) and the end.</summary>
+    Private Shared Sub ScriviApplicazione(Optional Nome As String = "plc.s20", Optional Sezione As String = "Set_Up", Optional Base As Integer = &H40000, Optional Primo As Integer = 1)
+        Dim Righe As New List(Of String) From {Record("S0", {0, 0}.Concat(Sezione.Select(Function(C) AscW(C))).ToArray)}
         For Blocco As Integer = 0 To 1
-            Righe.Add(Record("S3", {8, 4, 0, Blocco * 16}.Concat(Enumerable.Range(Blocco * 16 + 1, 16)).ToArray))
+            Righe.Add(Record("S3", {8, Base >> 16, 0, Blocco * 16}.Concat(Enumerable.Range(Blocco * 16 + Primo, 16)).ToArray))
         Next
         Righe.Add(Record("S7", {8, 4, 0, 0}))
-        IO.File.WriteAllLines(SysDlcDirectory & Terminale.PathSys.Substring(0, Terminale.PathSys.LastIndexOf("\")).Replace("\", "/") & "/plc.s20", Righe)
+        IO.File.WriteAllLines(SysDlcDirectory & Terminale.PathSys.Substring(0, Terminale.PathSys.LastIndexOf("\")).Replace("\", "/") & "/" & Nome, Righe)
     End Sub
 
     Private Shared Function Record(Tipo As String, Dati As Integer()) As String
@@ -185,7 +186,7 @@ Public Class Collegamento
     End Sub
 
     ''' <summary>Read the EEPROM into a .txt, erase it on the stand-in, write the .txt back: the words come back.</summary>
-    <Fact(Skip:="frmEEprom needs its data file Resources\Eeprom\EEPROM_<size>_BYTE.txt, not supplied yet")>
+    <Fact>
     Public Sub EEpromLeggiScrivi()
         Dim R = ConTerminale(AddressOf ScenarioEEprom)
         Assert.Equal("11112222333344445555666677778888", R("prima"))
@@ -215,6 +216,30 @@ Public Class Collegamento
                                Programma.Ris("cancellata", Chiedi("00e000004") & Chiedi("00e000404"))
                                LogicPaint.My.MyProject.Forms.MDIMain.tsmScriviEEprom.PerformClick()
                                Programma.Ris("dopo", Chiedi("00e000004") & Chiedi("00e000404"))
+                           End Sub
+    End Sub
+
+    ''' <summary>Receive: the pages sent to the stand-in come back as a project with the same pages.</summary>
+    <Fact>
+    Public Sub RiceviProgramma()
+        Dim R = ConTerminale(AddressOf ScenarioRicevi, 200)
+        Assert.Equal("2|CIAO TERMINALE", R("inviato"))
+        Assert.Equal(R("inviato"), R("ricevuto"))
+    End Sub
+
+    Public Shared Sub ScenarioRicevi()
+        Progetto("VTM_804", False)
+        Programma.Lavoro = Sub()
+                               Dim M = LogicPaint.My.MyProject.Forms.MDIMain
+                               Dim Pagine = Function() PaginaText.Count & "|" & If(PaginaText.Count > 1, PaginaText(1).Testo(0).Trim(), "")
+                               M.tsmAggiungi.PerformClick()
+                               PaginaText(1).Testo(0) = "CIAO TERMINALE".PadRight(80)
+                               Programma.Ris("inviato", Pagine())
+                               M.tsmCompilaInviaApp.PerformClick()
+                               PaginaText.RemoveAt(1)
+                               ' The program hides and disables tsmRicevi for every terminal (Funzioni_Programma.15.vb:350): its handler runs.
+                               M.GetType().GetMethod("Ricevi", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(M, {M, EventArgs.Empty})
+                               Programma.Ris("ricevuto", Pagine())
                            End Sub
     End Sub
 
@@ -269,6 +294,115 @@ Public Class Collegamento
                                LogicPaint.My.MySettings.Default.SerRem = True
                                LogicPaint.My.MyProject.Forms.MDIMain.tsmSetDefault.PerformClick()
                                Programma.Ris("eeprom", Chiedi("00e000004"))
+                           End Sub
+    End Sub
+
+    ''' <summary>Node address (answered 7) and erase flash over serial: the stand-in keeps the address across the RESET and
+    ''' gets its flash-erase words 2-3 cleared; both end with the program's success message.</summary>
+    <Fact>
+    Public Sub IndirizzoNodoECancellaFlash()
+        Dim R = ConTerminale(AddressOf ScenarioNodoFlash)
+        Assert.Equal("0007|00000000", R("terminale"))
+        Assert.Equal(2, R("visti").Split("|"c).Count(Function(V) V.Trim() = "Operazione completata"))
+    End Sub
+
+    Public Shared Sub ScenarioNodoFlash()
+        Progetto("KS_667", False, 1299, 1197)
+        Programma.Gestori.Add(Function(F)
+                                  If Not TypeOf F Is LogicPaint.frmRichiesta Then Return False
+                                  DirectCast(F, LogicPaint.frmRichiesta).txtRisposta.Text = "7"
+                                  DirectCast(F, LogicPaint.frmRichiesta).btnOK.PerformClick()
+                                  Return True
+                              End Function)
+        Programma.Lavoro = Sub()
+                               Chiedi("00E00020001" & EOT)
+                               LogicPaint.My.MyProject.Forms.MDIMain.tsmImpostaNetAddr.PerformClick()
+                               LogicPaint.My.MyProject.Forms.MDIMain.tsmEraseFlash.PerformClick()
+                               Programma.Ris("terminale", Chiedi("00d005A01") & "|" & Chiedi("00e000202"))
+                           End Sub
+    End Sub
+
+    ''' <summary>Ethernet mode: the dialog reads EEPROM word 8 and Protocols [P] writes 1 there.</summary>
+    <Fact>
+    Public Sub ModoEthernet()
+        Dim R = ConTerminale(AddressOf ScenarioModoEth)
+        Assert.Equal(R("web") & "|" & R("protocolli") & "|0001", R("eth"))
+    End Sub
+
+    Public Shared Sub ScenarioModoEth()
+        Progetto("KS_667", False)
+        Programma.Gestori.Add(Function(F)
+                                  Dim E = TryCast(F, LogicPaint.frmModeEth)
+                                  If E Is Nothing Then Return False
+                                  Dim Titolo = Function() E.Controls.Find("lblTitolo", True)(0).Text
+                                  Dim Prima As String = Titolo()
+                                  Programma.Premi(E, Keys.P)
+                                  Programma.Ris("eth", Prima & "|" & Titolo() & "|" & Chiedi("00e000801"))
+                                  E.Close()
+                                  Return True
+                              End Function)
+        Programma.Lavoro = Sub()
+                               Programma.Ris("web", ResourcesLang(1230) & " " & ResourcesLang(1233))
+                               Programma.Ris("protocolli", ResourcesLang(1230) & " " & ResourcesLang(1232))
+                               LogicPaint.My.MyProject.Forms.MDIMain.tsmModeEth.PerformClick()
+                           End Sub
+    End Sub
+
+    ''' <summary>Remote control: refused while the project's Remote Control option is off; with it on, the program names the
+    ''' external RemoteControl.exe it did not find (the program is not shipped).</summary>
+    <Fact>
+    Public Sub ControlloRemoto()
+        Dim R = Programma.Esegui(AddressOf ScenarioRemoto)
+        Assert.Matches("^" & R("spento") & " \| .* Er06 : .*\\RemoteControl\.exe !$", R("visti").Substring(R("visti").IndexOf(R("spento"))))
+    End Sub
+
+    Public Shared Sub ScenarioRemoto()
+        Progetto("KS_667", False)
+        Programma.Lavoro = Sub()
+                               Programma.Ris("spento", ResourcesLang(1409))
+                               LogicPaint.My.MyProject.Forms.MDIMain.tsmRemoteControl.PerformClick()
+                               Terminale.RemoteControl = True              ' the option chkRemoteControl of frmOpzioniProgetto
+                               LogicPaint.My.MyProject.Forms.MDIMain.tsmRemoteControl.PerformClick()
+                           End Sub
+    End Sub
+
+    ''' <summary>Update the operating system over serial (ARM): the stand-in's flash holds the records of the system file
+    ''' from 08004000 on.</summary>
+    <Fact>
+    Public Sub AggiornaSistemaOperativo()
+        Dim R = ConTerminale(AddressOf ScenarioSistema, 200)
+        Assert.Equal(R("file"), R("sistema"))
+    End Sub
+
+    Public Shared Sub ScenarioSistema()
+        Progetto("KS_667", False, 304)
+        Programma.Lavoro = Sub()
+                               Dim Righe As String() = IO.File.ReadAllLines(SysDlcDirectory & Terminale.PathSys.Replace("\", "/"))
+                               Programma.Ris("file", Righe.First(Function(L) L.StartsWith("S315080040")).Substring(12, 32))
+                               LogicPaint.My.MyProject.Forms.MDIMain.tsmAggiornaSistemaOperativo.PerformClick()
+                               Programma.Ris("sistema", Chiedi("00q0800400008"))
+                           End Sub
+    End Sub
+
+    ''' <summary>Check the pages on the terminal (KS_667): right after they are sent the check passes; once the pages.s20
+    ''' on the PC differs from what the terminal holds, it fails.</summary>
+    <Fact>
+    Public Sub ControlloPagine()
+        Dim R = ConTerminale(AddressOf ScenarioControlloPagine, 200)
+        Assert.Equal("True|False", R("controlli"))
+    End Sub
+
+    Public Shared Sub ScenarioControlloPagine()
+        Progetto("KS_667", False, 1447)
+        Programma.Lavoro = Sub()
+                               ScriviApplicazione("pages.s20", "Pages", &H80000)
+                               ScriviApplicazione("plc.s20", "Pages", &H80000)                  ' the compile merges pages.s20 into plc.s20
+                               LogicPaint.My.MyProject.Forms.MDIMain.tsmInviaApplicazione.PerformClick()
+                               LogicPaint.My.MyProject.Forms.MDIMain.tsmControlloPagine.PerformClick()
+                               Dim Primo As Boolean = FlgOK
+                               ScriviApplicazione("pages.s20", "Pages", &H80000, 2)
+                               LogicPaint.My.MyProject.Forms.MDIMain.tsmControlloPagine.PerformClick()
+                               Programma.Ris("controlli", Primo & "|" & FlgOK)
                            End Sub
     End Sub
 

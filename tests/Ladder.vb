@@ -137,7 +137,8 @@ Public Class Ladder
     <Theory, InlineData("GTS_240"), InlineData("KS_667")>
     Public Sub ReteDisegnataDoveIlCursore(Terminale As String)
         Dim R = Programma.Esegui(If(Terminale = "GTS_240", CType(AddressOf ScenarioDisegno, Action), AddressOf ScenarioDisegnoKS))
-        Assert.Equal(RETE_CELLE, R("celle"))
+        ' KS_667 (interpreted ladder) writes its operands with "." as separator.
+        Assert.Equal(If(Terminale = "KS_667", RETE_CELLE.Replace("_0", ".0"), RETE_CELLE), R("celle"))
         Assert.Equal("True|True", R("griglia"))
     End Sub
 
@@ -201,7 +202,7 @@ Public Class Ladder
     End Sub
 
     Public Shared Sub ScenarioLista()
-        Prepara("KS_667", Sub()
+        Prepara("GTS_240", Sub()
                               Rete()
                               M.tsbListaIstruzioni.PerformClick()
                               Programma.Ris("il", Istruzioni())

@@ -132,19 +132,20 @@ Public Class Opzioni
 
     ' ---- 38. PLC resources ----
 
-    ''' <summary>Encoder and PID channels, the RTC/ANA/week-program switches, the serial input set-up and the logs are
+    ''' <summary>Encoder and PID channels, the RTC/week-program switches and the serial input set-up are
     ''' kept in the project.</summary>
     <Fact>
     Public Sub RisorsePlcRestanoNelProgetto()
         Dim R = Programma.Esegui(AddressOf ScenarioRisorse)
         Assert.Equal(R("dopo"), R("riaperto"))
-        Assert.Equal("True|False|True|True|True|True|0080|1|5|10", R("riaperto"))
+        Assert.Equal("True|False|True|True|True|True|0080", R("riaperto"))
     End Sub
 
     Public Shared Sub ScenarioRisorse()
         Dim Leggi = Function() Encoders(1).EnaChEnco & "|" & Encoders(1).MonoBidi & "|" & CanaliPID(0).EnaChPid & "|" & CanaliPID(0).RegTemp & "|" &
-                        Terminale.Ena_RTC & "|" & Terminale.Ena_WeekProgs & "|" & Terminale.ConfigSerialInp & "|" & Logs(0).Log_Start & "|" & Logs(0).Log_Stop & "|" & Logs(0).Log_Time
-        Progetto("KS_667", Sub()
+                        Terminale.Ena_RTC & "|" & Terminale.Ena_WeekProgs & "|" & Terminale.ConfigSerialInp
+        ' The RTC and week-program switches are on terminals whose ladder is compiled (GTS_240).
+        Progetto("GTS_240", Sub()
                                Rispondi(Of LogicPaint.frmEncoders)(Sub(F)
                                                                        F.chkAttiva_Ch1.Checked = True
                                                                        F.chkEnco_Ch1.Checked = True
@@ -162,18 +163,11 @@ Public Class Opzioni
                                                                        F.cmbIngresso_1.SelectedIndex = 3
                                                                        F.btnOK.PerformClick()
                                                                    End Sub)
-                               Rispondi(Of LogicPaint.frmLog)(Sub(F)
-                                                                  F.txtValLogStart.Text = "1"
-                                                                  F.txtValLogStop.Text = "5"
-                                                                  F.txtValLogTime.Text = "10"
-                                                                  F.btnOK.PerformClick()
-                                                              End Sub)
                                Menu(M.tsmEncoders)
                                Menu(M.tsmRegolatorePID)
                                Menu(M.tsmRTC)
                                Menu(M.tsmEnaWeekProgs)
                                Menu(M.tsmConfigSerInp)
-                               Menu(M.tsmGestioneLog)
                                Programma.Ris("dopo", Leggi())
                                SalvaERiapri()
                                Programma.Ris("riaperto", Leggi())

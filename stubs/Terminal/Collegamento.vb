@@ -107,7 +107,7 @@ Public Class Collegamento
                     InSistema = False
                 Case "RESET"
                     InSistema = False
-                    If Enumerable.Range(0, 16).All(Function(i) EEprom(i) = &HFFFF) Then Inizializza()
+                    If Predefiniti Then Inizializza()
                 Case "menu", "clf" : Ok = "ok"
                 Case "CLF" : Pagine.Clear()
                 Case "FERA" & EOT : Flash.Clear()
@@ -127,7 +127,7 @@ Public Class Collegamento
                         Case "d" : Ok = Parole(Convert.ToInt32(A.Substring(A.Length - 2), 16), Function(i) LeggiRegistro(Convert.ToInt32(A.Substring(0, A.Length - 2), 16) + i))
                         Case "e" : Ok = Parole(Convert.ToInt32(A.Substring(4, 2), 16), Function(i) EEprom(Convert.ToInt32(A.Substring(0, 4), 16) + i))
                         Case "f" : Ok = Parole(Convert.ToInt32(A.Substring(8, 2), 16), Function(i) Parola(Pagine, Convert.ToInt64(A.Substring(0, 8), 16) + 2 * i))
-                        Case "q" : Ok = Parole(Convert.ToInt32(A.Substring(8, 2), 16), Function(i) Parola(Flash, Convert.ToInt64(A.Substring(0, 8), 16) + 2 * i))
+                        Case "q" : Ok = Parole(Convert.ToInt32(A.Substring(8, 2), 16), Function(i) ParolaFlash(Convert.ToInt64(A.Substring(0, 8), 16) + 2 * i))
                         Case "D", "E"                             ' address of 4 hex digits, 5 for the RTF words from 1000000
                             Dim LA As Integer = 4 + A.TrimEnd(EOT).Length Mod 4
                             Dim Addr As Integer = Convert.ToInt32(A.Substring(0, LA), 16)
@@ -137,6 +137,7 @@ Public Class Collegamento
                                 Dim W As Integer = Convert.ToInt32(V.Substring(i * 4, 4), 16)
                                 If Cmd(0) = "D"c Then ScriviRegistro(Addr + i, W) Else EEprom(Addr + i) = W
                             Next
+                            If Cmd(0) = "E"c AndAlso Addr < 16 Then Predefiniti = Enumerable.Range(0, 16).All(Function(i) EEprom(i) = &HFFFF)
                         Case "F"
                             If Not A.EndsWith(EOT) Then Throw New FormatException()
                             ScriviByte(Flash, Convert.ToInt64(A.Substring(0, 8), 16), A.Substring(8, A.Length - 9))
@@ -158,6 +159,11 @@ Public Class Collegamento
         End SyncLock
         Risposta(Ok)
     End Sub
+
+    ''' <summary>A word of the flash: the operating system where it was written, else the application.</summary>
+    Private Function ParolaFlash(ByVal Addr As Long) As Integer
+        Return Parola(If(Sistema.ContainsKey(Addr), Sistema, Flash), Addr)
+    End Function
 
     ''' <summary>Stores the data of an S1/S2/S3 record at its address; other records carry no data to keep.</summary>
     Private Sub ScriviRecord(ByVal Area As SortedDictionary(Of Long, Byte), ByVal R As String)

@@ -10,6 +10,7 @@ Public Module Memoria
     Public Flash As New SortedDictionary(Of Long, Byte)       ' application / PLC program / flash logs ("00F", SB blocks, "GOD")
     Public Sistema As New SortedDictionary(Of Long, Byte)     ' operating system ("CLS"/"boot" records, "SYS")
     Public Nome As String = "KS_667", Tipo As String = "0667", Versione As String = "1.0.0", PortaTcp As Integer
+    Public Predefiniti As Boolean                            ' words 0-15 of the EEPROM erased by the PC: the next RESET loads the defaults
     Private OffsetOra As TimeSpan, GiornoSettimana As Integer = -1
 
     Public Const RTC_ADDR As Integer = &H1F          ' day, day of week, month, year, hour, minute, second
@@ -19,6 +20,7 @@ Public Module Memoria
 
     ''' <summary>Power-on contents: erased EEPROM, node address 1, network set to 127.0.0.1 and the TCP port.</summary>
     Public Sub Inizializza()
+        Predefiniti = False
         For i As Integer = 0 To &HFFFF : EEprom(i) = &HFFFF : Next
         Array.Clear(Registri, 0, Registri.Length)
         Registri(&H5A) = 1

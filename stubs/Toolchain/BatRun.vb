@@ -73,7 +73,7 @@ Module BatRun
     End Function
 
     Private Function Esegui(Exe As String, A As String()) As Integer
-        Dim Info As New ProcessStartInfo(Exe, String.Join(" ", A.Select(Function(X) If(X.Contains(" "), """" & X & """", X))))
+        Dim Info As New ProcessStartInfo(Exe, String.Join(" ", A.Select(AddressOf Argomento).Select(Function(X) If(X.Contains(" "), """" & X & """", X))))
         Info.WorkingDirectory = Dir
         Info.UseShellExecute = False
         Info.RedirectStandardOutput = True
@@ -87,13 +87,24 @@ Module BatRun
         End Using
     End Function
 
-    ' Batch path -> path of an existing file whatever its case (Windows names ignore case)
+    ' Batch path -> path of the existing folders and file whatever their case (Windows names ignore case)
     Public Function Percorso(Nome As String) As String
         Dim P As String = Nome.Replace("\"c, "/"c)
         If Not P.StartsWith("/") Then P = Path.Combine(Dir, P)
-        If File.Exists(P) OrElse Directory.Exists(P) OrElse Not Directory.Exists(Path.GetDirectoryName(P)) Then Return P
-        Dim Trovato As String = Directory.GetFileSystemEntries(Path.GetDirectoryName(P)).FirstOrDefault(Function(F) String.Equals(Path.GetFileName(F), Path.GetFileName(P), StringComparison.OrdinalIgnoreCase))
-        Return If(Trovato, P)
+        Dim Ris As String = "/"
+        For Each Parte As String In P.Split({"/"c}, StringSplitOptions.RemoveEmptyEntries)
+            Dim Trovato As String = If(Directory.Exists(Ris) AndAlso Not File.Exists(Path.Combine(Ris, Parte)) AndAlso Not Directory.Exists(Path.Combine(Ris, Parte)),
+                Directory.GetFileSystemEntries(Ris).FirstOrDefault(Function(F) String.Equals(Path.GetFileName(F), Parte, StringComparison.OrdinalIgnoreCase)), Nothing)
+            Ris = If(Trovato, Path.Combine(Ris, Parte))
+        Next
+        Return Ris
+    End Function
+
+    ' Tool argument: a path (also after "-Map=") goes through Percorso, an option stays
+    Private Function Argomento(A As String) As String
+        If Not A.Contains("/") Then Return A
+        If Not A.StartsWith("-") Then Return Percorso(A)
+        Return If(A.Contains("="), A.Substring(0, A.IndexOf("=") + 1) & Percorso(A.Substring(A.IndexOf("=") + 1)), A)
     End Function
 
     Public Sub Scrivi(Testo As String)

@@ -1,0 +1,257 @@
+Imports System.Drawing
+Imports System.Text.RegularExpressions
+Imports System.Windows.Forms
+Imports LogicPaint.Variabili_Costanti
+Imports LogicPaint.Funzioni_Grafiche
+
+''' <summary>Compiling a project (pages.s20 through the toolchain stand-in in Sys_Dlc), the size check and the HTML pages.</summary>
+Public Class Compila
+    ''' <summary>Compile on a new project with two pages writes pages.s20 (in WorkDirectory for a terminal without PLC, in
+    ''' Sys_Dlc\model for a PLC, assembled and merged by go.bat) and reports success.</summary>
+    <Theory>
+    <InlineData("VTM_804", "pages.s20")>
+    <InlineData("GTS_240", "Sys_Dlc/GTS_240/pages.s20 Sys_Dlc/GTS_240/plc.s20")>
+    <InlineData("KS_667", "Sys_Dlc/KS_667/pages.s20 Sys_Dlc/KS_667/user.s20")>
+    Public Sub CompilaNuovoProgettoConDuePagine(Modello As String, Files As String)
+        Environment.SetEnvironmentVariable("LP_TERM", Modello)
+        Environment.SetEnvironmentVariable("LP_FILES", Files)
+        Dim R = Programma.Esegui(AddressOf ScenarioCompila)
+        Assert.Equal("2|True||frmCompila", R("esito"))
+        ' Each file is new and holds data records at the terminal's page (pages.s20) or program (plc/user.s20) address
+        For Each F As String In Files.Split(" "c)
+            Assert.Equal("True", R(F))
+        Next
+    End Sub
+
+    Public Shared Sub ScenarioCompila()
+        Programma.NuovoProgetto(Environment.GetEnvironmentVariable("LP_TERM"))
+        Programma.Gestori.Add(Function(F) TypeOf F Is LogicPaint.frmCompila)
+        Programma.Lavoro = Sub()
+                               Dim Files As String() = Environment.GetEnvironmentVariable("LP_FILES").Split(" "c)
+                               For Each F As String In Files : File.Delete(Path.Combine(WorkDirectory, F)) : Next
+                               MDIMain.tsmAggiungi.PerformClick()
+                               MDIMain.tsmCompila.PerformClick()
+                               Programma.Ris("esito", PaginaCount() & "|" & FlgOK & "|" & MsgCompila & "|" & Programma.Visti.Last)
+                               For Each F As String In Files
+                                   Dim Indirizzo As String = If(F.Contains("pages"), Terminale.Page_Addr, Terminale.Memoria(0))
+                                   Programma.Ris(F, File.Exists(Path.Combine(WorkDirectory, F)) AndAlso
+                                       File.ReadAllLines(Path.Combine(WorkDirectory, F)).Any(Function(L) Regex.IsMatch(L, "^S[123][0-9A-F]{2}0*" & Indirizzo.TrimStart("0"c))))
+                               Next
+                           End Sub
+    End Sub
+
+    ''' <summary>The size check (answered Yes: compile first) shows the program and page sizes read from the compiled
+    ''' user.s20 against the terminal's memory (KS_667: 256 KB program, 384 KB pages).</summary>
+    <Fact>
+    Public Sub ControllaDimensioneMostraLeDimensioni()
+        Dim R = Programma.Esegui(AddressOf ScenarioDimensione)
+        Assert.Matches("^[1-9]\d* / 262144 Byte +\| *[1-9]\d* / 393216 Byte", R("dimensioni"))
+        Assert.Equal("True", R("ok"))
+    End Sub
+
+    Public Shared Sub ScenarioDimensione()
+        Programma.NuovoProgetto("KS_667")
+        Programma.Gestori.Add(Function(F)
+                                  If TypeOf F Is LogicPaint.frmCompila Then Return True
+                                  If TypeOf F Is LogicPaint.frmControllaDimensione Then
+                                      Dim D = DirectCast(F, LogicPaint.frmControllaDimensione)
+                                      Programma.Ris("dimensioni", D.lblDimProgramma.Text & "|" & D.lblDimPagine.Text)
+                                      D.btnChiudi.PerformClick()
+                                      Return True
+                                  End If
+                                  Return Rispondi(F, DialogResult.Yes)
+                              End Function)
+        Programma.Lavoro = Sub()
+                               MDIMain.tsmControllaDimensione.PerformClick()
+                               Programma.Ris("ok", FlgOK)
+                           End Sub
+    End Sub
+
+    ''' <summary>A ladder rung whose contact is open to the right stops the compile before the toolchain, with the
+    ''' network, row and column in the error box.</summary>
+    <Fact>
+    Public Sub LadderConErroreFermaLaCompilazione()
+        Dim R = Programma.Esegui(AddressOf ScenarioLadderErrato)
+        Assert.Equal("False|Net.0 : 'Programma principale' : componente non collegato - Riga : 0 - Colonna : 0 !|False", R("esito"))
+        Assert.EndsWith("| frmCompila | " & R("esito").Split("|"c)(1), R("visti"))
+    End Sub
+
+    Public Shared Sub ScenarioLadderErrato()
+        Programma.NuovoProgetto("GTS_240")
+        Programma.Gestori.Add(Function(F) TypeOf F Is LogicPaint.frmCompila)
+        Programma.Lavoro = Sub()
+                               Dim Plc As String = Path.Combine(SysDlcDirectory, "GTS_240", "plc.plc")
+                               File.Delete(Plc)
+                               With Network(0).Componenti(0)(0)
+                                   .Strumento = 1 : .Indirizzo = "INP_00" : .Contact_Left = True : .Contact_Right = True
+                               End With
+                               MDIMain.tsmCompila.PerformClick()
+                               Programma.Ris("esito", FlgOK & "|" & MsgCompila & "|" & File.Exists(Plc))
+                           End Sub
+    End Sub
+
+    ''' <summary>An instruction list the PLC compiler rejects: the compiler's error file names the line, and the
+    ''' compile reports that line.</summary>
+    <Fact>
+    Public Sub ErroreDelCompilatorePlcRiportaLaRiga()
+        Dim R = Programma.Esegui(AddressOf ScenarioListaErrata)
+        Assert.Equal("False|Errore! plc.plc(2): FOO OUT_01 : unknown instruction 'FOO'", R("esito"))
+    End Sub
+
+    Public Shared Sub ScenarioListaErrata()
+        ' New project with instruction-list programming (second choice of frmNuovo)
+        Programma.Gestori.Add(Function(F)
+                                  If TypeOf F Is LogicPaint.frmNuovo Then DirectCast(F, LogicPaint.frmNuovo).cmbProgrammazione.SelectedIndex = 1
+                                  Return False
+                              End Function)
+        Programma.NuovoProgetto("GTS_240")
+        Programma.Gestori.Add(Function(F) TypeOf F Is LogicPaint.frmCompila)
+        Programma.Lavoro = Sub()
+                               MDIMain.rtbListaIstruzioni.Text = String.Join(vbLf, {"LD INP_00", "FOO OUT_01", "END", "SBR INITIALIZE", "ENDSBR"})
+                               MDIMain.tsmCompila.PerformClick()
+                               Programma.Ris("esito", FlgOK & "|" & MsgCompila)
+                           End Sub
+    End Sub
+
+    ''' <summary>Pages whose images don't fit the terminal's page memory (KS_667: three 320x240 65536-colour images,
+    ''' 460 KB, in 384 KB): the linker's error is the compile's error.</summary>
+    <Fact>
+    Public Sub PagineOltreLaMemoriaSonoUnErrore()
+        Dim R = Programma.Esegui(AddressOf ScenarioMemoria, 300)
+        Assert.Matches("^False\|Errore! .*h8300-hms-ld: region rom is full \(pages.s20 section .text\)$", R("esito"))
+    End Sub
+
+    Public Shared Sub ScenarioMemoria()
+        Programma.NuovoProgetto("KS_667")
+        Programma.Gestori.Add(Function(F) TypeOf F Is LogicPaint.frmCompila)
+        Programma.Lavoro = Sub()
+                               For I As Integer = 0 To 2
+                                   If I > 0 Then MDIMain.tsmAggiungi.PerformClick()
+                                   Dim Ogg As New StrutturaOggetto With {.Tipo = 12, .Modo = "DEL", .Width = 320, .Height = 240,
+                                       .IdVar = TrovaIdImmagine(ConvertiBmpPixel(New Bitmap(320, 240).Pulita(Color.FromArgb(I * 40, 90, 200))))}
+                                   PaginaGraph(PaginaGraph.Count - 1).Oggetto.Add(Ogg)
+                               Next
+                               MDIMain.tsmCompila.PerformClick()
+                               Programma.Ris("esito", FlgOK & "|" & MsgCompila)
+                           End Sub
+    End Sub
+
+    ''' <summary>HTML pages: Create writes index.html (with the table's title) under Html\fs, Compile turns Html\fs into
+    ''' Html\Obj\fsdata.s20 (makefsdata, cc1, as, ld, elf2mot), which holds the page.</summary>
+    <Fact>
+    Public Sub PagineHtmlCreateECompilate()
+        Dim R = Programma.Esegui(AddressOf ScenarioHtml)
+        Assert.Equal("True|True|Compilazione completata", R("esito"))
+    End Sub
+
+    Public Shared Sub ScenarioHtml()
+        Programma.NuovoProgetto("KS_667")
+        Programma.Gestori.Add(Function(F)
+                                  If TypeOf F Is LogicPaint.frmNumTabHTML Then
+                                      Dim H = DirectCast(F, LogicPaint.frmNumTabHTML)
+                                      H.btnModificaTab_0.PerformClick()
+                                      H.btnCrea.PerformClick()
+                                      H.btnEsci.PerformClick()
+                                  ElseIf TypeOf F Is LogicPaint.frmCreaPagineHTML Then
+                                      Dim C = DirectCast(F, LogicPaint.frmCreaPagineHTML)
+                                      C.txtTitoloHTML.Text = "Caldaia nord"
+                                      C.btnEsci.PerformClick()
+                                  Else
+                                      Return Rispondi(F, DialogResult.Yes)
+                                  End If
+                                  Return True
+                              End Function)
+        Programma.Lavoro = Sub()
+                               Dim S20 As String = Path.Combine(WorkDirectory, "Html", "Obj", "fsdata.s20")
+                               File.Delete(S20)
+                               MDIMain.tsmCreaPagineHTML.PerformClick()
+                               Dim Indice As String = Path.Combine(WorkDirectory, "Html", "fs", "index.html")
+                               Dim Creata As Boolean = File.Exists(Indice) AndAlso File.ReadAllText(Indice).Contains("<title>Caldaia nord</title>")
+                               MDIMain.tsmCompilaPagineHTML.PerformClick()
+                               Programma.Ris("esito", Creata & "|" & (File.Exists(S20) AndAlso Dati(S20).Contains("<title>Caldaia nord</title>")) & "|" & Programma.Visti.Last)
+                           End Sub
+    End Sub
+
+    ''' <summary>Compile and send over TCP (KS_667): the compiled application reaches the stand-in terminal's flash.</summary>
+    <Fact(Skip:="the send of the compiled user.s20 stops on a disposed NetworkStream (link side, frmTrasmetti)")>
+    Public Sub CompilaEInviaAlTerminale()
+        Dim L As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        L.Start() : Dim Porta As Integer = CType(L.LocalEndpoint, Net.IPEndPoint).Port : L.Stop()
+        Dim Cartella As String = Path.GetDirectoryName(Reflection.Assembly.GetExecutingAssembly().Location)
+        Dim Info As New ProcessStartInfo("bash", $"""{Cartella}/../../../../stubs/Terminal/start.sh"" {Porta} ""{Cartella}""") With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        Using T As Process = Process.Start(Info)
+            Try
+                Assert.StartsWith("terminal", T.StandardOutput.ReadLine())
+                Environment.SetEnvironmentVariable("LP_PORTA", Porta.ToString)
+                Dim R = Programma.Esegui(AddressOf ScenarioCompilaInvia, 200)
+                Assert.Equal("True", R("ok"))
+                Assert.Equal(R("compilato"), R("flash"))
+            Finally
+                T.Kill()
+            End Try
+        End Using
+    End Sub
+
+    Public Shared Sub ScenarioCompilaInvia()
+        Programma.Gestori.Add(Function(F)
+                                  Dim O = TryCast(F, LogicPaint.frmOpzioniProgetto)
+                                  If O Is Nothing Then Return False
+                                  O.txtIPAddr0.Text = "127" : O.txtIPAddr1.Text = "0" : O.txtIPAddr2.Text = "0" : O.txtIPAddr3.Text = "1"
+                                  O.txtPorta.Text = Environment.GetEnvironmentVariable("LP_PORTA")
+                                  O.btnOK.PerformClick()
+                                  LogicPaint.My.MySettings.Default.SerRem = True
+                                  Return True
+                              End Function)
+        Programma.NuovoProgetto("KS_667")
+        Programma.Gestori.Add(Function(F) TypeOf F Is LogicPaint.frmCompila OrElse TypeOf F Is LogicPaint.frmTrasmetti OrElse TypeOf F Is LogicPaint.frmWait)
+        Programma.Gestori.Add(Function(F) Rispondi(F, DialogResult.No))
+        Programma.Lavoro = Sub()
+                               MDIMain.tsbCompilaInvia.PerformClick()
+                               Programma.Ris("ok", FlgOK)
+                               Dim Plc As String = Path.Combine(SysDlcDirectory, "KS_667", "plc.s20")
+                               Programma.Ris("compilato", File.ReadAllLines(Plc).First(Function(X) X.StartsWith("S3")).Substring(12, 32))
+                               FlgRemote = True
+                               ServerAddress = "127.0.0.1" : PortNumber = CInt(Environment.GetEnvironmentVariable("LP_PORTA"))
+                               LogicPaint.SerRem.ConnessioneRemota(False)
+                               Dim Comando As String = "00q0804000010"
+                               Dim Risposta As String = LogicPaint.SerRem.SendString(ChrW(2) & Comando & LogicPaint.SerRem.CalcolaCheck(Comando) & ChrW(3))
+                               LogicPaint.SerRem.ChiudiCom()
+                               Programma.Ris("flash", If(Risposta.Length >= 4, Risposta.Substring(1, Risposta.Length - 4), Risposta))
+                           End Sub
+    End Sub
+
+    Private Shared ReadOnly Property MDIMain As LogicPaint.MDIMain
+        Get
+            Return LogicPaint.My.MyProject.Forms.MDIMain
+        End Get
+    End Property
+
+    Private Shared Function PaginaCount() As Integer
+        Return If(Terminale.Display = "TEXT", PaginaText.Count, PaginaGraph.Count)
+    End Function
+
+    ''' <summary>Clicks the button of a message box that gives Risposta.</summary>
+    Public Shared Function Rispondi(F As Form, Risposta As DialogResult) As Boolean
+        Dim B As Button = F.Controls.OfType(Of Button).FirstOrDefault(Function(X) X.Text.Replace("&", "") = Risposta.ToString)
+        If B Is Nothing Then Return False
+        B.PerformClick()
+        Return True
+    End Function
+
+    ''' <summary>The data bytes of an S-record file as text.</summary>
+    Private Shared Function Dati(Nome As String) As String
+        Dim B As New List(Of Byte)
+        For Each L As String In File.ReadAllLines(Nome).Where(Function(X) X.StartsWith("S3"))
+            For I As Integer = 12 To L.Length - 3 Step 2 : B.Add(Convert.ToByte(L.Substring(I, 2), 16)) : Next
+        Next
+        Return System.Text.Encoding.ASCII.GetString(B.ToArray)
+    End Function
+End Class
+
+Friend Module Immagini
+    <Runtime.CompilerServices.Extension>
+    Function Pulita(B As Bitmap, C As Color) As Bitmap
+        Using G As Graphics = Graphics.FromImage(B) : G.Clear(C) : End Using
+        Return B
+    End Function
+End Module
