@@ -455,8 +455,8 @@ Module Funzioni_Grafiche
     ''' <summary>Loads FileBmp into ImageLibKer through frmInsertImage (size and position, kept in
     ''' Img_Dim_X/Y) until it fits the page or alarm area from Ref_X,Ref_Y; False on cancel.</summary>
     Public Function ControllaSpazioNecessarioImmagine(ByVal FileBmp As String, ByVal Ref_X As Integer, ByVal Ref_Y As Integer, ByVal FlgShowError As Boolean) As Boolean
-        Dim MaxX As Integer = If(SelectView = 0, Terminale.XMax + 1, Terminale.AreaDisponibile(2) * Terminale.Griglia_X)
-        Dim MaxY As Integer = If(SelectView = 0, Terminale.YMax + 1, Terminale.AreaDisponibile(3) * Terminale.Griglia_Y)
+        Dim MaxX As Integer = If(SelectView = 0, Terminale.XMax, Terminale.AreaDisponibile(2) * Terminale.Griglia_X)
+        Dim MaxY As Integer = If(SelectView = 0, Terminale.YMax, Terminale.AreaDisponibile(3) * Terminale.Griglia_Y)
         Do
             Using Img As Image = Image.FromFile(FileBmp)
                 LarghezzaImmagine = Img.Width : AltezzaImmagine = Img.Height

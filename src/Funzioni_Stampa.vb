@@ -63,7 +63,7 @@ Partial Class frmPrint
         If chkOpzioniProgetto.Checked Then
             Titolo(ResourcesLang(93))
             With Terminale
-                Voce("Terminale", .Nome) : Voce("Display", .Display) : Voce("X x Y", (.XMax + 1) & " x " & (.YMax + 1)) : Voce("Col x Row", .NumCols & " x " & .NumRows)
+                Voce("Terminale", .Nome) : Voce("Display", .Display) : Voce("X x Y", .XMax & " x " & .YMax) : Voce("Col x Row", .NumCols & " x " & .NumRows)
                 Voce("PLC", .Plc.ToString) : Voce(ResourcesLang(104), .Programmazione.ToString) : Voce(ResourcesLang(155), .MainCom) : Voce("COM", .Seriali)
                 Voce(ResourcesLang(17), String.Join(", ", Lingue))
             End With
@@ -177,7 +177,7 @@ Partial Class frmPrint
     ''' <summary>The current page or alarm (IdPag / IdAlr, SelectView) as the editor draws it, without grid.</summary>
     Private Sub AggiungiImmagine(ByVal Sfondo As Color)
         Dim Img As Bitmap = CType(MDIMain.DisegnaOggetti(Sfondo, Sfondo), Bitmap)
-        Elementi.Add(Img.Clone(New Rectangle(0, 0, Math.Min(Img.Width, CInt((Terminale.XMax + 1) * nZoom)), Math.Min(Img.Height, CInt((Terminale.YMax + 1) * nZoom))), Img.PixelFormat))
+        Elementi.Add(Img.Clone(New Rectangle(0, 0, Math.Min(Img.Width, CInt(Terminale.XMax * nZoom)), Math.Min(Img.Height, CInt(Terminale.YMax * nZoom))), Img.PixelFormat))
     End Sub
 
     Private Sub AggiungiMacro(ByVal Nome As String, ByVal P As StrutturaPulsante)

@@ -112,8 +112,8 @@ Partial Public Class frmMenuTendina
         Next
         Oggetto.KeyTouch = SelObj.KeyTouch
         Oggetto.Height = CalcolaAltezzaTesto(Oggetto.FontText, Oggetto.DimCarattere, 2) * CInt(Val(Mid(Oggetto.DimCarattere, 3, 1))) \ 2 + 4
-        Oggetto.Width = Terminale.XMax + 1 - Oggetto.X
-        If Oggetto.Y + Oggetto.Height > Terminale.YMax + 1 Then Oggetto.Y = Math.Max(Terminale.YMax + 1 - Oggetto.Height, 0)
+        Oggetto.Width = Terminale.XMax - Oggetto.X
+        If Oggetto.Y + Oggetto.Height > Terminale.YMax Then Oggetto.Y = Math.Max(Terminale.YMax - Oggetto.Height, 0)
         SalvaUndo(enumUndoRedo.Scelta, False)
         FlgOK = True
         Me.Close()

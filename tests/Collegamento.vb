@@ -100,14 +100,15 @@ Public Class Collegamento
         Return Fatto()
     End Function
 
-    ''' <summary>A file of the compile (plc.s20 by default) in the system folder: section Sezione of two S3 records of 16 bytes
+    ''' <summary>A file of the compile (by default the application: user.s20 for an interpreted ladder, else plc.s20) in the system folder: section Sezione of two S3 records of 16 bytes
     ''' at Base (bytes Primo, Primo+1 ...) and the end.</summary>
-    Private Shared Sub ScriviApplicazione(Optional Nome As String = "plc.s20", Optional Sezione As String = "Set_Up", Optional Base As Integer = &H40000, Optional Primo As Integer = 1)
+    Private Shared Sub ScriviApplicazione(Optional Nome As String = Nothing, Optional Sezione As String = "Set_Up", Optional Base As Integer = &H40000, Optional Primo As Integer = 1)
         Dim Righe As New List(Of String) From {Record("S0", {0, 0}.Concat(Sezione.Select(Function(C) AscW(C))).ToArray)}
         For Blocco As Integer = 0 To 1
             Righe.Add(Record("S3", {8, Base >> 16, 0, Blocco * 16}.Concat(Enumerable.Range(Blocco * 16 + Primo, 16)).ToArray))
         Next
         Righe.Add(Record("S7", {8, 4, 0, 0}))
+        Nome = If(Nome, If(Terminale.LadderInterpretato AndAlso Not Terminale.Versione_D, "user.s20", "plc.s20"))
         IO.File.WriteAllLines(SysDlcDirectory & Terminale.PathSys.Substring(0, Terminale.PathSys.LastIndexOf("\")).Replace("\", "/") & "/" & Nome, Righe)
     End Sub
 
@@ -396,7 +397,7 @@ Public Class Collegamento
         Progetto("KS_667", False, 1447)
         Programma.Lavoro = Sub()
                                ScriviApplicazione("pages.s20", "Pages", &H80000)
-                               ScriviApplicazione("plc.s20", "Pages", &H80000)                  ' the compile merges pages.s20 into plc.s20
+                               ScriviApplicazione(Nothing, "Pages", &H80000)                    ' the compile merges pages.s20 into the application
                                LogicPaint.My.MyProject.Forms.MDIMain.tsmInviaApplicazione.PerformClick()
                                LogicPaint.My.MyProject.Forms.MDIMain.tsmControlloPagine.PerformClick()
                                Dim Primo As Boolean = FlgOK

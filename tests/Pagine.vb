@@ -34,6 +34,7 @@ Public Class Pagine
         ' A form hidden and shown again within one step of the scenario gets answered again.
         AddHandler F.VisibleChanged, Sub() If Not F.Visible Then F.Tag = Nothing
         If TypeOf F Is LogicPaint.frmInputTesto Then DirectCast(F, LogicPaint.frmInputTesto).txtTesto.Text = Testo
+        If TypeOf F Is LogicPaint.frmMenuTendina Then DirectCast(F, LogicPaint.frmMenuTendina).txtTitolo1.Text = Testo
         If TypeOf F Is LogicPaint.frmVariabile Then
             Dim V = DirectCast(F, LogicPaint.frmVariabile)
             If V.txtIndirizzoVar.Visible AndAlso V.txtIndirizzoVar.Text = "" Then V.txtIndirizzoVar.Text = "10"
@@ -175,6 +176,141 @@ Public Class Pagine
                                M.tsmToolRettangoloVuoto.PerformClick() : Trascina(20, 20, 60, 40)
                                Dim O = Oggetti()(0)
                                Programma.Ris("tela", M.picPagineGraph.Width & "x" & M.picPagineGraph.Height & " " & O.Tipo & ":" & O.X & "," & O.Y & "," & O.Width & "," & O.Height)
+                           End Sub
+    End Sub
+
+    ''' <summary>On a 65536-colour terminal the foreground colour picked in the colour table draws the next
+    ''' object: a filled rectangle in pure red (RGB565 F800, row 248 of the table).</summary>
+    <Fact>
+    Public Sub PaginaAColoriDisegnaColColoreScelto()
+        Dim R = Programma.Esegui(AddressOf ScenarioColori)
+        Assert.Equal("7 FFFF0000 FFFF0000", R("rosso"))
+    End Sub
+
+    Public Shared Sub ScenarioColori()
+        Programma.NuovoProgetto("KS_667")
+        Programma.Gestori.Add(Function(F)
+                                  If Not TypeOf F Is LogicPaint.frmScelta65536Colori Then Return False
+                                  Dim C = DirectCast(F, LogicPaint.frmScelta65536Colori)
+                                  If Not C.dgvColori.Visible Then C.btnMoreColors.PerformClick()
+                                  C.dgvColori.CurrentCell = C.dgvColori(0, 248)
+                                  C.btnOK.PerformClick()
+                                  Return True
+                              End Function)
+        Programma.Lavoro = Sub()
+                               Dim M = LogicPaint.My.MyProject.Forms.MDIMain
+                               Mouse(M.lblForeColor, "OnMouseClick", 5, 5)
+                               M.tsmToolRettangoloPieno.PerformClick() : Trascina(40, 40, 100, 80)
+                               Dim Img = DirectCast(M.picPagineGraph.Image, Bitmap)
+                               Programma.Ris("rosso", Oggetti()(0).Tipo & " " & Oggetti()(0).ForeColor.ToArgb.ToString("X") & " " & Img.GetPixel(CInt(70 * nZoom), CInt(60 * nZoom)).ToArgb.ToString("X"))
+                           End Sub
+    End Sub
+
+    ''' <summary>The drop-down menu tool (KS_667) places one menu bar across the page at the click row, with
+    ''' the title typed; a second one on the same page is refused; a double-click edits the title.</summary>
+    <Fact>
+    Public Sub MenuATendinaUnoPerPaginaEModificabile()
+        Dim R = Programma.Esegui(AddressOf ScenarioMenuTendina)
+        Assert.Equal("22 0,96,320 ALFA", R("menu"))
+        Assert.Contains("menu a tendina!", R("visti"))
+        Assert.Equal("1 BETA", R("modificato"))
+    End Sub
+
+    Public Shared Sub ScenarioMenuTendina()
+        Programma.NuovoProgetto("KS_667")
+        Programma.Gestori.Add(AddressOf Rispondi)
+        Programma.Lavoro = Sub()
+                               Dim M = LogicPaint.My.MyProject.Forms.MDIMain
+                               Testo = "ALFA" : M.rbMenuTendina.Checked = True : Trascina(50, 100, 50, 100)
+                               Dim O = Oggetti()(0)
+                               Programma.Ris("menu", O.Tipo & " " & O.X & "," & O.Y & "," & O.Width & " " & O.ItemMenuTendina(0).TextMenu(SelLang))
+                               Trascina(50, 150, 50, 150)
+                               M.rbCursore.Checked = True : Testo = "BETA"
+                               For Each Evento In {"OnMouseDown", "OnMouseUp", "OnMouseDoubleClick"}
+                                   Mouse(M.picPagineGraph, Evento, CInt((O.X + 20) * nZoom), CInt((O.Y + 4) * nZoom))
+                               Next
+                               Programma.Ris("modificato", Oggetti().Count & " " & Oggetti()(0).ItemMenuTendina(0).TextMenu(SelLang))
+                           End Sub
+    End Sub
+
+    ''' <summary>Cross references list the variable placed on page 0 (name, page).</summary>
+    <Fact>
+    Public Sub RiferimentiIncrociatiElencanoLaVariabileSullaPagina()
+        Dim R = Programma.Esegui(AddressOf ScenarioRiferimenti)
+        Assert.Contains("VAR_A|0", R("righe"))
+    End Sub
+
+    Public Shared Sub ScenarioRiferimenti()
+        Programma.NuovoProgetto("GTS_240")
+        Programma.Gestori.Add(Function(F)
+                                  If Not TypeOf F Is LogicPaint.frmRiferimenti Then Return False
+                                  Dim G = DirectCast(F, LogicPaint.frmRiferimenti).dgvRiferimenti
+                                  Programma.Ris("righe", String.Join(" ", G.Rows.Cast(Of DataGridViewRow).Select(Function(Rg) String.Join("|", Rg.Cells.Cast(Of DataGridViewCell).Skip(3).Take(2).Select(Function(C) C.Value)))))
+                                  F.Close()
+                                  Return True
+                              End Function)
+        Programma.Gestori.Add(AddressOf Rispondi)
+        Programma.Lavoro = Sub()
+                               Dim M = LogicPaint.My.MyProject.Forms.MDIMain
+                               Testo = "VAR_A" : M.btnAggiungiVar.PerformClick()
+                               M.tsmToolVariabile.PerformClick() : Trascina(50, 25, 50, 25)
+                               M.tsmRiferimentiIncrociati.PerformClick()
+                           End Sub
+    End Sub
+
+    ''' <summary>Print preview renders the project pages (Mono needs a CUPS queue, else "No printers are installed").</summary>
+    <Fact>
+    Public Sub AnteprimaDiStampaMostraLePagine()
+        Process.Start("sh", "-c ""LC_ALL=C lpstat -r | grep -q 'is running' || /usr/sbin/cupsd; sleep 1; lpstat -d | grep -q PDF || " &
+                      "{ lpadmin -p PDF -v cups-pdf:/ -P /usr/share/ppd/cups-pdf/CUPS-PDF_opt.ppd -E; lpadmin -d PDF; }""").WaitForExit()
+        Dim R = Programma.Esegui(AddressOf ScenarioStampa)
+        Assert.True(CInt(R("pagine")) >= 2, R("pagine") & " " & R("visti"))
+    End Sub
+
+    Public Shared Sub ScenarioStampa()
+        Programma.NuovoProgetto("GTS_240")
+        Dim Pagine As Integer
+        Programma.Gestori.Add(Function(F)
+                                  If Not TypeOf F Is LogicPaint.frmPrint Then Return False
+                                  Dim P = DirectCast(F, LogicPaint.frmPrint)
+                                  AddHandler P.PrintDocument.PrintPage, Sub() Pagine += 1
+                                  P.btnAnteprima.PerformClick()
+                                  F.Close()
+                                  Return True
+                              End Function)
+        Programma.Lavoro = Sub()
+                               Dim M = LogicPaint.My.MyProject.Forms.MDIMain
+                               M.tsmToolRettangoloPieno.PerformClick() : Trascina(10, 10, 60, 30)
+                               M.tsmStampa.PerformClick()
+                               Programma.Ris("pagine", Pagine)
+                           End Sub
+    End Sub
+
+    ''' <summary>Auto-link refuses a project of one page; with two pages it sets the chosen keys to change page:
+    ''' the increment key of page 0 goes to page 1, the decrement key of page 1 back to page 0.</summary>
+    <Fact>
+    Public Sub AutoLinkCollegaLePagine()
+        Dim R = Programma.Esegui(AddressOf ScenarioAutoLink)
+        Assert.Equal("Il progetto deve contenere almeno due pagine! MAC_PAGE 1 MAC_PAGE 0", R("link"))
+    End Sub
+
+    Public Shared Sub ScenarioAutoLink()
+        Programma.NuovoProgetto("VTM_804")
+        Programma.Gestori.Add(Function(F)
+                                  If Not TypeOf F Is LogicPaint.frmLink Then Return False
+                                  Dim L = DirectCast(F, LogicPaint.frmLink)
+                                  L.cmbIncrementoPagina.SelectedIndex = 0 : L.cmbDecrementoPagina.SelectedIndex = 1
+                                  L.cmbPaginaIniziale.SelectedIndex = 0 : L.cmbPaginaFinale.SelectedIndex = 1
+                                  L.btnOK.PerformClick()
+                                  Return True
+                              End Function)
+        Programma.Lavoro = Sub()
+                               Dim M = LogicPaint.My.MyProject.Forms.MDIMain
+                               M.tsbAutoLink.PerformClick()
+                               Dim Rifiuto = Programma.Visti.Last()
+                               M.tsbAggiungi.PerformClick() : M.tsbAutoLink.PerformClick()
+                               Dim P0 = PaginaText(0).Pulsanti(0), P1 = PaginaText(1).Pulsanti(1)
+                               Programma.Ris("link", Rifiuto & " " & P0.Macro(0) & " " & P0.PaginaDATA(0) & " " & P1.Macro(0) & " " & P1.PaginaDATA(0))
                            End Sub
     End Sub
 
