@@ -96,7 +96,7 @@ Partial Public Class MDIMain
     Private Sub ToolStrumenti_Click(ByVal sender As Object, ByVal e As EventArgs) Handles tsmToolCursore.Click, tsmToolCancella.Click, tsmToolTesto.Click, tsmToolLinea.Click, _
         tsmToolCerchioVuoto.Click, tsmToolCerchioPieno.Click, tsmToolRettangoloVuoto.Click, tsmToolRettangoloPieno.Click, tsmToolRettangoloArrotondatoVuoto.Click, tsmToolRettangoloArrotondatoPieno.Click, _
         tsmToolCornice.Click, tsmToolVariabile.Click, tsmToolImmagine.Click, tsmToolListaImmagini.Click, tsmToolHIstogramma.Click, tsmToolVIstogramma.Click, tsmToolGrafico.Click, tsmToolPulsanteTouch.Click, _
-        tsmToolTachimetro.Click, tsmToolSlide.Click, tsmToolMenu.Click, tsmToolQuadrante.Click
+        tsmToolTachimetro.Click, tsmToolSlide.Click, tsmToolMenu.Click, tsmToolQuadrante.Click, tsmToolMenuTendina.Click
         Dim ToolItem As ToolStripMenuItem = CType(sender, ToolStripMenuItem)
 
         ' A menu item with no Tag converts to 0, the cursor tool.
