@@ -10,7 +10,7 @@ Public Class Collegamento
     Private Shared ReadOnly Latin1 As Encoding = Encoding.GetEncoding(28591)
     Private ReadOnly Uscita As Action(Of Byte())
     Private ReadOnly Buffer As New List(Of Byte)
-    Private Modo As Integer                                  ' 0 frames, 1 waiting for the lone STX (after SYS/GOD/PAG), 2 raw packets
+    Private Modo As Integer                                  ' 0 frames, 1 waiting for the lone STX (after SYS/GOD/PAG), 2 raw packets, 3-4 ROM boot loaders (Boot.vb)
     Private Destinazione As SortedDictionary(Of Long, Byte)  ' memory of the raw packets
     Private InSistema As Boolean                             ' after "boot" the records are operating system
 
@@ -26,7 +26,7 @@ Public Class Collegamento
 
     Public Sub Ricevi(ByVal Dati As Byte(), ByVal N As Integer)
         For i As Integer = 0 To N - 1 : Buffer.Add(Dati(i)) : Next
-        If Modo = 2 Then Return
+        If CaricatoreRom() OrElse Modo = 2 Then Return
         Do
             Dim I As Integer = Buffer.IndexOf(STX)
             If I < 0 Then Buffer.Clear() : Return
