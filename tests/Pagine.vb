@@ -153,6 +153,11 @@ Public Class Pagine
         Programma.NuovoProgetto("VTM_804")
         Programma.Lavoro = Sub()
                                Dim M = LogicPaint.My.MyProject.Forms.MDIMain
+                               ' Keys reach the text page while its input box has the focus, as after a click on the display.
+                               Dim Limite As Date = Now.AddSeconds(5)
+                               Do Until M.txtFocus.Focused OrElse Now > Limite
+                                   M.Activate() : M.txtFocus.Focus() : Application.DoEvents()
+                               Loop
                                For Each C As Char In "Ok"
                                    M.GetType().GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(M, {New KeyPressEventArgs(C)})
                                Next
@@ -311,6 +316,125 @@ Public Class Pagine
                                M.tsbAggiungi.PerformClick() : M.tsbAutoLink.PerformClick()
                                Dim P0 = PaginaText(0).Pulsanti(0), P1 = PaginaText(1).Pulsanti(1)
                                Programma.Ris("link", Rifiuto & " " & P0.Macro(0) & " " & P0.PaginaDATA(0) & " " & P1.Macro(0) & " " & P1.PaginaDATA(0))
+                           End Sub
+    End Sub
+
+    ''' <summary>Page options: an empty name is refused; a name, the password flag and the bell bottom right are kept
+    ''' (attributes 1 + 48).</summary>
+    <Fact>
+    Public Sub OpzioniPaginaNomeEAttributi()
+        Dim R = Programma.Esegui(AddressOf ScenarioOpzioniPagina)
+        Assert.Equal("HOME 49", R("pagina"))
+        Assert.Contains("nome", R("visti"))
+    End Sub
+
+    Public Shared Sub ScenarioOpzioniPagina()
+        Programma.NuovoProgetto("GTS_240")
+        Programma.Gestori.Add(Function(F)
+                                  If Not TypeOf F Is LogicPaint.frmOpzioniPagina Then Return False
+                                  Dim O = DirectCast(F, LogicPaint.frmOpzioniPagina)
+                                  O.txtNomePagina.Text = "" : O.btnOK.PerformClick()
+                                  O.txtNomePagina.Text = "HOME" : O.chkPassword.Checked = True : O.chkForzaLed.Checked = False : O.rbBassoDX.Checked = True
+                                  O.btnOK.PerformClick()
+                                  Return True
+                              End Function)
+        Programma.Lavoro = Sub()
+                               LogicPaint.My.MyProject.Forms.MDIMain.tsbOpzioniPagina.PerformClick()
+                               Programma.Ris("pagina", PaginaGraph(IdPag).NomePagina & " " & PaginaGraph(IdPag).Attributi)
+                           End Sub
+    End Sub
+
+    ''' <summary>The touch-button tool opens the macro editor for the dragged key; its macro stays on the button.</summary>
+    <Fact>
+    Public Sub PulsanteTouchConMacro()
+        Dim R = Programma.Esegui(AddressOf ScenarioTouch)
+        Assert.Equal("17:20,20,60,30 MAC_PAGE 1", R("pulsante"))
+    End Sub
+
+    Public Shared Sub ScenarioTouch()
+        Programma.NuovoProgetto("GTS_240")
+        Programma.Gestori.Add(Function(F)
+                                  If Not TypeOf F Is LogicPaint.frmMacroPulsante Then Return False
+                                  Dim M = DirectCast(F, LogicPaint.frmMacroPulsante)
+                                  M.cmbMacroP.SelectedItem = "MAC_PAGE" : M.txtPaginaDATAP.Text = "1"
+                                  M.btnOK.PerformClick()
+                                  Return True
+                              End Function)
+        Programma.Lavoro = Sub()
+                               Dim M = LogicPaint.My.MyProject.Forms.MDIMain
+                               M.tsbAggiungi.PerformClick()
+                               M.tsmToolPulsanteTouch.PerformClick() : Trascina(20, 20, 80, 50)
+                               Dim O = Oggetti().Last()
+                               Programma.Ris("pulsante", O.Tipo & ":" & O.X & "," & O.Y & "," & O.Width & "," & O.Height & " " & If(O.KeyTouch.Count > 0, O.KeyTouch(0).Macro(0) & " " & O.KeyTouch(0).PaginaDATA(0), "-"))
+                           End Sub
+    End Sub
+
+    ''' <summary>Fixed symbols: after Yes the system operands get their names from Languages\Simb_Fissi_ITA.txt.</summary>
+    <Fact>
+    Public Sub SimboliciFissi()
+        Dim R = Programma.Esegui(AddressOf ScenarioFissi)
+        Assert.Equal("INIT_ENCODER", R("fisso"))
+    End Sub
+
+    Public Shared Sub ScenarioFissi()
+        Programma.NuovoProgetto("GTS_240")
+        Programma.Gestori.Add(AddressOf Rispondi)
+        Programma.Lavoro = Sub()
+                               Dim M = LogicPaint.My.MyProject.Forms.MDIMain
+                               ElencoOperandi(IdOperandi("SYS_03")).Simbolico = ""
+                               M.tsmImpostaSimboliciFissi.PerformClick()
+                               Programma.Ris("fisso", ElencoOperandi(IdOperandi("SYS_03")).Simbolico)
+                           End Sub
+    End Sub
+
+    ''' <summary>Graphic alarms: a rectangle drawn on an added alarm belongs to it, and alarm options rename it.</summary>
+    <Fact>
+    Public Sub AllarmeGraficoDisegnoEOpzioni()
+        Dim R = Programma.Esegui(AddressOf ScenarioAllarmeGrafico)
+        Assert.Equal("6 ALLARME1", R("grafico"))
+    End Sub
+
+    Public Shared Sub ScenarioAllarmeGrafico()
+        Programma.NuovoProgetto("GTS_240")
+        Programma.Gestori.Add(Function(F)
+                                  If Not TypeOf F Is LogicPaint.frmOpzioniPagina Then Return False
+                                  Dim O = DirectCast(F, LogicPaint.frmOpzioniPagina)
+                                  O.txtNomePagina.Text = "ALLARME1" : O.btnOK.PerformClick()
+                                  Return True
+                              End Function)
+        Programma.Lavoro = Sub()
+                               Dim M = LogicPaint.My.MyProject.Forms.MDIMain
+                               PagineAllarmiPLC(1)
+                               M.tsbAggiungi.PerformClick()
+                               Programma.Ris("numero", AllarmeGraph.Count & " " & IdAlr)
+                               M.tsmToolRettangoloVuoto.PerformClick() : Trascina(30, 30, 60, 50)
+                               M.tsbOpzioniPagina.PerformClick()
+                               Dim A = AllarmeGraph(IdAlr)
+                               Programma.Ris("grafico", If(A.Oggetto.Count > 0, A.Oggetto(0).Tipo.ToString, "-") & " " & A.NomeAllarme)
+                           End Sub
+    End Sub
+
+    ''' <summary>A click selects an object; the width typed in its properties dialog is applied.</summary>
+    <Fact>
+    Public Sub ProprietaLarghezza()
+        Dim R = Programma.Esegui(AddressOf ScenarioProprieta)
+        Assert.Equal("80", R("larghezza"))
+    End Sub
+
+    Public Shared Sub ScenarioProprieta()
+        Programma.NuovoProgetto("GTS_240")
+        Programma.Gestori.Add(Function(F)
+                                  If Not TypeOf F Is LogicPaint.frmProprieta Then Return False
+                                  Dim P = DirectCast(F, LogicPaint.frmProprieta)
+                                  P.txtLarghezzaG.Text = "80" : P.btnOK.PerformClick()
+                                  Return True
+                              End Function)
+        Programma.Lavoro = Sub()
+                               Dim M = LogicPaint.My.MyProject.Forms.MDIMain
+                               M.tsmToolRettangoloVuoto.PerformClick() : Trascina(10, 10, 50, 30)
+                                                              M.tsmToolCursore.PerformClick() : Trascina(12, 12, 12, 12)
+                               M.btnLarghezzaG.PerformClick()
+                               Programma.Ris("larghezza", Oggetti()(0).Width)
                            End Sub
     End Sub
 
