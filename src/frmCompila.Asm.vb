@@ -92,6 +92,9 @@ Partial Public Class frmCompila
             With FileWriter
                 .WriteLine("       .h8300s")
                 .WriteLine("       .section .text")
+                ' Etichetta della sezione (come "Fonts" in fonts.asm): la trasmissione riconosce l'applicazione dal record che la contiene
+                .WriteLine("       .ASCII  ""Set_Up""")
+                .WriteLine("       .ORG    0x0010")
                 ' Costanti dei record: codici da Settings.cfg, flag dei modi di lettura/scrittura
                 For Each Sezione As String In {"Wide", "Protocolli", "Parita"}
                     For Each Kv As KeyValuePair(Of String, String) In LeggiSezioneSettings(Sezione)

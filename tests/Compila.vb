@@ -146,21 +146,7 @@ Public Class Compila
 
     Public Shared Sub ScenarioHtml()
         Programma.NuovoProgetto("KS_667")
-        Programma.Gestori.Add(Function(F)
-                                  If TypeOf F Is LogicPaint.frmNumTabHTML Then
-                                      Dim H = DirectCast(F, LogicPaint.frmNumTabHTML)
-                                      H.btnModificaTab_0.PerformClick()
-                                      H.btnCrea.PerformClick()
-                                      H.btnEsci.PerformClick()
-                                  ElseIf TypeOf F Is LogicPaint.frmCreaPagineHTML Then
-                                      Dim C = DirectCast(F, LogicPaint.frmCreaPagineHTML)
-                                      C.txtTitoloHTML.Text = "Caldaia nord"
-                                      C.btnEsci.PerformClick()
-                                  Else
-                                      Return Rispondi(F, DialogResult.Yes)
-                                  End If
-                                  Return True
-                              End Function)
+        Programma.Gestori.Add(AddressOf PagineHtml)
         Programma.Lavoro = Sub()
                                Dim S20 As String = Path.Combine(WorkDirectory, "Html", "Obj", "fsdata.s20")
                                File.Delete(S20)
@@ -172,9 +158,127 @@ Public Class Compila
                            End Sub
     End Sub
 
-    ''' <summary>Compile and send over TCP (KS_667): the compiled application reaches the stand-in terminal's flash.</summary>
-    <Fact(Skip:="the send of the compiled user.s20 stops on a disposed NetworkStream (link side, frmTrasmetti)")>
+    ''' <summary>Compile and send over TCP (KS_667): the compiled application (user.s20, led by its Set_Up record) reaches
+    ''' the stand-in terminal's flash, and the page check that follows passes.</summary>
+    <Fact>
     Public Sub CompilaEInviaAlTerminale()
+        Dim R = ConTerminale(AddressOf ScenarioCompilaInvia)
+        Assert.Equal("True", R("ok"))
+        Assert.StartsWith("08040000|5365745F5570", R("compilato"))
+        Assert.Equal(R("compilato"), R("flash"))
+    End Sub
+
+    Public Shared Sub ScenarioCompilaInvia()
+        ProgettoRemoto()
+        Programma.Gestori.Add(Function(F) Rispondi(F, DialogResult.No))
+        Programma.Lavoro = Sub()
+                               MDIMain.tsbCompilaInvia.PerformClick()
+                               Programma.Ris("ok", FlgOK)
+                               PrimoRecord(Path.Combine(SysDlcDirectory, "KS_667", "user.s20"))
+                           End Sub
+    End Sub
+
+    ''' <summary>HTML pages created and compiled, then sent over TCP (FlgTx=6): the stand-in's flash holds fsdata.s20.</summary>
+    <Fact>
+    Public Sub PagineHtmlInviateAlTerminale()
+        Dim R = ConTerminale(AddressOf ScenarioHtmlInvia)
+        Assert.Equal("True", R("ok"))
+        Assert.Equal(R("compilato"), R("flash"))
+    End Sub
+
+    Public Shared Sub ScenarioHtmlInvia()
+        ProgettoRemoto()
+        Programma.Gestori.Add(AddressOf PagineHtml)
+        Programma.Lavoro = Sub()
+                               MDIMain.tsmCreaPagineHTML.PerformClick()
+                               MDIMain.tsmCompilaPagineHTML.PerformClick()
+                               MDIMain.tsmTxPagineHTML.PerformClick()
+                               Programma.Ris("ok", FlgOK)
+                               PrimoRecord(Path.Combine(WorkDirectory, "Html", "Obj", "fsdata.s20"))
+                           End Sub
+    End Sub
+
+    ''' <summary>Font manager, Send fonts [F1] over the serial link (KS_667): the fonts compiled by go_font.bat reach the
+    ''' stand-in's flash (the font area at 080E0000, led by the Fonts record), after the user confirms the fonts question.</summary>
+    <Fact>
+    Public Sub InviaFontAlTerminale()
+        Dim R = ConTerminale(AddressOf ScenarioFont)
+        Assert.Equal("True", R("ok"))
+        Assert.StartsWith("080E0000|466F6E7473", R("compilato"))
+        Assert.Equal(R("compilato"), R("flash"))
+    End Sub
+
+    Public Shared Sub ScenarioFont()
+        ProgettoRemoto(False)
+        Programma.Gestori.Add(Function(F)
+                                  Dim G = TryCast(F, LogicPaint.frmGestioneFont)
+                                  If G Is Nothing Then Return Rispondi(F, DialogResult.Yes)
+                                  ' The manager also opens when the project is made: closed there, answered again from the menu
+                                  If Programma.Visti.Where(Function(V) V = G.Name).Count = 1 Then G.Tag = Nothing Else G.btnInviaFont.PerformClick() : Programma.Ris("ok", FlgOK)
+                                  G.btnEsci.PerformClick()
+                                  Return True
+                              End Function)
+        Programma.Lavoro = Sub()
+                               MDIMain.tsmGestioneFont.PerformClick()
+                               PrimoRecord(Path.Combine(SysDlcDirectory, "KS_667", "user_font.s20"))
+                           End Sub
+    End Sub
+
+    ''' <summary>Input simulator over TCP (KS_667): INP_00 driven by the simulator, on in step 1; Start compiles with the
+    ''' step table in simul.asm and sends the program, whose SIMULATION table the stand-in's flash then holds; the debugger opens.</summary>
+    <Fact>
+    Public Sub SimulatoreInviaLaTabella()
+        Dim R = ConTerminale(AddressOf ScenarioSimulatore)
+        Assert.Equal("True|True", R("ok"))
+        Assert.Equal("0001|0000000100000000", R("simulazione"))
+    End Sub
+
+    Public Shared Sub ScenarioSimulatore()
+        ProgettoRemoto()
+        Programma.Gestori.Add(Function(F)
+                                  If TypeOf F Is LogicPaint.frmDebug Then Programma.Ris("debug", True) : F.Close() : Return True
+                                  If Not TypeOf F Is LogicPaint.frmSimul Then Return Rispondi(F, DialogResult.No)
+                                  Dim Griglia = F.Controls.OfType(Of DataGridView).First()
+                                  Griglia(1, 0).Value = True : Griglia(3, 0).Value = True
+                                  Dim Pulsanti = F.Controls.OfType(Of FlowLayoutPanel).First().Controls.OfType(Of Button)
+                                  Pulsanti.Last().PerformClick()                  ' Start
+                                  Programma.Ris("ok", FlgOK & "|" & Programma.Visti.Contains("frmDebug"))
+                                  Pulsanti.First().PerformClick()                 ' Close
+                                  Return True
+                              End Function)
+        Programma.Lavoro = Sub()
+                               MDIMain.tsmSimulatore.PerformClick()
+                               Dim Mappa As String = File.ReadAllText(Path.Combine(SysDlcDirectory, "KS_667", "plc.map"))
+                               Dim Indirizzo As String = Regex.Match(Mappa, "0x0*([0-9a-f]{8})\s+SIMUL_CFG").Groups(1).Value.ToUpper
+                               FlgRemote = True
+                               LogicPaint.SerRem.ConnessioneRemota(False)
+                               ' SIMUL_CFG: inputs, steps, masks of 000..063 (the first holds the driven inputs), then SIMULATION, a word per step
+                               Dim Maschera As String = Chiedi("00q" & (Convert.ToInt64(Indirizzo, 16) + 4).ToString("X8") & "01")
+                               Dim Passi As String = Chiedi("00q" & (Convert.ToInt64(Indirizzo, 16) + 12).ToString("X8") & "04")
+                               LogicPaint.SerRem.ChiudiCom()
+                               Programma.Ris("simulazione", Maschera & "|" & Passi)
+                           End Sub
+    End Sub
+
+    ''' <summary>Answers the HTML dialogs: table 0 edited with the title "Caldaia nord" and created; message boxes get Yes.</summary>
+    Private Shared Function PagineHtml(F As Form) As Boolean
+        If TypeOf F Is LogicPaint.frmNumTabHTML Then
+            Dim H = DirectCast(F, LogicPaint.frmNumTabHTML)
+            H.btnModificaTab_0.PerformClick()
+            H.btnCrea.PerformClick()
+            H.btnEsci.PerformClick()
+        ElseIf TypeOf F Is LogicPaint.frmCreaPagineHTML Then
+            Dim C = DirectCast(F, LogicPaint.frmCreaPagineHTML)
+            C.txtTitoloHTML.Text = "Caldaia nord"
+            C.btnEsci.PerformClick()
+        Else
+            Return Rispondi(F, DialogResult.Yes)
+        End If
+        Return True
+    End Function
+
+    ''' <summary>Parent side: runs the scenario with the stand-in terminal up on a free port (LP_PORTA), then stops it.</summary>
+    Private Shared Function ConTerminale(Scenario As Action) As Dictionary(Of String, String)
         Dim L As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
         L.Start() : Dim Porta As Integer = CType(L.LocalEndpoint, Net.IPEndPoint).Port : L.Stop()
         Dim Cartella As String = Path.GetDirectoryName(Reflection.Assembly.GetExecutingAssembly().Location)
@@ -183,42 +287,47 @@ Public Class Compila
             Try
                 Assert.StartsWith("terminal", T.StandardOutput.ReadLine())
                 Environment.SetEnvironmentVariable("LP_PORTA", Porta.ToString)
-                Dim R = Programma.Esegui(AddressOf ScenarioCompilaInvia, 200)
-                Assert.Equal("True", R("ok"))
-                Assert.Equal(R("compilato"), R("flash"))
+                Return Programma.Esegui(Scenario, 200)
             Finally
                 T.Kill()
             End Try
         End Using
-    End Sub
+    End Function
 
-    Public Shared Sub ScenarioCompilaInvia()
+    ''' <summary>Child side: a new KS_667 project whose terminal address is the stand-in's, sent over TCP (else over COM1,
+    ''' the stand-in's pty); the program's compile and transfer windows run to their end.</summary>
+    Private Shared Sub ProgettoRemoto(Optional Remoto As Boolean = True)
         Programma.Gestori.Add(Function(F)
                                   Dim O = TryCast(F, LogicPaint.frmOpzioniProgetto)
                                   If O Is Nothing Then Return False
                                   O.txtIPAddr0.Text = "127" : O.txtIPAddr1.Text = "0" : O.txtIPAddr2.Text = "0" : O.txtIPAddr3.Text = "1"
                                   O.txtPorta.Text = Environment.GetEnvironmentVariable("LP_PORTA")
                                   O.btnOK.PerformClick()
-                                  LogicPaint.My.MySettings.Default.SerRem = True
+                                  LogicPaint.My.MySettings.Default.SerRem = Remoto
+                                  LogicPaint.My.MySettings.Default.PortaComPC = 0
                                   Return True
                               End Function)
         Programma.NuovoProgetto("KS_667")
         Programma.Gestori.Add(Function(F) TypeOf F Is LogicPaint.frmCompila OrElse TypeOf F Is LogicPaint.frmTrasmetti OrElse TypeOf F Is LogicPaint.frmWait)
-        Programma.Gestori.Add(Function(F) Rispondi(F, DialogResult.No))
-        Programma.Lavoro = Sub()
-                               MDIMain.tsbCompilaInvia.PerformClick()
-                               Programma.Ris("ok", FlgOK)
-                               Dim Plc As String = Path.Combine(SysDlcDirectory, "KS_667", "plc.s20")
-                               Programma.Ris("compilato", File.ReadAllLines(Plc).First(Function(X) X.StartsWith("S3")).Substring(12, 32))
-                               FlgRemote = True
-                               ServerAddress = "127.0.0.1" : PortNumber = CInt(Environment.GetEnvironmentVariable("LP_PORTA"))
-                               LogicPaint.SerRem.ConnessioneRemota(False)
-                               Dim Comando As String = "00q0804000010"
-                               Dim Risposta As String = LogicPaint.SerRem.SendString(ChrW(2) & Comando & LogicPaint.SerRem.CalcolaCheck(Comando) & ChrW(3))
-                               LogicPaint.SerRem.ChiudiCom()
-                               Programma.Ris("flash", If(Risposta.Length >= 4, Risposta.Substring(1, Risposta.Length - 4), Risposta))
-                           End Sub
     End Sub
+
+    ''' <summary>Reports the address and data of the first S3 record of File ("compilato") and the same words read back from
+    ''' the stand-in's flash over TCP ("flash").</summary>
+    Private Shared Sub PrimoRecord(Nome As String)
+        Dim Rec As String = File.ReadAllLines(Nome).First(Function(X) X.StartsWith("S3"))
+        Dim Dati As String = Rec.Substring(12, (Rec.Length - 14) And Not 3)
+        Programma.Ris("compilato", Rec.Substring(4, 8) & "|" & Dati)
+        FlgRemote = True
+        LogicPaint.SerRem.ConnessioneRemota(False)
+        Programma.Ris("flash", Rec.Substring(4, 8) & "|" & Chiedi("00q" & Rec.Substring(4, 8) & (Dati.Length \ 4).ToString("X2")))
+        LogicPaint.SerRem.ChiudiCom()
+    End Sub
+
+    ''' <summary>Sends a frame on the open TCP link through the program's SendString and returns the reply's payload.</summary>
+    Private Shared Function Chiedi(Comando As String) As String
+        Dim Risposta As String = LogicPaint.SerRem.SendString(ChrW(2) & Comando & LogicPaint.SerRem.CalcolaCheck(Comando) & ChrW(3))
+        Return If(Risposta.Length >= 4, Risposta.Substring(1, Risposta.Length - 4), Risposta)
+    End Function
 
     Private Shared ReadOnly Property MDIMain As LogicPaint.MDIMain
         Get

@@ -126,7 +126,7 @@ Public Class Collegamento
                     Select Case Cmd.Substring(0, 1)
                         Case "d" : Ok = Parole(Convert.ToInt32(A.Substring(A.Length - 2), 16), Function(i) LeggiRegistro(Convert.ToInt32(A.Substring(0, A.Length - 2), 16) + i))
                         Case "e" : Ok = Parole(Convert.ToInt32(A.Substring(4, 2), 16), Function(i) EEprom(Convert.ToInt32(A.Substring(0, 4), 16) + i))
-                        Case "f" : Ok = Parole(Convert.ToInt32(A.Substring(8, 2), 16), Function(i) Parola(Pagine, Convert.ToInt64(A.Substring(0, 8), 16) + 2 * i))
+                        Case "f" : Ok = Parole(Convert.ToInt32(A.Substring(8, 2), 16), Function(i) ParolaPagine(Convert.ToInt64(A.Substring(0, 8), 16) + 2 * i))
                         Case "q" : Ok = Parole(Convert.ToInt32(A.Substring(8, 2), 16), Function(i) ParolaFlash(Convert.ToInt64(A.Substring(0, 8), 16) + 2 * i))
                         Case "D", "E"                             ' address of 4 hex digits, 5 for the RTF words from 1000000
                             Dim LA As Integer = 4 + A.TrimEnd(EOT).Length Mod 4
@@ -163,6 +163,11 @@ Public Class Collegamento
     ''' <summary>A word of the flash: the operating system where it was written, else the application.</summary>
     Private Function ParolaFlash(ByVal Addr As Long) As Integer
         Return Parola(If(Sistema.ContainsKey(Addr), Sistema, Flash), Addr)
+    End Function
+
+    ''' <summary>A word of the pages: the pages memory where written, else the flash (pages linked into the flash, sent with the application).</summary>
+    Private Function ParolaPagine(ByVal Addr As Long) As Integer
+        Return Parola(If(Pagine.ContainsKey(Addr), Pagine, Flash), Addr)
     End Function
 
     ''' <summary>Stores the data of an S1/S2/S3 record at its address; other records carry no data to keep.</summary>
