@@ -337,22 +337,27 @@ Public Class Opzioni
 
     ' ---- 57. UI language ----
 
-    ''' <summary>Only Italiano.txt ships: choosing English shows the program's own "file not found" box and keeps the
-    ''' Italian texts; the choice is still saved, and Italian loads again.</summary>
+    ''' <summary>English and Italian, chosen in the language menu, relabel the menus and the status strip from their own
+    ''' file and are saved in My.Settings.LinguaPC; Polish and German (menu items hidden by the designer) load from the
+    ''' saved setting as at a start.</summary>
     <Fact>
-    Public Sub LinguaMancanteTieneItaliano()
+    Public Sub OgniLinguaRinominaIMenu()
         Dim R = Programma.Esegui(AddressOf ScenarioLingua)
-        Assert.Contains("Languages\Inglese.txt' does not exists!", R("visti"))
-        Assert.Equal("1|True|Nuovo|Italiano", R("inglese"))
-        Assert.Equal("0|True|Nuovo", R("italiano"))
+        Assert.Equal("&New|English|1;&Nowy|Polski|2;&Neu|Deutsch|3;&Nuovo|Italiano|0", R("lingue"))
     End Sub
 
     Public Shared Sub ScenarioLingua()
         Progetto("GTS_240", Sub()
-                                Menu(M.tsmInglese)
-                                Programma.Ris("inglese", LogicPaint.My.MySettings.Default.LinguaPC & "|" & M.tsmInglese.Checked & "|" & ResourcesLang(0) & "|" & M.tssLinguaPC.Text)
-                                Menu(M.tsmItaliano)
-                                Programma.Ris("italiano", LogicPaint.My.MySettings.Default.LinguaPC & "|" & (M.tsmItaliano.Checked And Not M.tsmInglese.Checked) & "|" & ResourcesLang(0))
+                                Dim Viste As New List(Of String)
+                                Dim Vista = Sub() Viste.Add(M.tsmNuovo.Text & "|" & M.tssLinguaPC.Text & "|" & New LogicPaint.My.MySettings().LinguaPC)
+                                Menu(M.tsmInglese) : Vista()
+                                For Each Lingua In {2, 3}
+                                    LogicPaint.My.MySettings.Default.LinguaPC = Lingua
+                                    LogicPaint.My.MySettings.Default.Save()
+                                    AggiornaLingua(True) : Vista()
+                                Next
+                                Menu(M.tsmItaliano) : Vista()
+                                Programma.Ris("lingue", String.Join(";", Viste))
                             End Sub)
     End Sub
 
