@@ -347,21 +347,21 @@ Partial Public Class MDIMain
         ' fewer than two objects nothing moves, but undo is still saved and the graphics redrawn.
         For ido = 1 To OggettiSelezionati.Count - 1
 
-			' Button spec 0 unchecked means the page graphics are edited; checked means the
+			' Button spec 0 (Pagine) checked means the page graphics are edited; unchecked means the
 			' graphics of alarm IdAlr.
-			Dim objMain As StrutturaOggetto = If(GroupDisplay.ButtonSpecs(0).Checked = ComponentFactory.Krypton.Toolkit.ButtonCheckState.Unchecked, _
+			Dim objMain As StrutturaOggetto = If(GroupDisplay.ButtonSpecs(0).Checked = ComponentFactory.Krypton.Toolkit.ButtonCheckState.Checked, _
 											  PaginaGraph(IdPag).Oggetto(OggettiSelezionati(0)), _
 											  AllarmeGraph(IdAlr).Oggetto(OggettiSelezionati(0)))
 
-			ObjNew = If(GroupDisplay.ButtonSpecs(0).Checked = ComponentFactory.Krypton.Toolkit.ButtonCheckState.Unchecked, _
+			ObjNew = If(GroupDisplay.ButtonSpecs(0).Checked = ComponentFactory.Krypton.Toolkit.ButtonCheckState.Checked, _
 						PaginaGraph(IdPag).Oggetto(OggettiSelezionati(ido)), _
 						AllarmeGraph(IdAlr).Oggetto(OggettiSelezionati(ido)))
 
 
 			' Page limits are the terminal maximum. Alarm limits are the available area in grid
 			' cells times the grid size.
-			Dim MaxXDisp = If(GroupDisplay.ButtonSpecs(0).Checked = ComponentFactory.Krypton.Toolkit.ButtonCheckState.Unchecked, Terminale.XMax, Terminale.AreaDisponibile(2) * Terminale.Griglia_X)
-            Dim MaxYDisp = If(GroupDisplay.ButtonSpecs(0).Checked = ComponentFactory.Krypton.Toolkit.ButtonCheckState.Unchecked, Terminale.YMax, Terminale.AreaDisponibile(3) * Terminale.Griglia_Y)
+			Dim MaxXDisp = If(GroupDisplay.ButtonSpecs(0).Checked = ComponentFactory.Krypton.Toolkit.ButtonCheckState.Checked, Terminale.XMax, Terminale.AreaDisponibile(2) * Terminale.Griglia_X)
+            Dim MaxYDisp = If(GroupDisplay.ButtonSpecs(0).Checked = ComponentFactory.Krypton.Toolkit.ButtonCheckState.Checked, Terminale.YMax, Terminale.AreaDisponibile(3) * Terminale.Griglia_Y)
 
             Dim NewX As Integer
             Dim NewY As Integer
