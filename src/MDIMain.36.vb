@@ -259,7 +259,7 @@ Partial Public Class MDIMain
 
             If SelectView = 1 Then Exit Sub
 
-            If Terminale.Display.ToUpper <> "NONE" AndAlso Terminale.Key.Count <> 0 Then
+            If Terminale.Display.ToUpper <> "NONE" Then
                 If Terminale.Display.ToUpper = "GRAPHIC" And Terminale.Key.Count = 0 Then
                     Int = 0
                     For Each Obj In PaginaGraph(IdPag).Oggetto

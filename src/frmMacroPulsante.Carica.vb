@@ -23,12 +23,13 @@ Partial Public Class frmMacroPulsante
         cmbPortaCOMP.Items.AddRange(Porte) : cmbPortaCOMR.Items.AddRange(Porte)
         ' MAC_PRINT takes the port to print on; its 1-based position is stored in PaginaDATA.
         cmbComMacPrintP.Items.AddRange(RiempiCombo(Terminale.Seriali)) : cmbComMacPrintR.Items.AddRange(RiempiCombo(Terminale.Seriali))
-        cmbImmaginePR.Items.Clear()
-        cmbImmaginePR.Items.AddRange({ResourcesLang(296), ResourcesLang(297)})
-        cmbImmaginePR.SelectedIndex = 0
         FlgChangeImg(0) = False : FlgChangeImg(1) = False
 
         If Terminale.Display = "GRAPHIC" And Terminale.Key.Count = 0 Then
+            ' Only touch keys have the pressed/released picture choice (its change redraws the page key).
+            cmbImmaginePR.Items.Clear()
+            cmbImmaginePR.Items.AddRange({ResourcesLang(296), ResourcesLang(297)})
+            cmbImmaginePR.SelectedIndex = 0
             Dim Ogg As StrutturaOggetto = Nothing
             If OggettiSelezionati IsNot Nothing AndAlso OggettiSelezionati.Count > 0 Then Ogg = PaginaGraph(IdPag).Oggetto(OggettiSelezionati(0))
             Dim Tasto As StrutturaPulsanteTouch = If(Ogg IsNot Nothing AndAlso Ogg.KeyTouch.Count > 0, Ogg.KeyTouch(0), New StrutturaPulsanteTouch)
