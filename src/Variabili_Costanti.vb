@@ -522,9 +522,10 @@ Public Module Variabili_Costanti
     Public Enum ModiVisua
         Diagram = 0
     End Enum
+    ' The PLC views (2 and 3) where ColorLabel draws in fixed 6x8 cells, as Funzioni_Programma.20.vb:393 tests them.
     Public Enum TipoPag
-        Allarme = 1
-        Funzione = 2
+        Allarme = 2
+        Funzione = 3
     End Enum
     Public FlgFirstViewNet As Boolean = False
     Public SaveSplitterDistance_A As Integer = 0
