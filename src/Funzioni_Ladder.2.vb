@@ -107,6 +107,8 @@ Partial Module Funzioni_Ladder
             For Each Riga As List(Of StrutturaComponente) In Net.Componenti
                 For Each Comp As StrutturaComponente In Riga
                     Comp.CompImage = Nothing
+                    ' A network element follows its old symbol to the operand that now carries it.
+                    If FlgSimbolici AndAlso Network.Contains(Net) Then AggiornaSimboliciComponente(Comp, Network.IndexOf(Net), Net.Componenti.IndexOf(Riga), Riga.IndexOf(Comp))
                     If FlgSimbolici AndAlso (Comp.Strumento >= 1 AndAlso Comp.Strumento <= 4 OrElse Comp.Strumento = 7 OrElse Comp.Strumento = 8) _
                        AndAlso Not Comp.Indirizzo.Contains("DATA") AndAlso IdOperandi.ContainsKey(Comp.Indirizzo) Then
                         Comp.Data(0) = ElencoOperandi(IdOperandi(Comp.Indirizzo)).Simbolico

@@ -639,7 +639,7 @@ Public Class frmEditorSimbolico
                                     ChiaveOLD = valore
                                     Dim Index As Integer
                                     Try
-                                        Index = IdOperandi(chiave)
+                                        Index = IdOperandi(valore)
                                     Catch ex As Exception
                                         MessageBox.Show(ex.Message & vbNewLine & chiave.ToUpper & " : " & valore, ResourcesLang(112) & "[C]", MessageBoxButtons.OK, MessageBoxIcon.Error)
                                         Exit Sub
