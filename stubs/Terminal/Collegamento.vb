@@ -140,7 +140,7 @@ Public Class Collegamento
                             If Cmd(0) = "E"c AndAlso Addr < 16 Then Predefiniti = Enumerable.Range(0, 16).All(Function(i) EEprom(i) = &HFFFF)
                         Case "F"
                             If Not A.EndsWith(EOT) Then Throw New FormatException()
-                            ScriviByte(Flash, Convert.ToInt64(A.Substring(0, 8), 16), A.Substring(8, A.Length - 9))
+                            ScriviByte(Flash, Convert.ToInt64(A.Substring(0, CifreFlash), 16), A.Substring(CifreFlash, A.Length - CifreFlash - 1))
                         Case "O"                                  ' day of week, DDMMYYYYhhmmss
                             ImpostaCampoOra(3, CInt(A.Substring(5, 4))) : ImpostaCampoOra(2, CInt(A.Substring(3, 2))) : ImpostaCampoOra(0, CInt(A.Substring(1, 2)))
                             ImpostaCampoOra(4, CInt(A.Substring(9, 2))) : ImpostaCampoOra(5, CInt(A.Substring(11, 2))) : ImpostaCampoOra(6, CInt(A.Substring(13, 2)))

@@ -10,6 +10,7 @@ Public Module Memoria
     Public Flash As New SortedDictionary(Of Long, Byte)       ' application / PLC program / flash logs ("00F", SB blocks, "GOD")
     Public Sistema As New SortedDictionary(Of Long, Byte)     ' operating system ("CLS"/"boot" records, "SYS")
     Public Nome As String = "KS_667", Tipo As String = "0667", Versione As String = "1.0.0", PortaTcp As Integer
+    Public CifreFlash As Integer = 8                         ' hex digits of a "00F" address: those of the model's records (8 = S3 on ARM, 6 = S2 on the 24-bit CPUs)
     Public Predefiniti As Boolean                            ' words 0-15 of the EEPROM erased by the PC: the next RESET loads the defaults
     Private OffsetOra As TimeSpan, GiornoSettimana As Integer = -1
 

@@ -37,6 +37,8 @@ Module Terminale
         PortaTcp = CInt(Args(0))
         Dim Link As String = Path.Combine(Path.GetFullPath(Args(1)), "COM" & If(Args.Length > 2, Args(2), "1"))
         If Args.Length > 4 Then Nome = Args(3) : Tipo = Args(4)
+        Dim Cfg As String = Path.Combine(Path.GetFullPath(Args(1)), "Resources", "Terminal.cfg")
+        If File.Exists(Cfg) AndAlso Not Text.RegularExpressions.Regex.IsMatch(File.ReadAllText(Cfg), "\[" & Nome & "\][^\[]*MICROPROCESSORE=ARM") Then CifreFlash = 6
         Inizializza()
         Dim Server As New TcpListener(IPAddress.Loopback, PortaTcp)
         Server.Start()
