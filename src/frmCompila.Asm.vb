@@ -46,10 +46,13 @@ Partial Public Class frmCompila
             FileWriter = New StreamWriter(NomeFile & "\pages.asm", False, System.Text.Encoding.Default)
             FileWriter.WriteLine("       .h8300s")
             FileWriter.WriteLine("       .section .text")
+            ' Etichetta della sezione nei 16 byte prima di Page_Addr (pages.lnk parte da Page_Addr - 0x10): la trasmissione apre le pagine dal record che la contiene
+            FileWriter.WriteLine("       .ASCII  ""Pages""")
+            FileWriter.WriteLine("       .ORG    0x0010")
             FileWriter.WriteLine("       .GLOBAL PAGES")
             FileWriter.WriteLine("PAGES:                       ; = Page_Addr 0x" & Terminale.Page_Addr)
             For Each B As KeyValuePair(Of Long, String) In Blocchi
-                FileWriter.WriteLine("       .ORG    0x" & Hex(B.Key))
+                FileWriter.WriteLine("       .ORG    0x" & Hex(B.Key + &H10))
                 For P As Integer = 0 To B.Value.Length - 2 Step 32
                     Dim Riga As String = B.Value.Substring(P, Math.Min(32, (B.Value.Length - P) And Not 1))
                     Dim Bytes As New List(Of String)

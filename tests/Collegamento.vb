@@ -94,7 +94,8 @@ Public Class Collegamento
     ''' <summary>Lets the message loop run until Fatto holds (at most Secondi).</summary>
     Private Shared Function Attendi(Fatto As Func(Of Boolean), Optional Secondi As Integer = 20) As Boolean
         Dim Fine As Date = Now.AddSeconds(Secondi)
-        Do Until Fatto() OrElse Now > Fine
+        Do Until Now > Fine
+            If Fatto() Then Return True
             Application.DoEvents() : Threading.Thread.Sleep(50)
         Loop
         Return Fatto()
@@ -177,8 +178,8 @@ Public Class Collegamento
                                Chiedi("00D" & Addr.ToString("X4") & "1234" & EOT)
                                M.rbRemoto.Checked = True
                                M.rbDebugON.PerformClick()
-                               Attendi(Function() ValueDATA(Riga) = "4660")
-                               Programma.Ris("letto", ValueDATA(Riga))
+                               ' The read loop stores the raw hex before converting it, so the value is taken once.
+                               Programma.Ris("letto", If(Attendi(Function() ValueDATA(Riga) = "4660"), "4660", ValueDATA(Riga)))
                                M.dgvDebugger.GetType().GetMethod("OnCellClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(M.dgvDebugger, {New DataGridViewCellEventArgs(6, Riga)})
                                Attendi(Function() ValueDATA(Riga) = "321")
                                M.rbDebugOFF.PerformClick()
