@@ -283,12 +283,12 @@ Public Class frmSceltaVariabile
             ' The combo text is stored as is, for example "D11" or "32".
             .Grandezza = cmbGrandezza.Text
             .BOX = chkBOX.Checked
-            ' OBJ types take their height and width from Ref_0 and Ref_1. Chart types keep the
+            ' OBJ types take their width and height from Ref_0 and Ref_1. Chart types keep the
             ' size they already have. Everything else is one character cell.
             Select Case ElencoVariabili(SelectVar).TipoVar
                 Case "OBJ", "BIT_OBJ"
-                    .Height = CInt(ElencoVariabili(SelectVar).Ref_0)
-                    .Width = CInt(ElencoVariabili(SelectVar).Ref_1)
+                    .Width = CInt(ElencoVariabili(SelectVar).Ref_0)
+                    .Height = CInt(ElencoVariabili(SelectVar).Ref_1)
                 Case "GRAPH", "GRAPH_XY", "GRAPH_GAUSS", "H_ISTO", "V_ISTO", "TACHI", "QUADRANT", "SLIDE"
                 Case Else
                     .Height = AltezzaFont
