@@ -378,6 +378,10 @@ Namespace ComponentFactory.Krypton.Toolkit
     Public Class KryptonForm
         Inherits Form
         Public Property TextExtra As String = ""
+        Protected Overrides Sub OnLoad(e As EventArgs)
+            MyBase.OnLoad(e)
+            KryptonManager.Applica(Me)
+        End Sub
     End Class
 
     Public Class KryptonPanel
@@ -857,10 +861,56 @@ Namespace ComponentFactory.Krypton.Toolkit
 
     Public Class KryptonManager
         Inherits Component
+        ' As the toolkit's, the mode is global: each change gives the open Krypton forms and the menus and tool strips
+        ' the palette's back colour and the headers its header colour (rows in PaletteModeManager order); a Krypton form
+        ' takes them as it loads. Every control is invalidated, since Mono repaints a nested one only when told.
+        Private Shared ReadOnly Colori As Color(,) = {{SystemColors.Control, SystemColors.InactiveCaption},
+            {Color.FromArgb(227, 239, 255), Color.FromArgb(158, 190, 245)}, {Color.FromArgb(207, 221, 238), Color.FromArgb(160, 190, 228)},
+            {Color.FromArgb(233, 236, 239), Color.FromArgb(200, 205, 212)}, {Color.FromArgb(200, 200, 200), Color.FromArgb(130, 130, 130)},
+            {Color.FromArgb(218, 226, 240), Color.FromArgb(110, 150, 215)}, {Color.FromArgb(246, 234, 218), Color.FromArgb(250, 165, 80)},
+            {Color.FromArgb(232, 224, 242), Color.FromArgb(175, 145, 215)}}
+        Private Shared _mode As PaletteModeManager
         Public Sub New(container As IContainer)
             container.Add(Me)
         End Sub
         Public Property GlobalPaletteMode As PaletteModeManager
+            Get
+                Return _mode
+            End Get
+            Set(value As PaletteModeManager)
+                _mode = value
+                ToolStripManager.Renderer = New Pittore()
+                For Each f As Form In Application.OpenForms
+                    Applica(f)
+                Next
+            End Set
+        End Property
+        Friend Shared Sub Applica(c As Control)
+            If TypeOf c Is KryptonForm Then c.BackColor = Colori(_mode, 0)
+            If TypeOf c Is KryptonHeader OrElse TypeOf c.Parent Is KryptonHeaderGroup AndAlso Not TypeOf c Is KryptonPanel Then c.BackColor = Colori(_mode, 1)
+            c.Invalidate()
+            For Each figlio As Control In c.Controls
+                Applica(figlio)
+            Next
+        End Sub
+        Private Class Pittore
+            Inherits ToolStripProfessionalRenderer
+            Private Shared Sub Riempi(g As Graphics, r As Rectangle, i As Integer)
+                Using b As New SolidBrush(Colori(_mode, i))
+                    g.FillRectangle(b, r)
+                End Using
+            End Sub
+            Protected Overrides Sub OnRenderToolStripBackground(e As ToolStripRenderEventArgs)
+                Riempi(e.Graphics, e.AffectedBounds, 0)
+            End Sub
+            Protected Overrides Sub OnRenderToolStripPanelBackground(e As ToolStripPanelRenderEventArgs)
+                Riempi(e.Graphics, e.ToolStripPanel.ClientRectangle, 0)
+                e.Handled = True
+            End Sub
+            Protected Overrides Sub OnRenderImageMargin(e As ToolStripRenderEventArgs)
+                Riempi(e.Graphics, e.AffectedBounds, 1)
+            End Sub
+        End Class
     End Class
 
     Public Class KryptonCheckSet
