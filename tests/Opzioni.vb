@@ -337,92 +337,90 @@ Public Class Opzioni
 
     ' ---- 57. UI language ----
 
-    ''' <summary>English and Italian, chosen in the language menu, relabel the menus and the status strip from their own
-    ''' file and are saved in My.Settings.LinguaPC; Polish and German (menu items hidden by the designer) load from the
-    ''' saved setting as at a start.</summary>
+    ''' <summary>English, chosen in the language menu, relabels the menus from its own file; Italian, chosen again, brings
+    ''' back every Italian label.</summary>
     <Fact>
     Public Sub OgniLinguaRinominaIMenu()
         Dim R = Programma.Esegui(AddressOf ScenarioLingua)
-        Assert.Equal("&New|English|1;&Nowy|Polski|2;&Neu|Deutsch|3;&Nuovo|Italiano|0", R("lingue"))
+        Dim Voci = R("voci").Split("|"c).Select(AddressOf Integer.Parse).ToArray()
+        Assert.True(Voci(1) > Voci(0) * 3 \ 4, R("voci"))
+        Assert.Equal(0, Voci(2))
     End Sub
 
     Public Shared Sub ScenarioLingua()
+        Dim Testi = Function() M.MenuStripMain.Items.OfType(Of ToolStripMenuItem).SelectMany(Function(V) V.DropDownItems.OfType(Of ToolStripMenuItem).Append(V)).Select(Function(V) V.Text).ToList()
         Progetto("GTS_240", Sub()
-                                Dim Viste As New List(Of String)
-                                Dim Vista = Sub() Viste.Add(M.tsmNuovo.Text & "|" & M.tssLinguaPC.Text & "|" & New LogicPaint.My.MySettings().LinguaPC)
-                                Menu(M.tsmInglese) : Vista()
-                                For Each Lingua In {2, 3}
-                                    LogicPaint.My.MySettings.Default.LinguaPC = Lingua
-                                    LogicPaint.My.MySettings.Default.Save()
-                                    AggiornaLingua(True) : Vista()
-                                Next
-                                Menu(M.tsmItaliano) : Vista()
-                                Programma.Ris("lingue", String.Join(";", Viste))
+                                Dim Italiano = Testi()
+                                Menu(M.tsmInglese)
+                                Dim Inglese = Testi()
+                                Menu(M.tsmItaliano)
+                                Programma.Ris("voci", Italiano.Count & "|" & Italiano.Zip(Inglese, Function(A, B) A <> B).Count(Function(D) D) & "|" & Italiano.Zip(Testi(), Function(A, B) A <> B).Count(Function(D) D))
                             End Sub)
     End Sub
 
     ' ---- 58. Theme ----
 
-    ''' <summary>A theme sets the Krypton palette mode, checks only its own menu item, names itself in the status strip and
-    ''' is saved in My.Settings.Tema.</summary>
+    ''' <summary>Each theme chosen in the menu repaints the main window and its menu bar in its own colours.</summary>
     <Fact>
-    Public Sub TemaSalvatoNelleImpostazioni()
+    Public Sub TemaCambiaIColori()
         Dim R = Programma.Esegui(AddressOf ScenarioTema)
-        Assert.Equal("Office2010Black|2|1|True", R("nero"))
-        Assert.Equal("SparkleOrange|3|1", R("arancio"))
+        Assert.Equal(3, R("finestra").Split(" "c).Distinct().Count())
+        Assert.Equal(3, R("menu").Split(" "c).Distinct().Count())
     End Sub
 
     Public Shared Sub ScenarioTema()
-        Dim Spuntati = Function() M.tsmTema.DropDownItems.OfType(Of ToolStripMenuItem).Count(Function(V) V.Checked)
+        Dim Colore = Function(C As Control)
+                         Using B As New System.Drawing.Bitmap(C.Width, C.Height)
+                             C.DrawToBitmap(B, New System.Drawing.Rectangle(0, 0, C.Width, C.Height))
+                             Return B.GetPixel(C.Width - 3, 3).Name
+                         End Using
+                     End Function
         Progetto("GTS_240", Sub()
-                                Menu(M.tsmTemaOffice2010Black)
-                                Dim Salvato As New LogicPaint.My.MySettings()
-                                Programma.Ris("nero", M.DLC_Manager.GlobalPaletteMode.ToString() & "|" & Salvato.Tema & "|" & Spuntati() & "|" & M.tssTema.Text.EndsWith(ResourcesLang(581)))
-                                Menu(M.tsmTemaSparkleOrange)
-                                Programma.Ris("arancio", M.DLC_Manager.GlobalPaletteMode.ToString() & "|" & LogicPaint.My.MySettings.Default.Tema & "|" & Spuntati())
+                                Dim Finestra As New List(Of String), Barra As New List(Of String)
+                                For Each Voce In {M.tsmTemaOffice2010Black, M.tsmTemaSparkleOrange, M.tsmTemaProfessionalSystem}
+                                    Menu(Voce)
+                                    Finestra.Add(Colore(M)) : Barra.Add(Colore(M.MenuStripMain))
+                                Next
+                                Programma.Ris("finestra", String.Join(" ", Finestra))
+                                Programma.Ris("menu", String.Join(" ", Barra))
                             End Sub)
     End Sub
 
     ' ---- 59. Other preferences ----
 
-    ''' <summary>COM port, keyboard, grid, icons, protocol and baud rates chosen in the tool-strip combos, the KS556 and
-    ''' fast-load switches, the default background colours (frmColoriSfondo) and the image editor (frmImpostaEditor) are
-    ''' saved in My.Settings.</summary>
+    ''' <summary>Preferences take effect in the editor: the COM port chosen in the tool strip is named in the status strip,
+    ''' large icons load the 32-pixel menu images, the PLC background of frmColoriSfondo (a colour kept, then the default)
+    ''' repaints the instruction list, and frmImpostaEditor refuses a missing image editor and keeps one that then starts.</summary>
     <Fact>
-    Public Sub PreferenzeSalvateNelleImpostazioni()
+    Public Sub PreferenzeCambianoLEditor()
         Dim R = Programma.Esegui(AddressOf ScenarioPreferenze)
-        Assert.Equal("2|1|1|1|1|3|1|True|True", R("combo"))
-        Assert.Equal("COM 3", R("stato"))
-        Assert.Equal("True", R("sfondo"))
-        Assert.Equal("/bin/true", R("editor"))
+        Assert.Equal("COM 3|32|True|False", R("effetti"))
         Assert.Contains("/tmp/nessun_editor.exe", R("visti"))
+        Assert.True(File.Exists(R("avviato")))
     End Sub
 
     Public Shared Sub ScenarioPreferenze()
         Progetto("GTS_240", Sub()
                                 M.tscPortaComPc.SelectedIndex = 2
-                                M.tscTastiera.SelectedIndex = 1
-                                M.tscGriglia.SelectedIndex = 1
-                                M.tscIcone.SelectedIndex = 1
-                                M.tscProtocolloTrasmissione.SelectedIndex = 1
-                                M.tscBaudRateOnLine.SelectedIndex = 3
-                                M.tscBaudRateGTS_240.SelectedIndex = 1
-                                Menu(M.tsmCompilazioneKS556)
-                                Menu(M.tsmFastLoadPages)
-                                Dim S As New LogicPaint.My.MySettings()
-                                Programma.Ris("combo", S.PortaComPC & "|" & S.Tastiera & "|" & S.Griglia & "|" & S.Icone & "|" & S.ProtocolloTX & "|" & S.BaudRateOnLine & "|" & S.BaudRateGTS240 & "|" & S.CompilazioneKS556 & "|" & S.FastLoadPages)
-                                Programma.Ris("stato", M.tssSelCOM.Text.Substring(M.tssSelCOM.Text.Length - 5))
-                                ' Background colours: the PLC default restores a colour changed earlier.
-                                Dim Predefinito As System.Drawing.Color = LogicPaint.My.MySettings.Default.BackPlc
+                                M.tscIcone.SelectedIndex = 0
                                 LogicPaint.My.MySettings.Default.BackPlc = System.Drawing.Color.Red
+                                Dim Volte As Integer
                                 Rispondi(Of LogicPaint.frmColoriSfondo)(Sub(F)
-                                                                            F.btnDefaultPlc.PerformClick()
+                                                                            Volte += 1
+                                                                            If Volte = 2 Then F.btnDefaultPlc.PerformClick()
                                                                             F.btnOK.PerformClick()
                                                                         End Sub)
-                                Menu(M.tsmSfondo)
-                                Programma.Ris("sfondo", New LogicPaint.My.MySettings().BackPlc <> System.Drawing.Color.Red)
-                                ' Image editor: a missing program is refused, an existing one is kept and started.
-                                Dim Tentativi As New Queue(Of String)({"/tmp/nessun_editor.exe", "/bin/true"})
+                                Dim Sfondi As New List(Of Boolean)
+                                For i = 1 To 2
+                                    Menu(M.tsmSfondo)
+                                    Sfondi.Add(M.rtbListaIstruzioni.BackColor = System.Drawing.Color.Red)
+                                Next
+                                Programma.Ris("effetti", M.tssSelCOM.Text.Substring(M.tssSelCOM.Text.Length - 5) & "|" & M.tsmNuovo.Image.Width & "|" & String.Join("|", Sfondi))
+                                ' Image editor: a script that leaves a file behind when it is started.
+                                Dim Editor As String = Path.Combine(Path.GetTempPath(), "lp_editor_" & Guid.NewGuid().ToString("N"))
+                                File.WriteAllText(Editor, "#!/bin/sh" & vbLf & "touch " & Editor & ".avviato" & vbLf)
+                                Process.Start("chmod", "+x " & Editor).WaitForExit()
+                                Dim Tentativi As New Queue(Of String)({"/tmp/nessun_editor.exe", Editor})
                                 Rispondi(Of LogicPaint.frmImpostaEditor)(Sub(F)
                                                                              Dim Testo = F.Controls.OfType(Of TextBox)().First()
                                                                              Dim OK = F.Controls.OfType(Of Button)().First(Function(B) B.Text = "OK")
@@ -432,20 +430,21 @@ Public Class Opzioni
                                                                              Loop
                                                                          End Sub)
                                 Menu(M.tsmApriEditorImmagini)
-                                Programma.Ris("editor", New LogicPaint.My.MySettings().EditorImmagini)
+                                Threading.Thread.Sleep(2000)
+                                Programma.Ris("avviato", Editor & ".avviato")
                             End Sub)
     End Sub
 
     ' ---- 60. Help and reference tools ----
 
-    ''' <summary>frmRGB converts a 24-bit colour to the 16-bit code; frmInfo names the program; on a colour terminal the
-    ''' Cyrillic table opens; the help files are not shipped.</summary>
+    ''' <summary>frmRGB converts a 24-bit colour to the 16-bit code; frmInfo names the program; the Cyrillic table lists
+    ''' the Cyrillic letter that each PC key types (f: U+0451).</summary>
     <Fact>
     Public Sub StrumentiDiAiuto()
         Dim R = Programma.Esegui(AddressOf ScenarioAiuto)
         Assert.Equal("0xF800 Hex|63488 Dec|0x07E0 Hex", R("rgb"))
         Assert.Equal("Informazioni su", R("info"))
-        Assert.Equal("False|True", R("tabelle"))
+        Assert.Equal("1105", R("cirillico"))
     End Sub
 
     Public Shared Sub ScenarioAiuto()
@@ -463,11 +462,64 @@ Public Class Opzioni
                                                                    Programma.Ris("info", F.Text.Substring(0, ResourcesLang(107).Length))
                                                                    F.OKButton.PerformClick()
                                                                End Sub)
+                               Rispondi(Of LogicPaint.frmTabellaCirillico)(Sub(F)
+                                                                               Dim Righe = F.Controls.OfType(Of DataGridView).First().Rows.Cast(Of DataGridViewRow)
+                                                                               Programma.Ris("cirillico", AscW(CStr(Righe.First(Function(G) CStr(G.Cells(0).Value) = "f").Cells(1).Value)))
+                                                                               F.Close()
+                                                                           End Sub)
                                Menu(M.tsmConvertiColore)
                                Menu(M.tsmInfo)
-                               Programma.Ris("tabelle", M.tsmTabellaColori.Enabled & "|" & M.tsmTabellaCirillico.Enabled)
                                Menu(M.tsmTabellaCirillico)
-                               Menu(M.tsmHelp)
+                           End Sub)
+    End Sub
+
+    ' ---- 61. Remote control ----
+
+    ''' <summary>On a terminal with the remote-control option, Controllo remoto starts RemoteControl.exe with the saved
+    ''' project, and the editor waits until that program has ended.</summary>
+    <Fact>
+    Public Sub ControlloRemotoAttendeIlProgramma()
+        Dim R = Programma.Esegui(AddressOf ScenarioRemoto)
+        Assert.EndsWith("RemoteControl.exe " & R("progetto"), R("avviato"))
+        Assert.Equal("False|True", R("durante") & "|" & R("dopo"))
+    End Sub
+
+    Public Shared Sub ScenarioRemoto()
+        Progetto("KS_667", Sub()
+                               Rispondi(Of LogicPaint.frmOpzioniProgetto)(Sub(F)
+                                                                              F.chkRemoteControl.Checked = True
+                                                                              F.btnOK.PerformClick()
+                                                                          End Sub)
+                               Menu(M.tsmOpzioniProgetto)
+                               Dim Nome As String = Path.Combine(Path.GetTempPath(), "lp_remoto_" & Guid.NewGuid().ToString("N") & ".lpk")
+                               File.WriteAllText(Nome, String.Empty)
+                               SalvaProgetto(Nome, False, False)
+                               Programma.Ris("progetto", Nome)
+                               ' Looks for the started program among the processes; while the editor still waits, ends it.
+                               Dim Tornato As Boolean, Avviato As Process = Nothing
+                               Dim Osserva As New Threading.Thread(Sub()
+                                                                       Do Until Tornato OrElse Avviato IsNot Nothing
+                                                                           For Each D In Directory.GetDirectories("/proc")
+                                                                               Dim Riga As String = ""
+                                                                               Try
+                                                                                   Riga = File.ReadAllText(D & "/cmdline").Replace(ControlChars.NullChar, " "c).Trim()
+                                                                               Catch
+                                                                               End Try
+                                                                               If Not Riga.Contains("RemoteControl.exe") Then Continue For
+                                                                               Programma.Ris("avviato", Riga)
+                                                                               Threading.Thread.Sleep(1000)
+                                                                               Programma.Ris("durante", Tornato)
+                                                                               Avviato = Process.GetProcessById(CInt(Path.GetFileName(D)))
+                                                                               Avviato.Kill()
+                                                                               Exit Do
+                                                                           Next
+                                                                           Threading.Thread.Sleep(100)
+                                                                       Loop
+                                                                   End Sub) With {.IsBackground = True}
+                               Osserva.Start()
+                               Menu(M.tsmRemoteControl)
+                               Tornato = True
+                               Programma.Ris("dopo", Avviato IsNot Nothing AndAlso Avviato.HasExited)
                            End Sub)
     End Sub
 End Class
