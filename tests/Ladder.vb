@@ -353,6 +353,8 @@ Public Class Ladder
         Assert.Equal("5", R("riga"))
         Assert.Equal("1", R("griglia"))
         Assert.Equal("True|False", R("commenti"))
+        ' hiding and showing the line comments shows no message (issue 14.4)
+        Assert.EndsWith("frmImpostazioniNetwork | frmGoTo", R("visti"))
     End Sub
 
     Public Shared Sub ScenarioAnnotazioni()

@@ -425,6 +425,8 @@ Namespace ComponentFactory.Krypton.Toolkit
             End Get
         End Property
         ' As the toolkit's splitter, it raises SplitterMoved when the user moves it, not when code sets the distance.
+        ' A distance that leaves the second panel no room (Panel2MinSize 0) collapses that panel, which keeps its
+        ' size hidden, rather than giving it 0 px; a distance that leaves it room shows it again.
         Private _daCodice As Boolean
         Public Shadows Property SplitterDistance As Integer
             Get
@@ -433,7 +435,8 @@ Namespace ComponentFactory.Krypton.Toolkit
             Set(value As Integer)
                 _daCodice = True
                 Try
-                    MyBase.SplitterDistance = value
+                    Panel2Collapsed = Panel2MinSize = 0 AndAlso value + SplitterWidth >= If(Orientation = Orientation.Vertical, Width, Height)
+                    If Not Panel2Collapsed Then MyBase.SplitterDistance = value
                 Finally
                     _daCodice = False
                 End Try
