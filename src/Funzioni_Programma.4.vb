@@ -372,7 +372,7 @@ Partial Module Funzioni_Programma
                 Network(TmpNet).Posizione = CInt(FileLine.Substring(4, 4))
             Else
                 For Each Rete In Network
-                    If Rete.Posizione >= TmpNet Then Rete.Posizione += 1
+                    If Rete.Posizione >= TmpNet Then Rete.Posizione += 1 : Rete.Nome = "Net." & Rete.Posizione
                 Next
                 Network(TmpNet).Posizione = TmpNet
             End If

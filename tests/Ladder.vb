@@ -211,12 +211,14 @@ Public Class Ladder
                           End Sub)
     End Sub
 
-    ''' <summary>Job 34: a network exported to a .sub file and imported again comes back with the same cells.</summary>
+    ''' <summary>Job 34: a network exported to a .sub file and imported again comes back with the same cells, at the end
+    ''' and then before Net.0, where the networks after it are renamed to their new places (issue 14.5).</summary>
     <Fact>
     Public Sub EsportaImportaStesseCelle()
         Dim R = Programma.Esegui(AddressOf ScenarioEsportaImporta)
         Assert.Equal("4", R("reti"))
         Assert.Equal(RETE_CELLE, R("importata"))
+        Assert.Equal("Net.0,Net.1,Net.2,Net.3,Net.4|" & RETE_CELLE, R("prima"))
     End Sub
 
     Public Shared Sub ScenarioEsportaImporta()
@@ -224,9 +226,12 @@ Public Class Ladder
                                Rete()
                                LogicPaint.My.MyProject.Forms.frmEsportaNet.ShowDialog()
                                LogicPaint.My.MyProject.Forms.frmImportaNet.ShowDialog()
-                               File.Delete(FileSub)
                                Programma.Ris("reti", Network.Count)
                                Programma.Ris("importata", Celle(Network.Count - 1))
+                               LogicPaint.My.MyProject.Forms.frmImportaNet.rbPrima.Checked = True
+                               LogicPaint.My.MyProject.Forms.frmImportaNet.ShowDialog()
+                               File.Delete(FileSub)
+                               Programma.Ris("prima", String.Join(",", Network.Select(Function(n) n.Nome)) & "|" & Celle(0))
                            End Sub)
     End Sub
 
