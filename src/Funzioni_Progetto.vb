@@ -30,6 +30,9 @@ Partial Module Funzioni_Programma
 
         If FileLine.StartsWith("[") AndAlso FileLine.EndsWith("]") Then
             Sezione = FileLine.Substring(1, FileLine.Length - 2)
+            ' Each network and function block has a section of its own ([Network_0007], [FunctionBlock_0002]).
+            If Sezione.StartsWith("Network_") Then Sezione = "Ladder"
+            If Sezione.StartsWith("FunctionBlock_") Then Sezione = "FunctionBlock"
             FaseApriFile = 1
             If Sezione = "Lista Istruzioni" Then
                 ListaIstruzioniWriter = New StreamWriter(WorkDirectory & "\Resources\TmpIstructionList.txt")

@@ -62,6 +62,8 @@ Partial Public Class MDIMain
         ' end. An exception in between leaves it True.
         FlgOnLoad = True
         If FlgCursoreLadder = True OrElse dgvNetwork.SelectedCells.Count = 1 Then
+            ' A click with a tool starts a new selection, as the right click does.
+            If FlgCursoreLadder Then dgvNetwork.ClearSelection()
             STR = CompToCheck
             Istruzione = StrLadder_4_Caselle(STR.Strumento)
             ' Moves the origin to the top-left cell of the 2x2 block: 2 is the top-right cell, 3
@@ -78,7 +80,7 @@ Partial Public Class MDIMain
                         CursoreLadder.Col -= 1
                 End Select
                 ' Expects a 1x1 cursor on entry, so the size becomes exactly the 2x2 selected
-                ' below. Cells are added to the current selection, which is not cleared first.
+                ' below.
                 CursoreLadder.DimCol += 1
                 CursoreLadder.DimRow += 1
                 For y = 0 To 1

@@ -480,6 +480,69 @@ Public Class Ladder
                            End Sub)
     End Sub
 
+    ''' <summary>Open (issue 14.1): a saved ladder project (networks with cells, a branch, a timer, settings and a row comment; two
+    ''' function blocks with title, variables and cells) opens with the same networks and blocks and compiles to the same plc.plc
+    ''' (the open redraws the END/SBR blocks of Net.1 as blocks with no output: only Net.0's cells are compared).</summary>
+    <Fact>
+    Public Sub ProgettoLadderRiaperto()
+        Dim R = Programma.Esegui(AddressOf ScenarioRiapri)
+        Assert.Contains("Net.0/Avvio/Motore/Pompa/0,0:1/2/0/INP_00/", R("prima"))
+        Assert.Matches("LD\s+INP_00\s+OR\s+INP_02\s+OUT\s+OUT_00\s+LD\s+INP_01\s+TIM\s+1,#100", R("plc"))
+        Assert.EndsWith("|FB..0/Function Block/INGRESSO:INPUT:FLAG_206/1:FLAG_206|FB..1/Avvio/USCITA:OUTPUT:FLAG_206/3:FLAG_206", R("prima"))
+        Assert.Equal(R("prima"), R("dopo"))
+        Assert.Equal(R("plc"), R("plcdopo"))
+    End Sub
+
+    Public Shared Sub ScenarioRiapri()
+        FileSub = Path.ChangeExtension(FileSub, ".lpk")
+        Prepara("GTS_240", Sub()
+                               Rete()
+                               Metti(M.tsbContAperto, 1, 0, "INP.02")
+                               Metti(M.tsbHBar, 1, 1)
+                               Metti(M.tsbVBar, 0, 2)
+                               M.ButtonSpecImpostazioni.PerformClick()
+                               M.dgvCommLinea.CurrentCell = M.dgvCommLinea(0, 2)
+                               M.dgvCommLinea.BeginEdit(False)
+                               M.dgvCommLinea.EditingControl.Text = "Pompa"
+                               M.dgvCommLinea.EndEdit()
+                               LogicPaint.Funzioni_Programma.PagineAllarmiPLC(3)
+                               For Each T In {M.tsbContAperto, M.tsbUscita}
+                                   If T Is M.tsbUscita Then M.tsmAggiungi.PerformClick() : M.ButtonSpecImpostazioni.PerformClick() : M.rbOut.Checked = True
+                                   M.btnAggiungiVarFB.PerformClick()
+                                   M.dgvVarFB.CurrentCell = M.dgvVarFB(4, 0)
+                                   M.dgvVarFB(4, 0).Value = "FLAG"
+                                   Metti(T, 1, 2, FunctionBlock(IdFB).ElencoVarFB(0).Operando)
+                               Next
+                               M.tsbCursore.PerformClick()
+                               Dim Stato = Function() String.Join("|", Network.Select(Function(n, i) n.Nome & "/" & n.Titolo & "/" & n.Commento & "/" & String.Join("", n.CommentiLinea) & "/" & If(i = 0, Celle(i), ""))) & "|" &
+                                               String.Join("|", FunctionBlock.Select(Function(f) f.Nome & "/" & f.Titolo & "/" & String.Join(",", f.ElencoVarFB.Select(Function(v) v.Indirizzo & ":" & v.Tipo & ":" & v.Operando)) & "/" &
+                                                   String.Join(" ", f.Componenti.SelectMany(Function(rr) rr).Where(Function(q) q.Strumento > 0).Select(Function(q) q.Strumento & ":" & q.Indirizzo))))
+                               Dim Plc = Function() If(LogicPaint.CompilaLadder.CompilazioneLadder(False), File.ReadAllText(SysDlcDirectory & Terminale.PathSys.Substring(0, Terminale.PathSys.LastIndexOf("\")) & "\plc.plc"), "")
+                               Programma.Ris("prima", Stato())
+                               Programma.Ris("plc", Plc())
+                               M.tsmSalva.PerformClick()
+                               M.tsmApri.PerformClick()
+                               File.Delete(FileSub)
+                               Programma.Ris("dopo", Stato())
+                               Programma.Ris("plcdopo", Plc())
+                           End Sub)
+    End Sub
+
+    ''' <summary>Job 29 (issue 14.6): a second timer placed by a click leaves only its own four cells selected.</summary>
+    <Fact>
+    Public Sub BloccoPostoSelezionaLeSueCelle()
+        Dim R = Programma.Esegui(AddressOf ScenarioSelezioneBlocco)
+        Assert.Equal("4|0,0 2x2", R("selezione"))
+    End Sub
+
+    Public Shared Sub ScenarioSelezioneBlocco()
+        Prepara("GTS_240", Sub()
+                               Metti(M.tsbTimer, 4, 4)
+                               Metti(M.tsbTimer, 0, 0)
+                               Programma.Ris("selezione", M.dgvNetwork.SelectedCells.Count & "|" & CursoreLadder.Row & "," & CursoreLadder.Col & " " & CursoreLadder.DimRow & "x" & CursoreLadder.DimCol)
+                           End Sub)
+    End Sub
+
     ' ---- rules the jobs rest on ----
 
     ''' <summary>Compiler patterns: contacts in series give AND, a branch closed by a vertical bar gives OR, a closed
