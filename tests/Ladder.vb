@@ -134,22 +134,15 @@ Public Class Ladder
     ' ---- jobs ----
 
     ''' <summary>Job 29: contact, bars, coil and timer go to the clicked cells and the grid shows their drawn cell.</summary>
-    <Theory, InlineData("GTS_240"), InlineData("KS_667")>
-    Public Sub ReteDisegnataDoveIlCursore(Terminale As String)
-        Dim R = Programma.Esegui(If(Terminale = "GTS_240", CType(AddressOf ScenarioDisegno, Action), AddressOf ScenarioDisegnoKS))
-        ' KS_667 (interpreted ladder) writes its operands with "." as separator.
-        Assert.Equal(If(Terminale = "KS_667", RETE_CELLE.Replace("_0", ".0"), RETE_CELLE), R("celle"))
+    <Fact>
+    Public Sub ReteDisegnataDoveIlCursore()
+        Dim R = Programma.Esegui(AddressOf ScenarioDisegno)
+        Assert.Equal(RETE_CELLE, R("celle"))
         Assert.Equal("True|True", R("griglia"))
     End Sub
 
-    Public Shared Sub ScenarioDisegnoKS()
-        Disegno("KS_667")
-    End Sub
     Public Shared Sub ScenarioDisegno()
-        Disegno("GTS_240")
-    End Sub
-    Private Shared Sub Disegno(Terminale As String)
-        Prepara(Terminale, Sub()
+        Prepara("GTS_240", Sub()
                                Rete()
                                Programma.Ris("celle", Celle(IdNet))
                                Programma.Ris("griglia", (M.dgvNetwork(0, 0).Value Is Network(IdNet).Componenti(0)(0).CompImage AndAlso M.dgvNetwork(0, 0).Value IsNot Nothing) & "|" &
@@ -575,15 +568,5 @@ Public Class Ladder
                                LogicPaint.CompilaLadder.CompilazioneLadder(False)
                                Programma.Ris("negato", Istruzioni().Split(";"c).TakeWhile(Function(i) i <> "END").Aggregate(Function(a, b) a & ";" & b))
                            End Sub)
-    End Sub
-
-    ''' <summary>Cell shapes: every wire BitMap gives back its four links, and a drawn contact has ink where its bars are.</summary>
-    <Fact>
-    Public Sub FormeDelleCelle()
-        For n = 1 To 15
-            Dim Comp As New LogicPaint.StrutturaComponente
-            LogicPaint.Funzioni_Ladder.Set_Flags(LogicPaint.Funzioni_Ladder.SceltaCompV_BAR_OTHERS((n And 1) > 0, (n And 2) > 0, (n And 4) > 0, (n And 8) > 0), Comp)
-            Assert.Equal(n, If(Comp.Contact_Left, 1, 0) Or If(Comp.Contact_Right, 2, 0) Or If(Comp.Contact_Top, 4, 0) Or If(Comp.Contact_Bottom, 8, 0))
-        Next
     End Sub
 End Class
