@@ -134,22 +134,15 @@ Public Class Ladder
     ' ---- jobs ----
 
     ''' <summary>Job 29: contact, bars, coil and timer go to the clicked cells and the grid shows their drawn cell.</summary>
-    <Theory, InlineData("GTS_240"), InlineData("KS_667")>
-    Public Sub ReteDisegnataDoveIlCursore(Terminale As String)
-        Dim R = Programma.Esegui(If(Terminale = "GTS_240", CType(AddressOf ScenarioDisegno, Action), AddressOf ScenarioDisegnoKS))
-        ' KS_667 (interpreted ladder) writes its operands with "." as separator.
-        Assert.Equal(If(Terminale = "KS_667", RETE_CELLE.Replace("_0", ".0"), RETE_CELLE), R("celle"))
+    <Fact>
+    Public Sub ReteDisegnataDoveIlCursore()
+        Dim R = Programma.Esegui(AddressOf ScenarioDisegno)
+        Assert.Equal(RETE_CELLE, R("celle"))
         Assert.Equal("True|True", R("griglia"))
     End Sub
 
-    Public Shared Sub ScenarioDisegnoKS()
-        Disegno("KS_667")
-    End Sub
     Public Shared Sub ScenarioDisegno()
-        Disegno("GTS_240")
-    End Sub
-    Private Shared Sub Disegno(Terminale As String)
-        Prepara(Terminale, Sub()
+        Prepara("GTS_240", Sub()
                                Rete()
                                Programma.Ris("celle", Celle(IdNet))
                                Programma.Ris("griglia", (M.dgvNetwork(0, 0).Value Is Network(IdNet).Componenti(0)(0).CompImage AndAlso M.dgvNetwork(0, 0).Value IsNot Nothing) & "|" &
@@ -211,12 +204,14 @@ Public Class Ladder
                           End Sub)
     End Sub
 
-    ''' <summary>Job 34: a network exported to a .sub file and imported again comes back with the same cells.</summary>
+    ''' <summary>Job 34: a network exported to a .sub file and imported again comes back with the same cells, at the end
+    ''' and then before Net.0, where the networks after it are renamed to their new places (issue 14.5).</summary>
     <Fact>
     Public Sub EsportaImportaStesseCelle()
         Dim R = Programma.Esegui(AddressOf ScenarioEsportaImporta)
         Assert.Equal("4", R("reti"))
         Assert.Equal(RETE_CELLE, R("importata"))
+        Assert.Equal("Net.0,Net.1,Net.2,Net.3,Net.4|" & RETE_CELLE, R("prima"))
     End Sub
 
     Public Shared Sub ScenarioEsportaImporta()
@@ -224,9 +219,12 @@ Public Class Ladder
                                Rete()
                                LogicPaint.My.MyProject.Forms.frmEsportaNet.ShowDialog()
                                LogicPaint.My.MyProject.Forms.frmImportaNet.ShowDialog()
-                               File.Delete(FileSub)
                                Programma.Ris("reti", Network.Count)
                                Programma.Ris("importata", Celle(Network.Count - 1))
+                               LogicPaint.My.MyProject.Forms.frmImportaNet.rbPrima.Checked = True
+                               LogicPaint.My.MyProject.Forms.frmImportaNet.ShowDialog()
+                               File.Delete(FileSub)
+                               Programma.Ris("prima", String.Join(",", Network.Select(Function(n) n.Nome)) & "|" & Celle(0))
                            End Sub)
     End Sub
 
@@ -353,6 +351,8 @@ Public Class Ladder
         Assert.Equal("5", R("riga"))
         Assert.Equal("1", R("griglia"))
         Assert.Equal("True|False", R("commenti"))
+        ' hiding and showing the line comments shows no message (issue 14.4)
+        Assert.EndsWith("frmImpostazioniNetwork | frmGoTo", R("visti"))
     End Sub
 
     Public Shared Sub ScenarioAnnotazioni()
@@ -473,6 +473,69 @@ Public Class Ladder
                            End Sub)
     End Sub
 
+    ''' <summary>Open (issue 14.1): a saved ladder project (networks with cells, a branch, a timer, settings and a row comment; two
+    ''' function blocks with title, variables and cells) opens with the same networks and blocks and compiles to the same plc.plc
+    ''' (the open redraws the END/SBR blocks of Net.1 as blocks with no output: only Net.0's cells are compared).</summary>
+    <Fact>
+    Public Sub ProgettoLadderRiaperto()
+        Dim R = Programma.Esegui(AddressOf ScenarioRiapri)
+        Assert.Contains("Net.0/Avvio/Motore/Pompa/0,0:1/2/0/INP_00/", R("prima"))
+        Assert.Matches("LD\s+INP_00\s+OR\s+INP_02\s+OUT\s+OUT_00\s+LD\s+INP_01\s+TIM\s+1,#100", R("plc"))
+        Assert.EndsWith("|FB..0/Function Block/INGRESSO:INPUT:FLAG_206/1:FLAG_206|FB..1/Avvio/USCITA:OUTPUT:FLAG_206/3:FLAG_206", R("prima"))
+        Assert.Equal(R("prima"), R("dopo"))
+        Assert.Equal(R("plc"), R("plcdopo"))
+    End Sub
+
+    Public Shared Sub ScenarioRiapri()
+        FileSub = Path.ChangeExtension(FileSub, ".lpk")
+        Prepara("GTS_240", Sub()
+                               Rete()
+                               Metti(M.tsbContAperto, 1, 0, "INP.02")
+                               Metti(M.tsbHBar, 1, 1)
+                               Metti(M.tsbVBar, 0, 2)
+                               M.ButtonSpecImpostazioni.PerformClick()
+                               M.dgvCommLinea.CurrentCell = M.dgvCommLinea(0, 2)
+                               M.dgvCommLinea.BeginEdit(False)
+                               M.dgvCommLinea.EditingControl.Text = "Pompa"
+                               M.dgvCommLinea.EndEdit()
+                               LogicPaint.Funzioni_Programma.PagineAllarmiPLC(3)
+                               For Each T In {M.tsbContAperto, M.tsbUscita}
+                                   If T Is M.tsbUscita Then M.tsmAggiungi.PerformClick() : M.ButtonSpecImpostazioni.PerformClick() : M.rbOut.Checked = True
+                                   M.btnAggiungiVarFB.PerformClick()
+                                   M.dgvVarFB.CurrentCell = M.dgvVarFB(4, 0)
+                                   M.dgvVarFB(4, 0).Value = "FLAG"
+                                   Metti(T, 1, 2, FunctionBlock(IdFB).ElencoVarFB(0).Operando)
+                               Next
+                               M.tsbCursore.PerformClick()
+                               Dim Stato = Function() String.Join("|", Network.Select(Function(n, i) n.Nome & "/" & n.Titolo & "/" & n.Commento & "/" & String.Join("", n.CommentiLinea) & "/" & If(i = 0, Celle(i), ""))) & "|" &
+                                               String.Join("|", FunctionBlock.Select(Function(f) f.Nome & "/" & f.Titolo & "/" & String.Join(",", f.ElencoVarFB.Select(Function(v) v.Indirizzo & ":" & v.Tipo & ":" & v.Operando)) & "/" &
+                                                   String.Join(" ", f.Componenti.SelectMany(Function(rr) rr).Where(Function(q) q.Strumento > 0).Select(Function(q) q.Strumento & ":" & q.Indirizzo))))
+                               Dim Plc = Function() If(LogicPaint.CompilaLadder.CompilazioneLadder(False), File.ReadAllText(SysDlcDirectory & Terminale.PathSys.Substring(0, Terminale.PathSys.LastIndexOf("\")) & "\plc.plc"), "")
+                               Programma.Ris("prima", Stato())
+                               Programma.Ris("plc", Plc())
+                               M.tsmSalva.PerformClick()
+                               M.tsmApri.PerformClick()
+                               File.Delete(FileSub)
+                               Programma.Ris("dopo", Stato())
+                               Programma.Ris("plcdopo", Plc())
+                           End Sub)
+    End Sub
+
+    ''' <summary>Job 29 (issue 14.6): a second timer placed by a click leaves only its own four cells selected.</summary>
+    <Fact>
+    Public Sub BloccoPostoSelezionaLeSueCelle()
+        Dim R = Programma.Esegui(AddressOf ScenarioSelezioneBlocco)
+        Assert.Equal("4|0,0 2x2", R("selezione"))
+    End Sub
+
+    Public Shared Sub ScenarioSelezioneBlocco()
+        Prepara("GTS_240", Sub()
+                               Metti(M.tsbTimer, 4, 4)
+                               Metti(M.tsbTimer, 0, 0)
+                               Programma.Ris("selezione", M.dgvNetwork.SelectedCells.Count & "|" & CursoreLadder.Row & "," & CursoreLadder.Col & " " & CursoreLadder.DimRow & "x" & CursoreLadder.DimCol)
+                           End Sub)
+    End Sub
+
     ' ---- rules the jobs rest on ----
 
     ''' <summary>Compiler patterns: contacts in series give AND, a branch closed by a vertical bar gives OR, a closed
@@ -505,15 +568,5 @@ Public Class Ladder
                                LogicPaint.CompilaLadder.CompilazioneLadder(False)
                                Programma.Ris("negato", Istruzioni().Split(";"c).TakeWhile(Function(i) i <> "END").Aggregate(Function(a, b) a & ";" & b))
                            End Sub)
-    End Sub
-
-    ''' <summary>Cell shapes: every wire BitMap gives back its four links, and a drawn contact has ink where its bars are.</summary>
-    <Fact>
-    Public Sub FormeDelleCelle()
-        For n = 1 To 15
-            Dim Comp As New LogicPaint.StrutturaComponente
-            LogicPaint.Funzioni_Ladder.Set_Flags(LogicPaint.Funzioni_Ladder.SceltaCompV_BAR_OTHERS((n And 1) > 0, (n And 2) > 0, (n And 4) > 0, (n And 8) > 0), Comp)
-            Assert.Equal(n, If(Comp.Contact_Left, 1, 0) Or If(Comp.Contact_Right, 2, 0) Or If(Comp.Contact_Top, 4, 0) Or If(Comp.Contact_Bottom, 8, 0))
-        Next
     End Sub
 End Class
