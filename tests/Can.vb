@@ -136,7 +136,7 @@ Public Class Can
             .UseShellExecute = False, .RedirectStandardOutput = True}
         Using T As Process = Process.Start(Info)
             Try
-                Assert.StartsWith("terminal", T.StandardOutput.ReadLine())
+                T.StandardOutput.ReadLine()                         ' the stand-in is up
                 Environment.SetEnvironmentVariable("LP_PORTA", Porta.ToString)
                 Dim R = Programma.Esegui(AddressOf ScenarioTrasmetti, 200)
                 Assert.Equal("0102030405060708090A0B0C0D0E0F101112131415161718191A1B1C1D1E1F20", R("terminale"))

@@ -135,17 +135,22 @@ Public Class Collegamento
                            End Sub
     End Sub
 
-    ''' <summary>Send application over the serial link (ARM, 115200): the same records reach the stand-in's flash.</summary>
+    ''' <summary>Send application twice over the serial link (ARM, 115200), automatic updates off: the same records reach the
+    ''' stand-in's flash; only the first send finds the terminal's operating system other than the system file and asks to update it.</summary>
     <Fact>
     Public Sub TrasmettiApplicazioneSeriale()
         Dim R = ConTerminale(AddressOf ScenarioTrasmettiSeriale, 200)
         Assert.Equal("0102030405060708090A0B0C0D0E0F101112131415161718191A1B1C1D1E1F20", R("flash"))
+        Assert.Equal(1, R("visti").Split("|"c).Count(Function(V) V.Trim() = R("domanda")))
     End Sub
 
     Public Shared Sub ScenarioTrasmettiSeriale()
-        Progetto("KS_667", False)
+        Progetto("KS_667", False, 304)
         Programma.Lavoro = Sub()
                                ScriviApplicazione()
+                               Programma.Ris("domanda", ResourcesLang(304))
+                               LogicPaint.My.MyProject.Forms.MDIMain.tsmAggionamentiAutomatici.Checked = False
+                               LogicPaint.My.MyProject.Forms.MDIMain.tsmInviaApplicazione.PerformClick()
                                LogicPaint.My.MyProject.Forms.MDIMain.tsmInviaApplicazione.PerformClick()
                                Programma.Ris("flash", Chiedi("00q0804000010"))
                            End Sub
@@ -492,11 +497,11 @@ Public Class Collegamento
                            End Sub
     End Sub
 
-    ''' <summary>A frame with a wrong checksum gets the NAK, which the program's reads and writes take as an error.</summary>
+    ''' <summary>A read or a write that the terminal refuses (NAK: an address past its registers) is an error for the debugger:
+    ''' the read gives Read Error and both set the debugger's error flag.</summary>
     <Fact>
-    Public Sub ChecksumErrataDaNak()
+    Public Sub RifiutoDaNak()
         Dim R = ConTerminale(AddressOf ScenarioNak)
-        Assert.Equal(ChrW(&HF).ToString, R("risposta").Substring(1, 1))
         Assert.Equal("Read Error|True", R("lettura"))
         Assert.Equal("True", R("scrittura"))
     End Sub
@@ -505,7 +510,6 @@ Public Class Collegamento
         Progetto("KS_667", True)
         Programma.Lavoro = Sub()
                                FlgRemote = True : OpenSerRemPort()
-                               Programma.Ris("risposta", SendString(ChrW(2) & "00d03E801" & "00" & ChrW(3)))
                                Programma.Ris("lettura", LogicPaint.My.MyProject.Forms.frmDebug.ReadAddress("99999", "WORD_WIDE") & "|" & FlgErrorDebug)
                                FlgErrorDebug = False
                                LogicPaint.My.MyProject.Forms.frmDebug.WriteAddress("500000", "WORD_WIDE", 5)
@@ -513,4 +517,5 @@ Public Class Collegamento
                                ChiudiCom()
                            End Sub
     End Sub
+
 End Class

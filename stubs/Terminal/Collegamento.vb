@@ -119,7 +119,7 @@ Public Class Collegamento
                     Destinazione = If(Cmd = "SYS", Sistema, If(Cmd = "GOD", Flash, Pagine))
                     Destinazione.Clear()
                     Modo = 1
-                Case "v" : Ok = Nome.Replace("_", " ") & " - v " & Versione & " Date " & Ora().ToString("dd/MM/yy")
+                Case "v" : Ok = VersioneSistema()
                 Case "getm" : Ok = "0499" & CInt(Tipo).ToString("X4")
                 Case Else
                     Dim A As String = Cmd.Substring(1)

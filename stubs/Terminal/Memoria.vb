@@ -9,8 +9,9 @@ Public Module Memoria
     Public Pagine As New SortedDictionary(Of Long, Byte)      ' pages memory (records of pages.s20, SA blocks, "PAG")
     Public Flash As New SortedDictionary(Of Long, Byte)       ' application / PLC program / flash logs ("00F", SB blocks, "GOD")
     Public Sistema As New SortedDictionary(Of Long, Byte)     ' operating system ("CLS"/"boot" records, "SYS")
-    Public Nome As String = "KS_667", Tipo As String = "0667", Versione As String = "1.0.0", PortaTcp As Integer
+    Public Nome As String = "KS_667", Tipo As String = "0667", PortaTcp As Integer
     Public CifreFlash As Integer = 8                         ' hex digits of a "00F" address: those of the model's records (8 = S3 on ARM, 6 = S2 on the 24-bit CPUs)
+    Public Interpretato As Boolean                           ' the model's LADDER_INTERPRETATO=YES
     Public Predefiniti As Boolean                            ' words 0-15 of the EEPROM erased by the PC: the next RESET loads the defaults
     Private OffsetOra As TimeSpan, GiornoSettimana As Integer = -1
 
@@ -89,6 +90,22 @@ Public Module Memoria
             Base += Area
         Next
     End Sub
+
+    ''' <summary>
+    ''' The version text of the operating system held (answer to "v"), laid out as the program reads it from the system file
+    ''' (FindVersion): the 16 bytes before "Date" and the 16 from it, zero bytes as spaces; on the 24-bit models without
+    ''' interpreted ladder the 16 before hold the version (8) and the name (8), told name first. Empty while no system is held.
+    ''' </summary>
+    Public Function VersioneSistema() As String
+        Dim Testo = Function(A As Long, N As Integer) New String(Enumerable.Range(0, N).Select(Function(i) If(Sistema.ContainsKey(A + i) AndAlso Sistema(A + i) <> 0, ChrW(Sistema(A + i)), " "c)).ToArray())
+        SyncLock Blocco
+            Dim K As Long = Sistema.Keys.FirstOrDefault(Function(A) A >= 16 AndAlso Testo(A, 4) = "Date")
+            If K = 0 Then Return String.Empty
+            Dim Prima As String = Testo(K - 16, 16)
+            If CifreFlash = 8 Then Prima = Prima.TrimEnd() Else If Not Interpretato Then Prima = Prima.Substring(8) & " " & Prima.Substring(0, 8).TrimEnd()
+            Return Prima & " " & Testo(K, 16)
+        End SyncLock
+    End Function
 
     ''' <summary>Word of a byte memory: the byte at Addr is the high half, the next the low half; unwritten bytes read FF.</summary>
     Public Function Parola(ByVal Area As SortedDictionary(Of Long, Byte), ByVal Addr As Long) As Integer

@@ -39,6 +39,7 @@ Module Terminale
         If Args.Length > 4 Then Nome = Args(3) : Tipo = Args(4)
         Dim Cfg As String = Path.Combine(Path.GetFullPath(Args(1)), "Resources", "Terminal.cfg")
         If File.Exists(Cfg) AndAlso Not Text.RegularExpressions.Regex.IsMatch(File.ReadAllText(Cfg), "\[" & Nome & "\][^\[]*MICROPROCESSORE=ARM") Then CifreFlash = 6
+        Interpretato = File.Exists(Cfg) AndAlso Text.RegularExpressions.Regex.IsMatch(File.ReadAllText(Cfg), "\[" & Nome & "\][^\[]*LADDER_INTERPRETATO=YES")
         Inizializza()
         Dim Server As New TcpListener(IPAddress.Loopback, PortaTcp)
         Server.Start()
