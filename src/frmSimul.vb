@@ -92,6 +92,7 @@ Public Class frmSimul
     Private Sub btnAvvia_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnAvvia.Click
         SalvaTabella()
         FlgSimulatore = True
+        Dim Elenco As List(Of StrutturaVarDebug) = ElencoDebug
         Try
             ScriviSimulAsm(SysDlcDirectory & Terminale.PathSys.Substring(0, Terminale.PathSys.LastIndexOf("\")))
             MDIMain.SpegniDebugger(True)
@@ -103,11 +104,19 @@ Public Class frmSimul
             FlgTx = 5
             frmTrasmetti.ShowDialog()
             FlgRemote = False
-            If FlgOK Then frmDebug.ShowDialog()
+            If Not FlgOK Then Exit Sub
+            ' The debugger lists the simulated inputs before the project's debug variables and reads them from the terminal.
+            ElencoDebug = ElencoInputSimul.Take(dgvSimul.RowCount).Select(Function(S) New StrutturaVarDebug With {.Indirizzo = S.Nome}).Concat(Elenco).ToList()
+            AggiornaElencoDebug(MDIMain.dgvDebugger, 0)
+            MDIMain.AccendiDebugger()
+            frmDebug.ShowDialog()
+            MDIMain.SpegniDebugger(True)
         Catch ex As Exception
             MessageBox.Show(ex.Message, ResourcesLang(112), MessageBoxButtons.OK, MessageBoxIcon.Error)
         Finally
             FlgSimulatore = False
+            ElencoDebug = Elenco
+            AggiornaElencoDebug(MDIMain.dgvDebugger, 0)
         End Try
     End Sub
 

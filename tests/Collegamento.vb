@@ -518,4 +518,42 @@ Public Class Collegamento
                            End Sub
     End Sub
 
+    ''' <summary>Simulator (KS_667 over TCP): after Avvia (compile and send with the simulator) the debugger lists the simulated
+    ''' inputs and the project's debug variable with the stand-in's values, and an input not driven by the simulator is switched there.</summary>
+    <Fact>
+    Public Sub Simulatore()
+        Dim R = ConTerminale(AddressOf ScenarioSimulatore, 200)
+        Assert.Equal("17|INP.00=1;INP.01=0;INP.02=1|DATA.1000=4660", R("debugger"))
+        Assert.Equal("0007", R("ingressi"))
+    End Sub
+
+    Public Shared Sub ScenarioSimulatore()
+        Progetto("KS_667", True)
+        Programma.Gestori.Add(Function(F)
+                                  If Not TypeOf F Is LogicPaint.frmSimul Then Return False
+                                  F.GetType().GetMethod("btnAvvia_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F, {F, EventArgs.Empty})
+                                  F.Close()
+                                  Return True
+                              End Function)
+        Programma.Gestori.Add(Function(F)
+                                  Dim D = TryCast(F, LogicPaint.frmDebug)
+                                  If D Is Nothing Then Return False
+                                  Dim Righe = Function() D.dgvDebugger.Rows.Cast(Of DataGridViewRow).Select(Function(Rg) Rg.Cells(1).Value & "=" & Rg.Cells(5).Value).ToList()
+                                  Attendi(Function() Righe().LastOrDefault() = "DATA.1000=4660")
+                                  Programma.Ris("debugger", Righe().Count & "|" & String.Join(";", Righe().Take(3)) & "|" & Righe().Last())
+                                  D.dgvDebugger.GetType().GetMethod("OnCellClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(D.dgvDebugger, {New DataGridViewCellEventArgs(6, 1)})
+                                  Attendi(Function() Righe()(1) = "INP.01=1")
+                                  D.Close()
+                                  Return True
+                              End Function)
+        Programma.Lavoro = Sub()
+                               Dim M = LogicPaint.My.MyProject.Forms.MDIMain
+                               M.btnAggiungiDebug.PerformClick()
+                               ElencoDebug(0).Indirizzo = "DATA" & Separatore & 1000
+                               Chiedi("00D03E8" & "1234" & EOT) : Chiedi("00D4E20" & "0005" & EOT)
+                               M.rbRemoto.Checked = True
+                               M.tsmSimulatore.PerformClick()
+                               Programma.Ris("ingressi", Chiedi("00d4E2001"))
+                           End Sub
+    End Sub
 End Class
