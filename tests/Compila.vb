@@ -40,29 +40,41 @@ Public Class Compila
                            End Sub
     End Sub
 
-    ''' <summary>The size check (answered Yes: compile first) shows the program and page sizes read from the compiled
-    ''' user.s20 against the terminal's memory (KS_667: 256 KB program, 384 KB pages).</summary>
+    ''' <summary>The size check (answered Yes: compile first) shows the program size read from the compiled plc.s20 and the
+    ''' page size against the terminal's memory (GTS_240: 128 KB program, 256 KB pages); the program figure follows the
+    ''' program: one rung of the instruction list, then two.</summary>
     <Fact>
-    Public Sub ControllaDimensioneMostraLeDimensioni()
+    Public Sub ControllaDimensioneSegueIlProgramma()
         Dim R = Programma.Esegui(AddressOf ScenarioDimensione)
-        Assert.Matches("^[1-9]\d* / 262144 Byte +\| *[1-9]\d* / 393216 Byte", R("dimensioni"))
+        Assert.Matches("^[1-9]\d* / 131072 Byte +\| *[1-9]\d* / 262144 Byte", R("1"))
+        Dim Uno As Integer = CInt(R("1").Split(" "c)(0)), Due As Integer = CInt(R("2").Split(" "c)(0))
+        Assert.InRange(Due, Uno + 1, 1024)
         Assert.Equal("True", R("ok"))
     End Sub
 
     Public Shared Sub ScenarioDimensione()
-        Programma.NuovoProgetto("KS_667")
+        Programma.Gestori.Add(Function(F)
+                                  If TypeOf F Is LogicPaint.frmNuovo Then DirectCast(F, LogicPaint.frmNuovo).cmbProgrammazione.SelectedIndex = 1
+                                  Return False
+                              End Function)
+        Programma.NuovoProgetto("GTS_240")
         Programma.Gestori.Add(Function(F)
                                   If TypeOf F Is LogicPaint.frmCompila Then Return True
                                   If TypeOf F Is LogicPaint.frmControllaDimensione Then
                                       Dim D = DirectCast(F, LogicPaint.frmControllaDimensione)
-                                      Programma.Ris("dimensioni", D.lblDimProgramma.Text & "|" & D.lblDimPagine.Text)
+                                      Programma.Ris(CStr(Programma.Visti.Where(Function(V) V = D.Name).Count), D.lblDimProgramma.Text & "|" & D.lblDimPagine.Text)
                                       D.btnChiudi.PerformClick()
+                                      D.Tag = Nothing                 ' the dialog is reused: answered again when it opens again
                                       Return True
                                   End If
                                   Return Rispondi(F, DialogResult.Yes)
                               End Function)
         Programma.Lavoro = Sub()
-                               MDIMain.tsmControllaDimensione.PerformClick()
+                               Dim Rung As String() = {"LD INP_00", "AND INP_01", "OUT OUT_00"}
+                               For Each Lista In {Rung, Rung.Concat({"LD INP_02", "AND INP_03", "OUT OUT_01"})}
+                                   MDIMain.rtbListaIstruzioni.Text = String.Join(vbLf, Lista.Concat({"END", "SBR INITIALIZE", "ENDSBR"}))
+                                   MDIMain.tsmControllaDimensione.PerformClick()
+                               Next
                                Programma.Ris("ok", FlgOK)
                            End Sub
     End Sub

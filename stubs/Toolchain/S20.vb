@@ -53,7 +53,7 @@ Module S20
         End Try
     End Function
 
-    ' a + b -> out: S-records (data of a then of b, header and end of a) or, for sources, the two texts one after the other
+    ' a + b -> out: S-records (header of a, then data and end record of a, then those of b) or, for sources, the two texts one after the other
     Function Merge(A As String, B As String, Out As String) As Integer
         If Not File.Exists(A) OrElse Not File.Exists(B) Then BatRun.Scrivi("file_mrg: " & If(File.Exists(A), B, A) & " not found") : Return 1
         Dim Testo As String() = File.ReadAllLines(A).Concat(File.ReadAllLines(B)).ToArray
@@ -61,15 +61,17 @@ Module S20
             File.WriteAllLines(Out, Testo)
             Return 0
         End If
-        Dim Inizio As String = Nothing, Fine As String = Nothing
+        Dim Inizio As String = Nothing
         Dim Righe As New List(Of String)
         For Each F As String In {A, B}
+            Dim Fine As String = Nothing
             For Each R As String In File.ReadAllLines(F)
                 If R.StartsWith("S1") OrElse R.StartsWith("S2") OrElse R.StartsWith("S3") Then Righe.Add(R.Trim)
             Next
             Leggi(F, Inizio, Fine)
+            If Fine IsNot Nothing Then Righe.Add(Fine)
         Next
-        File.WriteAllLines(Out, If(Inizio Is Nothing, {}, {Inizio}).Concat(Righe).Concat(If(Fine Is Nothing, {}, {Fine})).ToArray)
+        File.WriteAllLines(Out, If(Inizio Is Nothing, {}, {Inizio}).Concat(Righe).ToArray)
         Return 0
     End Function
 
