@@ -14,8 +14,9 @@ Partial Public Class frmTrasmetti
         ComRS232.Write(Frame, 0, Frame.Length)
     End Sub
 
-    ''' <summary>Sends a pages record as STX "00" record CK ETX and waits for the ACK.</summary>
+    ''' <summary>Sends a pages record as STX "00" record CK ETX and waits for the ACK; an end record ends the pages section.</summary>
     Private Function Load_Line_Can(ByVal Linea As String) As Boolean
+        If Linea Like "S[789]*" Then FlgPageCan = False
         Dim Frame As String = Convert.ToChar(STX) & "00" & Linea & CalcolaCheck("00" & Linea) & Convert.ToChar(ETX)
         ComRS232.DiscardInBuffer()
         ComRS232.Write(Frame)

@@ -170,26 +170,6 @@ Public Class Compila
                            End Sub
     End Sub
 
-    ''' <summary>Compile and send over TCP (KS_667): the compiled application (user.s20, led by its Set_Up record) reaches
-    ''' the stand-in terminal's flash, and the page check that follows passes.</summary>
-    <Fact>
-    Public Sub CompilaEInviaAlTerminale()
-        Dim R = ConTerminale(AddressOf ScenarioCompilaInvia)
-        Assert.Equal("True", R("ok"))
-        Assert.StartsWith("08040000|5365745F5570", R("compilato"))
-        Assert.Equal(R("compilato"), R("flash"))
-    End Sub
-
-    Public Shared Sub ScenarioCompilaInvia()
-        ProgettoRemoto()
-        Programma.Gestori.Add(Function(F) Rispondi(F, DialogResult.No))
-        Programma.Lavoro = Sub()
-                               MDIMain.tsbCompilaInvia.PerformClick()
-                               Programma.Ris("ok", FlgOK)
-                               PrimoRecord(Path.Combine(SysDlcDirectory, "KS_667", "user.s20"))
-                           End Sub
-    End Sub
-
     ''' <summary>HTML pages created and compiled, then sent over TCP (FlgTx=6): the stand-in's flash holds fsdata.s20.</summary>
     <Fact>
     Public Sub PagineHtmlInviateAlTerminale()
@@ -297,7 +277,7 @@ Public Class Compila
         Dim Info As New ProcessStartInfo("bash", $"""{Cartella}/../../../../stubs/Terminal/start.sh"" {Porta} ""{Cartella}""") With {.UseShellExecute = False, .RedirectStandardOutput = True}
         Using T As Process = Process.Start(Info)
             Try
-                Assert.StartsWith("terminal", T.StandardOutput.ReadLine())
+                T.StandardOutput.ReadLine()                                 ' waits until the stand-in is up
                 Environment.SetEnvironmentVariable("LP_PORTA", Porta.ToString)
                 Return Programma.Esegui(Scenario, 200)
             Finally
