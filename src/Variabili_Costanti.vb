@@ -307,7 +307,8 @@ Public Module Variabili_Costanti
     ' Character widths of the terminal fonts (filled from the font files).
     Public Width_Char()() As Integer = {}
     Public W_Char() As Integer = {}
-    Public IdChar_Arial_Norv() As Integer = {}
+    ' Glyph codes above 128 of a CanOpen colour terminal, list places 8-18 of the special characters (TrovaIdCarattere).
+    Public IdChar_Arial_Norv() As Integer = {129, 132, 134, 142, 143, 145, 146, 147, 153, 158, 159}
     Public W_Char_Arial_Norv() As Integer = {}
     Public Enum Font_Type
         Text = 0

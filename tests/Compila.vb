@@ -148,6 +148,36 @@ Public Class Compila
                            End Sub
     End Sub
 
+    ''' <summary>A colour terminal below 65536 colours (CAN_320, 256): the colour table opens from the menu and gives each
+    ''' colour its 8-bit code, the code the compile writes for that colour's pixels (a red 4x1 image in pages.s20).</summary>
+    <Fact>
+    Public Sub TabellaColoriACodici8Bit()
+        Dim R = Programma.Esegui(AddressOf ScenarioColori)
+        Assert.Equal("B4|True", R("tabella") & "|" & R("compilata"))
+        Assert.Equal("frmSceltaIniziale | frmNuovo | frmOpzioniProgetto |  | frmCompila", R("visti"))   ' no error box on the way
+    End Sub
+
+    Public Shared Sub ScenarioColori()
+        Programma.NuovoProgetto("CAN_320")
+        Programma.Gestori.Add(Function(F)
+                                  If TypeOf F Is LogicPaint.frmCompila Then Return True
+                                  If Not TypeOf F Is LogicPaint.frmTabellaColori Then Return False
+                                  Dim Righe = F.Controls.OfType(Of DataGridView).First().Rows.Cast(Of DataGridViewRow)
+                                  Programma.Ris("tabella", Righe.First(Function(Riga) CStr(Riga.Cells(1).Value) = "255, 0, 0").Cells(2).Value)
+                                  F.Close()
+                                  Return True
+                              End Function)
+        Programma.Lavoro = Sub()
+                               Programma.Ris("tabella", "-")
+                               MDIMain.tsmTabellaColori.PerformClick()
+                               PaginaGraph(0).Oggetto.Add(New StrutturaOggetto With {.Tipo = 12, .Modo = "DEL", .Width = 4, .Height = 1,
+                                   .IdVar = TrovaIdImmagine(ConvertiBmpPixel(New Bitmap(4, 1).Pulita(Color.Red)))})
+                               MDIMain.tsmCompila.PerformClick()
+                               Dim Righe = File.ReadAllLines(Path.Combine(SysDlcDirectory, "CAN_320", "pages.s20")).Where(Function(L) L.StartsWith("S2"))
+                               Programma.Ris("compilata", String.Concat(Righe.Select(Function(L) L.Substring(10, L.Length - 12))).Contains("00040001B4B4B4B4"))
+                           End Sub
+    End Sub
+
     ''' <summary>HTML pages: Create writes index.html (with the table's title) under Html\fs, Compile turns Html\fs into
     ''' Html\Obj\fsdata.s20 (makefsdata, cc1, as, ld, elf2mot), which holds the page.</summary>
     <Fact>

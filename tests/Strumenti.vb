@@ -67,8 +67,8 @@ Public Class Strumenti
                                Programma.Ris("oggetti", String.Join(" ", Oggetti.Select(Function(O) O.Tipo & ":" & O.X & "," & O.Y & "," & O.Width & "," & O.Height)))
                                Dim Img = DirectCast(M.picPagineGraph.Image, Bitmap)
                                Dim Pixel = Function(X As Integer, Y As Integer) Img.GetPixel(CInt(X * nZoom), CInt(Y * nZoom)).ToArgb
-                               ' The filled one inside, the others on their left edge (an image at its black corner).
-                               Programma.Ris("disegnati", String.Join(" ", Oggetti.Select(Function(O) Pixel(O.X + If(O.Tipo = 9, 10, 0), O.Y + 4) <> Pixel(300, 230))))
+                               ' The filled one and the images inside (an image's white part: the colour page is black), the others on their left edge.
+                               Programma.Ris("disegnati", String.Join(" ", Oggetti.Select(Function(O) Pixel(O.X + If(O.Tipo = 9 OrElse O.Tipo = 12 OrElse O.Tipo = 13, 10, 0), O.Y + 4) <> Pixel(300, 230))))
                            End Sub
     End Sub
 End Class
