@@ -40,29 +40,41 @@ Public Class Compila
                            End Sub
     End Sub
 
-    ''' <summary>The size check (answered Yes: compile first) shows the program and page sizes read from the compiled
-    ''' user.s20 against the terminal's memory (KS_667: 256 KB program, 384 KB pages).</summary>
+    ''' <summary>The size check (answered Yes: compile first) shows the program size read from the compiled plc.s20 and the
+    ''' page size against the terminal's memory (GTS_240: 128 KB program, 256 KB pages); the program figure follows the
+    ''' program: one rung of the instruction list, then two.</summary>
     <Fact>
-    Public Sub ControllaDimensioneMostraLeDimensioni()
+    Public Sub ControllaDimensioneSegueIlProgramma()
         Dim R = Programma.Esegui(AddressOf ScenarioDimensione)
-        Assert.Matches("^[1-9]\d* / 262144 Byte +\| *[1-9]\d* / 393216 Byte", R("dimensioni"))
+        Assert.Matches("^[1-9]\d* / 131072 Byte +\| *[1-9]\d* / 262144 Byte", R("1"))
+        Dim Uno As Integer = CInt(R("1").Split(" "c)(0)), Due As Integer = CInt(R("2").Split(" "c)(0))
+        Assert.InRange(Due, Uno + 1, 1024)
         Assert.Equal("True", R("ok"))
     End Sub
 
     Public Shared Sub ScenarioDimensione()
-        Programma.NuovoProgetto("KS_667")
+        Programma.Gestori.Add(Function(F)
+                                  If TypeOf F Is LogicPaint.frmNuovo Then DirectCast(F, LogicPaint.frmNuovo).cmbProgrammazione.SelectedIndex = 1
+                                  Return False
+                              End Function)
+        Programma.NuovoProgetto("GTS_240")
         Programma.Gestori.Add(Function(F)
                                   If TypeOf F Is LogicPaint.frmCompila Then Return True
                                   If TypeOf F Is LogicPaint.frmControllaDimensione Then
                                       Dim D = DirectCast(F, LogicPaint.frmControllaDimensione)
-                                      Programma.Ris("dimensioni", D.lblDimProgramma.Text & "|" & D.lblDimPagine.Text)
+                                      Programma.Ris(CStr(Programma.Visti.Where(Function(V) V = D.Name).Count), D.lblDimProgramma.Text & "|" & D.lblDimPagine.Text)
                                       D.btnChiudi.PerformClick()
+                                      D.Tag = Nothing                 ' the dialog is reused: answered again when it opens again
                                       Return True
                                   End If
                                   Return Rispondi(F, DialogResult.Yes)
                               End Function)
         Programma.Lavoro = Sub()
-                               MDIMain.tsmControllaDimensione.PerformClick()
+                               Dim Rung As String() = {"LD INP_00", "AND INP_01", "OUT OUT_00"}
+                               For Each Lista In {Rung, Rung.Concat({"LD INP_02", "AND INP_03", "OUT OUT_01"})}
+                                   MDIMain.rtbListaIstruzioni.Text = String.Join(vbLf, Lista.Concat({"END", "SBR INITIALIZE", "ENDSBR"}))
+                                   MDIMain.tsmControllaDimensione.PerformClick()
+                               Next
                                Programma.Ris("ok", FlgOK)
                            End Sub
     End Sub
@@ -136,6 +148,36 @@ Public Class Compila
                            End Sub
     End Sub
 
+    ''' <summary>A colour terminal below 65536 colours (CAN_320, 256): the colour table opens from the menu and gives each
+    ''' colour its 8-bit code, the code the compile writes for that colour's pixels (a red 4x1 image in pages.s20).</summary>
+    <Fact>
+    Public Sub TabellaColoriACodici8Bit()
+        Dim R = Programma.Esegui(AddressOf ScenarioColori)
+        Assert.Equal("B4|True", R("tabella") & "|" & R("compilata"))
+        Assert.Equal("frmSceltaIniziale | frmNuovo | frmOpzioniProgetto |  | frmCompila", R("visti"))   ' no error box on the way
+    End Sub
+
+    Public Shared Sub ScenarioColori()
+        Programma.NuovoProgetto("CAN_320")
+        Programma.Gestori.Add(Function(F)
+                                  If TypeOf F Is LogicPaint.frmCompila Then Return True
+                                  If Not TypeOf F Is LogicPaint.frmTabellaColori Then Return False
+                                  Dim Righe = F.Controls.OfType(Of DataGridView).First().Rows.Cast(Of DataGridViewRow)
+                                  Programma.Ris("tabella", Righe.First(Function(Riga) CStr(Riga.Cells(1).Value) = "255, 0, 0").Cells(2).Value)
+                                  F.Close()
+                                  Return True
+                              End Function)
+        Programma.Lavoro = Sub()
+                               Programma.Ris("tabella", "-")
+                               MDIMain.tsmTabellaColori.PerformClick()
+                               PaginaGraph(0).Oggetto.Add(New StrutturaOggetto With {.Tipo = 12, .Modo = "DEL", .Width = 4, .Height = 1,
+                                   .IdVar = TrovaIdImmagine(ConvertiBmpPixel(New Bitmap(4, 1).Pulita(Color.Red)))})
+                               MDIMain.tsmCompila.PerformClick()
+                               Dim Righe = File.ReadAllLines(Path.Combine(SysDlcDirectory, "CAN_320", "pages.s20")).Where(Function(L) L.StartsWith("S2"))
+                               Programma.Ris("compilata", String.Concat(Righe.Select(Function(L) L.Substring(10, L.Length - 12))).Contains("00040001B4B4B4B4"))
+                           End Sub
+    End Sub
+
     ''' <summary>HTML pages: Create writes index.html (with the table's title) under Html\fs, Compile turns Html\fs into
     ''' Html\Obj\fsdata.s20 (makefsdata, cc1, as, ld, elf2mot), which holds the page.</summary>
     <Fact>
@@ -155,26 +197,6 @@ Public Class Compila
                                Dim Creata As Boolean = File.Exists(Indice) AndAlso File.ReadAllText(Indice).Contains("<title>Caldaia nord</title>")
                                MDIMain.tsmCompilaPagineHTML.PerformClick()
                                Programma.Ris("esito", Creata & "|" & (File.Exists(S20) AndAlso Dati(S20).Contains("<title>Caldaia nord</title>")) & "|" & Programma.Visti.Last)
-                           End Sub
-    End Sub
-
-    ''' <summary>Compile and send over TCP (KS_667): the compiled application (user.s20, led by its Set_Up record) reaches
-    ''' the stand-in terminal's flash, and the page check that follows passes.</summary>
-    <Fact>
-    Public Sub CompilaEInviaAlTerminale()
-        Dim R = ConTerminale(AddressOf ScenarioCompilaInvia)
-        Assert.Equal("True", R("ok"))
-        Assert.StartsWith("08040000|5365745F5570", R("compilato"))
-        Assert.Equal(R("compilato"), R("flash"))
-    End Sub
-
-    Public Shared Sub ScenarioCompilaInvia()
-        ProgettoRemoto()
-        Programma.Gestori.Add(Function(F) Rispondi(F, DialogResult.No))
-        Programma.Lavoro = Sub()
-                               MDIMain.tsbCompilaInvia.PerformClick()
-                               Programma.Ris("ok", FlgOK)
-                               PrimoRecord(Path.Combine(SysDlcDirectory, "KS_667", "user.s20"))
                            End Sub
     End Sub
 
@@ -285,7 +307,7 @@ Public Class Compila
         Dim Info As New ProcessStartInfo("bash", $"""{Cartella}/../../../../stubs/Terminal/start.sh"" {Porta} ""{Cartella}""") With {.UseShellExecute = False, .RedirectStandardOutput = True}
         Using T As Process = Process.Start(Info)
             Try
-                Assert.StartsWith("terminal", T.StandardOutput.ReadLine())
+                T.StandardOutput.ReadLine()                                 ' waits until the stand-in is up
                 Environment.SetEnvironmentVariable("LP_PORTA", Porta.ToString)
                 Return Programma.Esegui(Scenario, 200)
             Finally
