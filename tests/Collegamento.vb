@@ -355,24 +355,6 @@ Public Class Collegamento
                            End Sub
     End Sub
 
-    ''' <summary>Remote control: refused while the project's Remote Control option is off; with it on, the program names the
-    ''' external RemoteControl.exe it did not find (the program is not shipped).</summary>
-    <Fact>
-    Public Sub ControlloRemoto()
-        Dim R = Programma.Esegui(AddressOf ScenarioRemoto)
-        Assert.Matches("^" & R("spento") & " \| .* Er06 : .*\\RemoteControl\.exe !$", R("visti").Substring(R("visti").IndexOf(R("spento"))))
-    End Sub
-
-    Public Shared Sub ScenarioRemoto()
-        Progetto("KS_667", False)
-        Programma.Lavoro = Sub()
-                               Programma.Ris("spento", ResourcesLang(1409))
-                               LogicPaint.My.MyProject.Forms.MDIMain.tsmRemoteControl.PerformClick()
-                               Terminale.RemoteControl = True              ' the option chkRemoteControl of frmOpzioniProgetto
-                               LogicPaint.My.MyProject.Forms.MDIMain.tsmRemoteControl.PerformClick()
-                           End Sub
-    End Sub
-
     ''' <summary>Update the operating system over serial (ARM): the stand-in's flash holds the records of the system file
     ''' from 08004000 on.</summary>
     <Fact>

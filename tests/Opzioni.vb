@@ -108,6 +108,9 @@ Public Class Opzioni
 
     Public Shared Sub ScenarioEspansioni()
         Progetto("KS_667", Sub()
+                               ' Refused while the project's Remote Control option is off.
+                               Programma.Ris("spento", ResourcesLang(1409))
+                               Menu(M.tsmRemoteControl)
                                Rispondi(Of LogicPaint.frmOpzioniProgetto)(Sub(F)
                                                                               F.cmbNumEspansioni.SelectedIndex = 2
                                                                               Programma.Premi(F, Keys.F7)
@@ -482,10 +485,14 @@ Public Class Opzioni
         Dim R = Programma.Esegui(AddressOf ScenarioRemoto)
         Assert.EndsWith("RemoteControl.exe " & R("progetto"), R("avviato"))
         Assert.Equal("False|True", R("durante") & "|" & R("dopo"))
+        Assert.StartsWith(R("spento") & " | ", R("visti").Substring(R("visti").IndexOf(R("spento"))))
     End Sub
 
     Public Shared Sub ScenarioRemoto()
         Progetto("KS_667", Sub()
+                               ' Refused while the project's Remote Control option is off.
+                               Programma.Ris("spento", ResourcesLang(1409))
+                               Menu(M.tsmRemoteControl)
                                Rispondi(Of LogicPaint.frmOpzioniProgetto)(Sub(F)
                                                                               F.chkRemoteControl.Checked = True
                                                                               F.btnOK.PerformClick()
@@ -505,7 +512,7 @@ Public Class Opzioni
                                                                                    Riga = File.ReadAllText(D & "/cmdline").Replace(ControlChars.NullChar, " "c).Trim()
                                                                                Catch
                                                                                End Try
-                                                                               If Not Riga.Contains("RemoteControl.exe") Then Continue For
+                                                                               If Not Riga.Contains("RemoteControl.exe") OrElse Split(File.ReadAllText(D & "/stat").Split(")"c).Last())(2) <> CStr(Process.GetCurrentProcess().Id) Then Continue For
                                                                                Programma.Ris("avviato", Riga)
                                                                                Threading.Thread.Sleep(1000)
                                                                                Programma.Ris("durante", Tornato)
