@@ -934,7 +934,8 @@ Partial Module Funzioni_Programma
             ' second Close on an already closed StreamWriter has no effect.
             If FileWriter IsNot Nothing Then FileWriter.Close()
             FileWriter = Nothing
-            MDIMain.AggiornaTestiGroupCasellaStrumenti()
+            ' An undo snapshot (FlgSaltaNome) leaves the toolbox as it is, so Replace all keeps its texts and scope.
+            If Not FlgSaltaNome Then MDIMain.AggiornaTestiGroupCasellaStrumenti()
 
         End Try 'Try
 

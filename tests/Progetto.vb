@@ -189,6 +189,31 @@ Public Class Progetto
                            End Sub
     End Sub
 
+    ''' <summary>Replace all in the pages scope replaces every match; Undo brings them back.</summary>
+    <Fact>
+    Public Sub SostituisciTutto()
+        Dim R = Programma.Esegui(AddressOf ScenarioSostituisci)
+        Assert.Equal("2:CIAO A,2:CIAO B|2:HELLO A,2:HELLO B", R("testi"))
+        Assert.EndsWith("Operazione completata", R("visti"))
+    End Sub
+
+    Public Shared Sub ScenarioSostituisci()
+        Avvia("GTS_240")
+        Programma.Lavoro = Sub()
+                               Scrivi("HELLO A", 20, 20)
+                               Scrivi("HELLO B", 20, 60)
+                               M.tsmTrova.PerformClick()
+                               M.txtTrova.Text = "HELLO"
+                               M.txtSostituisci.Text = "CIAO"
+                               M.cmbCerca.SelectedIndex = 1
+                               M.TabControlTrova.SelectedTab = M.TabSostituisci
+                               M.btnSostTutto.PerformClick()
+                               Dim Dopo As String = Oggetti(0)
+                               M.tsmAnnulla.PerformClick()
+                               Programma.Ris("testi", Dopo & "|" & Oggetti(0))
+                           End Sub
+    End Sub
+
     ''' <summary>Export texts writes the project's texts to a file; after a change, Import texts reads them back.</summary>
     <Fact>
     Public Sub EsportaEImportaTesti()
