@@ -138,18 +138,24 @@ Public Class Opzioni
     Public Sub RisorsePlcRestanoNelProgetto()
         Dim R = Programma.Esegui(AddressOf ScenarioRisorse)
         Assert.Equal(R("dopo"), R("riaperto"))
-        Assert.Equal("True|False|True|True|True|True|0080", R("riaperto"))
+        Assert.Equal("True|False|True|True|True|True|0080|DATA_10|DATA_11", R("riaperto"))
     End Sub
 
     Public Shared Sub ScenarioRisorse()
         Dim Leggi = Function() Encoders(1).EnaChEnco & "|" & Encoders(1).MonoBidi & "|" & CanaliPID(0).EnaChPid & "|" & CanaliPID(0).RegTemp & "|" &
-                        Terminale.Ena_RTC & "|" & Terminale.Ena_WeekProgs & "|" & Terminale.ConfigSerialInp
+                        Terminale.Ena_RTC & "|" & Terminale.Ena_WeekProgs & "|" & Terminale.ConfigSerialInp & "|" & Encoders(1).Field(0) & "|" & Encoders(1).Field(1)
+        Dim Dato As Integer = 10
         ' The RTC and week-program switches are on terminals whose ladder is compiled (GTS_240).
         Progetto("GTS_240", Sub()
                                Rispondi(Of LogicPaint.frmEncoders)(Sub(F)
                                                                        F.chkAttiva_Ch1.Checked = True
                                                                        F.chkEnco_Ch1.Checked = True
                                                                        F.rbBidi.Checked = True
+                                                                       ' The parameter dialog shown twice: the address, then the preset of the channel shown (1).
+                                                                       For Each B In {F.btnModificaAddress, F.btnModificaPreset}
+                                                                           Sciogli()
+                                                                           B.PerformClick()
+                                                                       Next
                                                                        F.btnOK.PerformClick()
                                                                    End Sub)
                                Rispondi(Of LogicPaint.frmRegolatorePID)(Sub(F)
@@ -157,6 +163,11 @@ Public Class Opzioni
                                                                             F.chkRegTemp.Checked = True
                                                                             F.btnOK.PerformClick()
                                                                         End Sub)
+                               Rispondi(Of LogicPaint.frmParametroFB)(Sub(F)
+                                                                          F.txtIndirizzo_0.Text = Dato.ToString()
+                                                                          Dato += 1
+                                                                          F.btnOK.PerformClick()
+                                                                      End Sub)
                                Rispondi(Of LogicPaint.frmInputCfg)(Sub(F)
                                                                        F.cmbInpSerSincroni.SelectedIndex = 0
                                                                        F.cmbInpSerAsincroni.SelectedIndex = 1

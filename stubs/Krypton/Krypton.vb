@@ -378,6 +378,12 @@ Namespace ComponentFactory.Krypton.Toolkit
     Public Class KryptonForm
         Inherits Form
         Public Property TextExtra As String = ""
+        ' Mono keeps the focus of a form's last showing (ActiveControl = Nothing is ignored), so a Load handler that removes
+        ' the tab page holding it makes Mono enter a TabControl whose index is stale; each showing starts with no focus.
+        Protected Overrides Sub OnLoad(e As EventArgs)
+            GetType(ContainerControl).GetField("active_control", System.Reflection.BindingFlags.NonPublic Or System.Reflection.BindingFlags.Instance).SetValue(Me, Nothing)
+            MyBase.OnLoad(e)
+        End Sub
     End Class
 
     Public Class KryptonPanel
@@ -973,6 +979,17 @@ Namespace ComponentFactory.Krypton.Toolkit
 
     Public Class KryptonDomainUpDown
         Inherits DomainUpDown
+        ' Mono's Items.Clear keeps the selected index and each Add after it moves it on, past the items; a stale index
+        ' starts again from none, as the list has no selection after Clear.
+        Public Shadows Property SelectedIndex As Integer
+            Get
+                Return MyBase.SelectedIndex
+            End Get
+            Set(value As Integer)
+                If MyBase.SelectedIndex >= Items.Count Then GetType(DomainUpDown).GetField("selected_index", System.Reflection.BindingFlags.NonPublic Or System.Reflection.BindingFlags.Instance).SetValue(Me, -1)
+                MyBase.SelectedIndex = value
+            End Set
+        End Property
     End Class
 
     Public MustInherit Class KryptonContextMenuItemBase
