@@ -263,46 +263,69 @@ Public Class Pagine
                            End Sub
     End Sub
 
-    ''' <summary>Print preview renders the project pages (Mono needs a CUPS queue, else "No printers are installed").</summary>
+    ''' <summary>Print sends the pages to the default printer, the PDF queue that .ci/run adds: the PDF it writes holds the
+    ''' job's heading and, in the page's picture, the filled rectangle drawn on the page (50 x 20 dots, a black box of
+    ''' about 35 x 14 points).</summary>
     <Fact>
-    Public Sub AnteprimaDiStampaMostraLePagine()
-        Process.Start("sh", "-c ""LC_ALL=C lpstat -r | grep -q 'is running' || /usr/sbin/cupsd; sleep 1; lpstat -d | grep -q PDF || " &
-                      "{ lpadmin -p PDF -v cups-pdf:/ -P /usr/share/ppd/cups-pdf/CUPS-PDF_opt.ppd -E; lpadmin -d PDF; }""").WaitForExit()
+    Public Sub StampaLePagine()
+        Dim Cartella As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
+        Dim Inizio As Date = Date.Now.AddSeconds(-1)
         Dim R = Programma.Esegui(AddressOf ScenarioStampa)
-        Assert.True(CInt(R("pagine")) >= 2, R("pagine") & " " & R("visti"))
+        Assert.EndsWith("Stampa inviata alla stampante.", R("visti"))
+        Dim Pdf As String = Nothing
+        For Attesa = 1 To 60
+            If Directory.Exists(Cartella) Then Pdf = Directory.GetFiles(Cartella, "*.pdf").FirstOrDefault(Function(F) File.GetLastWriteTime(F) >= Inizio)
+            If Pdf IsNot Nothing Then Exit For
+            Threading.Thread.Sleep(500)
+        Next
+        Assert.NotNull(Pdf)
+        Dim Png As String = Path.Combine(Path.GetTempPath(), "lp_stampa_" & Guid.NewGuid().ToString("N"))
+        Dim Poppler = Function(Programma As String, Argomenti As String) Process.Start(New ProcessStartInfo(Programma, Argomenti) With {.UseShellExecute = False, .RedirectStandardOutput = True}).StandardOutput.ReadToEnd()
+        Assert.StartsWith("Print File KERNEL - 1", Poppler("pdftotext", "-f 1 -l 1 """ & Pdf & """ -"))
+        Poppler("pdftoppm", "-r 72 -f 1 -l 1 -png """ & Pdf & """ """ & Png & """")
+        File.Delete(Pdf)
+        Png = Directory.GetFiles(Path.GetTempPath(), Path.GetFileName(Png) & "*.png").Single()
+        Using B As New Bitmap(Png)
+            Dim Neri = (From Y In Enumerable.Range(0, B.Height), X In Enumerable.Range(0, B.Width) Where B.GetPixel(X, Y).GetBrightness() < 0.1 Select New Point(X, Y)).ToList()
+            ' Below the heading's line
+            Neri = Neri.Where(Function(P) P.Y > Neri(0).Y + 20).ToList()
+            Dim L = Neri.Max(Function(P) P.X) - Neri.Min(Function(P) P.X) + 1, A = Neri.Max(Function(P) P.Y) - Neri.Min(Function(P) P.Y) + 1
+            Assert.True(L >= 33 AndAlso L <= 38 AndAlso A >= 13 AndAlso A <= 16 AndAlso Neri.Count = L * A, L & " x " & A & ", " & Neri.Count)
+        End Using
+        File.Delete(Png)
     End Sub
 
     Public Shared Sub ScenarioStampa()
         Programma.NuovoProgetto("GTS_240")
-        Dim Pagine As Integer
         Programma.Gestori.Add(Function(F)
-                                  If Not TypeOf F Is LogicPaint.frmPrint Then Return False
-                                  Dim P = DirectCast(F, LogicPaint.frmPrint)
-                                  AddHandler P.PrintDocument.PrintPage, Sub() Pagine += 1
-                                  P.btnAnteprima.PerformClick()
-                                  F.Close()
+                                  If TypeOf F Is LogicPaint.frmPrint Then DirectCast(F, LogicPaint.frmPrint).btnStampa.PerformClick() : F.Close() : Return True
+                                  ' Mono's print dialog, on the default printer
+                                  If F.GetType().Name <> "DialogForm" OrElse F.AcceptButton Is Nothing Then Return False
+                                  F.AcceptButton.PerformClick()
                                   Return True
                               End Function)
         Programma.Lavoro = Sub()
                                Dim M = LogicPaint.My.MyProject.Forms.MDIMain
                                M.tsmToolRettangoloPieno.PerformClick() : Trascina(10, 10, 60, 30)
                                M.tsmStampa.PerformClick()
-                               Programma.Ris("pagine", Pagine)
                            End Sub
     End Sub
 
     ''' <summary>Auto-link refuses a project of one page; with two pages it sets the chosen keys to change page:
-    ''' the increment key of page 0 goes to page 1, the decrement key of page 1 back to page 0.</summary>
+    ''' the increment key of page 0 goes to page 1, the decrement key of page 1 back to page 0; Remove links, the same
+    ''' window shown again, takes them off.</summary>
     <Fact>
     Public Sub AutoLinkCollegaLePagine()
         Dim R = Programma.Esegui(AddressOf ScenarioAutoLink)
         Assert.Equal("Il progetto deve contenere almeno due pagine! MAC_PAGE 1 MAC_PAGE 0", R("link"))
+        Assert.Equal("MAC_NULL MAC_NULL", R("rimossi"))
     End Sub
 
     Public Shared Sub ScenarioAutoLink()
         Programma.NuovoProgetto("VTM_804")
         Programma.Gestori.Add(Function(F)
                                   If Not TypeOf F Is LogicPaint.frmLink Then Return False
+                                  AddHandler F.VisibleChanged, Sub() If Not F.Visible Then F.Tag = Nothing
                                   Dim L = DirectCast(F, LogicPaint.frmLink)
                                   L.cmbIncrementoPagina.SelectedIndex = 0 : L.cmbDecrementoPagina.SelectedIndex = 1
                                   L.cmbPaginaIniziale.SelectedIndex = 0 : L.cmbPaginaFinale.SelectedIndex = 1
@@ -316,6 +339,8 @@ Public Class Pagine
                                M.tsbAggiungi.PerformClick() : M.tsbAutoLink.PerformClick()
                                Dim P0 = PaginaText(0).Pulsanti(0), P1 = PaginaText(1).Pulsanti(1)
                                Programma.Ris("link", Rifiuto & " " & P0.Macro(0) & " " & P0.PaginaDATA(0) & " " & P1.Macro(0) & " " & P1.PaginaDATA(0))
+                               M.tsbRimuoviLink.PerformClick()
+                               Programma.Ris("rimossi", P0.Macro(0) & " " & P1.Macro(0))
                            End Sub
     End Sub
 

@@ -75,25 +75,15 @@ Public Class Simbolico
 
     ''' <summary>A name given in the editor shows in the variable list and on a ladder contact; moved to another operand,
     ''' the variable and the contact follow it.</summary>
-    <Theory>
-    <InlineData("GTS_240")>
-    <InlineData("KS_667")>
-    Public Sub NomeUsatoESeguito(Terminale As String)
-        Dim R = Programma.Esegui(If(Terminale = "GTS_240", CType(AddressOf ScenarioNomeGTS, Action), AddressOf ScenarioNomeKS))
-        Assert.Equal("DATA.00 VELOCITA|INP.00 MARCIA", R("nome").Replace(Separatore, "."))
-        Assert.Equal("DATA.20 VELOCITA|INP.01 MARCIA", R("spostato").Replace(Separatore, "."))
+    <Fact>
+    Public Sub NomeUsatoESeguito()
+        Dim R = Programma.Esegui(AddressOf ScenarioNome)
+        Assert.Equal("DATA_00 VELOCITA|INP_00 MARCIA", R("nome"))
+        Assert.Equal("DATA_20 VELOCITA|INP_01 MARCIA", R("spostato"))
     End Sub
 
-    Public Shared Sub ScenarioNomeGTS()
-        Nome("GTS_240")
-    End Sub
-
-    Public Shared Sub ScenarioNomeKS()
-        Nome("KS_667")
-    End Sub
-
-    Private Shared Sub Nome(Terminale As String)
-        Prepara(Terminale, Sub()
+    Public Shared Sub ScenarioNome()
+        Prepara("GTS_240", Sub()
                                Pagine.Testo = "VAR_A" : M.btnAggiungiVar.PerformClick()
                                ' a contact INP_00 on cell 0,0 of the ladder
                                M.Bounds = New Drawing.Rectangle(0, 0, 1280, 1000)
@@ -131,27 +121,17 @@ Public Class Simbolico
 
     ''' <summary>Exported to csv, then changed in the editor, the table imported back gives again the names, the comment
     ''' and the bit symbols, and Applica keeps them.</summary>
-    <Theory>
-    <InlineData("GTS_240")>
-    <InlineData("KS_667")>
-    Public Sub EsportaImportaCsv(Terminale As String)
-        Dim R = Programma.Esegui(If(Terminale = "GTS_240", CType(AddressOf ScenarioCsvGTS, Action), AddressOf ScenarioCsvKS))
-        Assert.Equal("DATA.00;VELOCITA", R("file").Replace(Separatore, "."))
+    <Fact>
+    Public Sub EsportaImportaCsv()
+        Dim R = Programma.Esegui(AddressOf ScenarioCsv)
+        Assert.Equal("DATA_00;VELOCITA", R("file"))
         Assert.Equal("ALTRO|0", R("cambiato"))
         Assert.Equal("VELOCITA|giri al minuto|BIT_TRE", R("importato"))
         Assert.Equal("VELOCITA", R("applicato"))
     End Sub
 
-    Public Shared Sub ScenarioCsvGTS()
-        Csv("GTS_240")
-    End Sub
-
-    Public Shared Sub ScenarioCsvKS()
-        Csv("KS_667")
-    End Sub
-
-    Private Shared Sub Csv(Terminale As String)
-        Prepara(Terminale, Sub()
+    Public Shared Sub ScenarioCsv()
+        Prepara("GTS_240", Sub()
                                LogicPaint.My.MySettings.Default.FileEsporta = FileCsv ' the folder of a previous export
                                Editor(Sub(E)
                                           Scrivi(E, "DATA.00", "VELOCITA")

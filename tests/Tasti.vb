@@ -119,34 +119,6 @@ Public Class Tasti
                            End Sub
     End Sub
 
-    ''' <summary>Auto-link joins two pages through their keys; Remove links, the same window shown again, takes the links off.</summary>
-    <Fact>
-    Public Sub AutoLinkERimuoviLink()
-        Dim R = Programma.Esegui(AddressOf ScenarioAutoLink)
-        Assert.Equal("F_1>1 F_2>1 F_1>0 F_2>0|", R("link"))
-    End Sub
-
-    Public Shared Sub ScenarioAutoLink()
-        Programma.NuovoProgetto("VTM_804")
-        Programma.Gestori.Add(Function(F)
-                                  If Not TypeOf F Is LogicPaint.frmLink Then Return False
-                                  AddHandler F.VisibleChanged, Sub() If Not F.Visible Then F.Tag = Nothing
-                                  Dim L = DirectCast(F, LogicPaint.frmLink)
-                                  L.cmbPaginaFinale.SelectedIndex = 1 : L.cmbDecrementoPagina.SelectedIndex = 1
-                                  L.btnOK.PerformClick()
-                                  Return True
-                              End Function)
-        Programma.Lavoro = Sub()
-                               Dim M = LogicPaint.My.MyProject.Forms.MDIMain
-                               M.tsbAggiungi.PerformClick()
-                               Dim Link = Function() String.Join(" ", From P In PaginaText, T In P.Pulsanti Where T.Macro(0) = "MAC_PAGE" Select T.Nome & ">" & T.PaginaDATA(0))
-                               M.tsmAutoLink.PerformClick()
-                               Dim Dopo As String = Link()
-                               M.tsmRimuoviLink.PerformClick()
-                               Programma.Ris("link", Dopo & "|" & Link())
-                           End Sub
-    End Sub
-
     ''' <summary>On a graphic terminal without keys the key list holds the page's touch keys: a double-click there
     ''' opens the macro editor on the touch key, the new target page stays on it and the link list shows it.</summary>
     <Fact>
