@@ -14,6 +14,9 @@ Partial Class frmPrint
             FaseStampa = 1 : i = 0
         End If
         AreaDisponibile = e.MarginBounds
+        ' Mono's print surface places, wraps and measures text in points whatever the page unit, but clips it to its box in the
+        ' page unit: in hundredths of an inch each line fell outside its box. There the page is drawn in points scaled to hundredths.
+        If Not PrintDocument.PrintController.IsPreview AndAlso Type.GetType("Mono.Runtime") IsNot Nothing Then e.Graphics.PageUnit = GraphicsUnit.Point : e.Graphics.Transform = New Drawing2D.Matrix(0.72F, 0, 0, 0.72F, 0, 0)
         Using Carattere As New Font(FontFamily.GenericMonospace, 9), Grassetto As New Font(FontFamily.GenericMonospace, 9, FontStyle.Bold)
             e.Graphics.DrawString(PrintDocument.DocumentName & " - " & CntPage.ToString, Grassetto, Brushes.Black, AreaDisponibile.Left, AreaDisponibile.Top)
             y = CInt(AreaDisponibile.Top + 2 * Grassetto.GetHeight(e.Graphics))

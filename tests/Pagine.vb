@@ -264,8 +264,8 @@ Public Class Pagine
     End Sub
 
     ''' <summary>Print sends the pages to the default printer, the PDF queue that .ci/run adds: the PDF it writes holds the
-    ''' job's heading and, in the page's picture, the filled rectangle drawn on the page (50 x 20 dots, a black box of
-    ''' about 35 x 14 points).</summary>
+    ''' job's heading, the text lines (the page's name) and, in the page's picture, the filled rectangle drawn on the page
+    ''' (50 x 20 dots, a black box of about 35 x 14 points).</summary>
     <Fact>
     Public Sub StampaLePagine()
         Dim Cartella As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
@@ -281,14 +281,18 @@ Public Class Pagine
         Assert.NotNull(Pdf)
         Dim Png As String = Path.Combine(Path.GetTempPath(), "lp_stampa_" & Guid.NewGuid().ToString("N"))
         Dim Poppler = Function(Programma As String, Argomenti As String) Process.Start(New ProcessStartInfo(Programma, Argomenti) With {.UseShellExecute = False, .RedirectStandardOutput = True}).StandardOutput.ReadToEnd()
-        Assert.StartsWith("Print File KERNEL - 1", Poppler("pdftotext", "-f 1 -l 1 """ & Pdf & """ -"))
+        Dim Testo As String = Poppler("pdftotext", "-f 1 -l 1 """ & Pdf & """ -")
+        Assert.StartsWith("Print File KERNEL - 1", Testo)
+        Assert.Contains("Pagina 0 - Pag - Italiano", Testo)
         Poppler("pdftoppm", "-r 72 -f 1 -l 1 -png """ & Pdf & """ """ & Png & """")
         File.Delete(Pdf)
         Png = Directory.GetFiles(Path.GetTempPath(), Path.GetFileName(Png) & "*.png").Single()
         Using B As New Bitmap(Png)
             Dim Neri = (From Y In Enumerable.Range(0, B.Height), X In Enumerable.Range(0, B.Width) Where B.GetPixel(X, Y).GetBrightness() < 0.1 Select New Point(X, Y)).ToList()
-            ' Below the heading's line
-            Neri = Neri.Where(Function(P) P.Y > Neri(0).Y + 20).ToList()
+            ' Inside the page's picture (its cyan background), not in the text lines
+            Dim Ciano = (From Y In Enumerable.Range(0, B.Height), X In Enumerable.Range(0, B.Width) Let C = B.GetPixel(X, Y) Where C.GetSaturation() > 0.3 AndAlso Math.Abs(C.GetHue() - 180) < 1 Select New Point(X, Y)).ToList()
+            Dim Quadro = Rectangle.FromLTRB(Ciano.Min(Function(P) P.X), Ciano.Min(Function(P) P.Y), Ciano.Max(Function(P) P.X), Ciano.Max(Function(P) P.Y))
+            Neri = Neri.Where(Function(P) Quadro.Contains(P)).ToList()
             Dim L = Neri.Max(Function(P) P.X) - Neri.Min(Function(P) P.X) + 1, A = Neri.Max(Function(P) P.Y) - Neri.Min(Function(P) P.Y) + 1
             Assert.True(L >= 33 AndAlso L <= 38 AndAlso A >= 13 AndAlso A <= 16 AndAlso Neri.Count = L * A, L & " x " & A & ", " & Neri.Count)
         End Using
