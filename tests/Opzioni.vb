@@ -535,6 +535,9 @@ Public Class Opzioni
                                                                        Loop
                                                                    End Sub) With {.IsBackground = True}
                                Osserva.Start()
+                               ' The program looks in its folder with "LogicPaint" read as "RemoteControl": where a checkout's path names it, that folder.
+                               Dim Cartella As String = WorkDirectory.Replace("LogicPaint", "RemoteControl")
+                               If Cartella <> WorkDirectory Then Directory.CreateDirectory(Cartella) : File.Copy(WorkDirectory & "/RemoteControl.exe", Cartella & "/RemoteControl.exe", True)
                                Menu(M.tsmRemoteControl)
                                Tornato = True
                                Programma.Ris("dopo", Avviato IsNot Nothing AndAlso Avviato.HasExited)
