@@ -77,6 +77,10 @@ Partial Public Class MDIMain
         CursoreLadder.DimCol = 1
         AggiornaPosizioneCursore()
 
+        ' Mono's DataGridView drops the cells of the old selection one at a time, each raising SelectionChanged, which
+        ' rebuilds the box of what is still selected: a plain left click clears them first, as the right click does.
+        If e.Button = Windows.Forms.MouseButtons.Left AndAlso ModifierKeys = Keys.None Then FlgOnLoad = True : dgvNetwork.ClearSelection() : FlgOnLoad = False
+
         If e.Button = Windows.Forms.MouseButtons.Right Then
             ' FlgOnLoad is raised only across ClearSelection, so code that tests the flag sees the
             ' cleared state as programmatic.
@@ -106,6 +110,27 @@ Partial Public Class MDIMain
             End If
         End If
 
+    End Sub
+
+    ' Mono's DataGridView has no drag selection: a drag with the left button from the cell of the mouse down selects the
+    ' rectangle up to the cell under the mouse, as the .NET grid does.
+    Private Sub Network_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles dgvNetwork.MouseMove
+        If e.Button <> Windows.Forms.MouseButtons.Left OrElse e.X <= dgvNetwork.RowHeadersWidth OrElse e.Y <= dgvNetwork.ColumnHeadersHeight Then Exit Sub
+        If PosStartX >= dgvNetwork.ColumnCount OrElse PosStartY >= dgvNetwork.RowCount Then Exit Sub
+        Dim Col As Integer = Math.Min((e.X + dgvNetwork.HorizontalScrollingOffset - dgvNetwork.RowHeadersWidth) \ CInt(60 * nZoom), dgvNetwork.ColumnCount - 1)
+        Dim Riga As Integer = Math.Min((e.Y + dgvNetwork.VerticalScrollingOffset - dgvNetwork.ColumnHeadersHeight) \ CInt(30 * nZoom), dgvNetwork.RowCount - 1)
+        Dim X0 As Integer = Math.Min(PosStartX, Col), X1 As Integer = Math.Max(PosStartX, Col)
+        Dim Y0 As Integer = Math.Min(PosStartY, Riga), Y1 As Integer = Math.Max(PosStartY, Riga)
+        If dgvNetwork.SelectedCells.Count = (X1 - X0 + 1) * (Y1 - Y0 + 1) AndAlso dgvNetwork.Item(X0, Y0).Selected AndAlso dgvNetwork.Item(X1, Y1).Selected Then Exit Sub
+        FlgOnLoad = True
+        dgvNetwork.ClearSelection()
+        For r As Integer = Y0 To Y1
+            For c As Integer = X0 To X1
+                dgvNetwork.Item(c, r).Selected = True
+            Next
+        Next
+        FlgOnLoad = False
+        Network_SelectionChanged(sender, e)
     End Sub
 
     Public Sub CambioOggettoLadderToolStripButton(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbCursore.Click, tsbContAperto.Click, tsbContNegato.Click, tsbUscita.Click, _

@@ -315,7 +315,11 @@ Public Class frmPrint
             PrintPreviewDialog.ShowIcon = False
             PrintPreviewDialog.ClientSize = New System.Drawing.Size(400, 400)
             PrintPreviewDialog.DesktopLocation = New Point(10, 10)
+            ' Mono's PrintPreviewDialog leaves its preview controller on the document, so a later Print would
+            ' only preview again: the document's own controller is put back.
+            Dim Controller As Printing.PrintController = Me.PrintDocument.PrintController
             PrintPreviewDialog.ShowDialog()
+            Me.PrintDocument.PrintController = Controller
         Catch ex As Exception
             MessageBox.Show(ex.Message.ToString, ResourcesLang(112), MessageBoxButtons.OK, MessageBoxIcon.Stop)
         End Try

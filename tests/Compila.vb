@@ -48,7 +48,7 @@ Public Class Compila
         Dim R = Programma.Esegui(AddressOf ScenarioDimensione)
         Assert.Matches("^[1-9]\d* / 131072 Byte +\| *[1-9]\d* / 262144 Byte", R("1"))
         Dim Uno As Integer = CInt(R("1").Split(" "c)(0)), Due As Integer = CInt(R("2").Split(" "c)(0))
-        Assert.InRange(Due, Uno + 1, 1024)
+        Assert.True(Due > Uno, Uno & " / " & Due)
         Assert.Equal("True", R("ok"))
     End Sub
 

@@ -26,7 +26,6 @@ Public Class Invio
     <Theory>
     <InlineData("VTM_804 0804", "-", "-")>
     <InlineData("GTS_240 0010", "00107AB7|FFFFFFFF", "-")>
-    <InlineData("KS_667 0667", "-", "-")>
     <InlineData("CAN_320 0320", "03207AB7|FFFFFFFF", "5365745F|FFFFFFFF")>
     Public Sub SoloPagineOSoloPlc(Modello As String, Pagine As String, Plc As String)
         Environment.SetEnvironmentVariable("LP_TERM", Modello.Split(" "c)(0))

@@ -84,12 +84,12 @@ Public Class Ladder
         Return True
     End Function
 
-    ''' <summary>A left click of the mouse on cell r, c of the ladder grid.</summary>
-    Private Shared Sub Clicca(r As Integer, c As Integer)
+    ''' <summary>A left click of the mouse on cell r, c of the ladder grid (Evento "OnMouseMove": the mouse dragged there).</summary>
+    Private Shared Sub Clicca(r As Integer, c As Integer, Optional Evento As String = "OnMouseDown")
         Dim g = M.dgvNetwork
         Dim x = g.RowHeadersWidth + c * CInt(60 * nZoom) + 10 - g.HorizontalScrollingOffset
         Dim y = g.ColumnHeadersHeight + r * CInt(30 * nZoom) + 10 - g.VerticalScrollingOffset
-        g.GetType().GetMethod("OnMouseDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(g, {New MouseEventArgs(MouseButtons.Left, 1, x, y, 0)})
+        g.GetType().GetMethod(Evento, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(g, {New MouseEventArgs(MouseButtons.Left, 1, x, y, 0)})
     End Sub
 
     ''' <summary>Picks a tool of the ladder toolbar and clicks cell r, c; Operando answers the component dialog.</summary>
@@ -163,6 +163,29 @@ Public Class Ladder
                                Metti(M.tsbElimina, 3, 2)
                                Metti(M.tsbElimina, 0, 1)
                                Programma.Ris("celle", Celle(IdNet))
+                           End Sub)
+    End Sub
+
+    ''' <summary>Job 29: with the cursor tool a plain click selects just the clicked cell, after a timer's 2x2 block as
+    ''' after one cell; a drag selects the rectangle.</summary>
+    <Fact>
+    Public Sub ClicDelCursoreSelezionaUnaCella()
+        Dim R = Programma.Esegui(AddressOf ScenarioClicCursore)
+        Assert.Equal("1 0,0 1x1|1 5,5 1x1|6 5,3 2x3", R("dopo blocco") & "|" & R("poi") & "|" & R("trascinato"))
+    End Sub
+
+    Public Shared Sub ScenarioClicCursore()
+        Prepara("GTS_240", Sub()
+                               Dim Cursore = Function() M.dgvNetwork.SelectedCells.Count & " " & CursoreLadder.Row & "," & CursoreLadder.Col & " " & CursoreLadder.DimRow & "x" & CursoreLadder.DimCol
+                               Metti(M.tsbContAperto, 0, 0, "INP.00")
+                               Metti(M.tsbTimer, 2, 2)
+                               M.tsbCursore.PerformClick()
+                               Clicca(0, 0)
+                               Programma.Ris("dopo blocco", Cursore())
+                               Clicca(5, 5)
+                               Programma.Ris("poi", Cursore())
+                               Clicca(6, 4, "OnMouseMove") : Clicca(6, 3, "OnMouseMove")
+                               Programma.Ris("trascinato", Cursore())
                            End Sub)
     End Sub
 

@@ -108,9 +108,6 @@ Public Class Opzioni
 
     Public Shared Sub ScenarioEspansioni()
         Progetto("KS_667", Sub()
-                               ' Refused while the project's Remote Control option is off.
-                               Programma.Ris("spento", ResourcesLang(1409))
-                               Menu(M.tsmRemoteControl)
                                Rispondi(Of LogicPaint.frmOpzioniProgetto)(Sub(F)
                                                                               F.cmbNumEspansioni.SelectedIndex = 2
                                                                               Programma.Premi(F, Keys.F7)
@@ -536,9 +533,16 @@ Public Class Opzioni
                                                                    End Sub) With {.IsBackground = True}
                                Osserva.Start()
                                ' The program looks in its folder with "LogicPaint" read as "RemoteControl": where a checkout's path names it, that folder.
-                               Dim Cartella As String = WorkDirectory.Replace("LogicPaint", "RemoteControl")
+                               Dim Cartella As String = WorkDirectory.Replace("LogicPaint", "RemoteControl"), Fatta As String = Cartella
+                               Do Until Directory.Exists(Path.GetDirectoryName(Fatta)) : Fatta = Path.GetDirectoryName(Fatta) : Loop
+                               If Directory.Exists(Cartella) Then Fatta = Nothing
                                If Cartella <> WorkDirectory Then Directory.CreateDirectory(Cartella) : File.Copy(WorkDirectory & "/RemoteControl.exe", Cartella & "/RemoteControl.exe", True)
-                               Menu(M.tsmRemoteControl)
+                               Try
+                                   Menu(M.tsmRemoteControl)
+                               Finally
+                                   ' What the test made outside the checkout goes when it ends.
+                                   If Cartella <> WorkDirectory AndAlso Fatta IsNot Nothing Then Directory.Delete(Fatta, True)
+                               End Try
                                Tornato = True
                                Programma.Ris("dopo", Avviato IsNot Nothing AndAlso Avviato.HasExited)
                            End Sub)

@@ -263,29 +263,31 @@ Public Class Pagine
                            End Sub
     End Sub
 
-    ''' <summary>Print sends the pages to the default printer, the PDF queue that .ci/run adds: the PDF it writes holds the
-    ''' job's heading, the text lines (the page's name) and, in the page's picture, the filled rectangle drawn on the page
+    ''' <summary>Print sends the pages to the default printer, the PDF queue that .ci/run adds, again after a preview in the
+    ''' same dialog (two jobs done; the second PDF takes the first one's name): the PDF it writes holds the job's heading, the text lines (the page's name) and, in the page's picture, the filled rectangle drawn on the page
     ''' (50 x 20 dots, a black box of about 35 x 14 points).</summary>
     <Fact>
     Public Sub StampaLePagine()
         Dim Cartella As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
         Dim Inizio As Date = Date.Now.AddSeconds(-1)
+        Dim Poppler = Function(Programma As String, Argomenti As String) Process.Start(New ProcessStartInfo(Programma, Argomenti) With {.UseShellExecute = False, .RedirectStandardOutput = True}).StandardOutput.ReadToEnd()
+        Dim Lavori = Function() Poppler("lpstat", "-W completed -o PDF").Split(ControlChars.Lf).Count(Function(L) L.StartsWith("PDF-"))
+        Dim Prima As Integer = Lavori()
         Dim R = Programma.Esegui(AddressOf ScenarioStampa)
-        Assert.EndsWith("Stampa inviata alla stampante.", R("visti"))
-        Dim Pdf As String = Nothing
+        Assert.Equal(2, Split(R("visti"), "Stampa inviata alla stampante.").Length - 1)
+        Dim Pdf() As String = {}
         For Attesa = 1 To 60
-            If Directory.Exists(Cartella) Then Pdf = Directory.GetFiles(Cartella, "*.pdf").FirstOrDefault(Function(F) File.GetLastWriteTime(F) >= Inizio)
-            If Pdf IsNot Nothing Then Exit For
+            If Directory.Exists(Cartella) AndAlso Lavori() = Prima + 2 Then Pdf = Directory.GetFiles(Cartella, "*.pdf").Where(Function(F) File.GetLastWriteTime(F) >= Inizio).ToArray()
+            If Pdf.Any() Then Exit For
             Threading.Thread.Sleep(500)
         Next
-        Assert.NotNull(Pdf)
+        Assert.NotEmpty(Pdf)
         Dim Png As String = Path.Combine(Path.GetTempPath(), "lp_stampa_" & Guid.NewGuid().ToString("N"))
-        Dim Poppler = Function(Programma As String, Argomenti As String) Process.Start(New ProcessStartInfo(Programma, Argomenti) With {.UseShellExecute = False, .RedirectStandardOutput = True}).StandardOutput.ReadToEnd()
-        Dim Testo As String = Poppler("pdftotext", "-f 1 -l 1 """ & Pdf & """ -")
+        Dim Testo As String = Poppler("pdftotext", "-f 1 -l 1 """ & Pdf.Last() & """ -")
         Assert.StartsWith("Print File KERNEL - 1", Testo)
         Assert.Contains("Pagina 0 - Pag - Italiano", Testo)
-        Poppler("pdftoppm", "-r 72 -f 1 -l 1 -png """ & Pdf & """ """ & Png & """")
-        File.Delete(Pdf)
+        Poppler("pdftoppm", "-r 72 -f 1 -l 1 -png """ & Pdf.Last() & """ """ & Png & """")
+        Array.ForEach(Pdf, AddressOf File.Delete)
         Png = Directory.GetFiles(Path.GetTempPath(), Path.GetFileName(Png) & "*.png").Single()
         Using B As New Bitmap(Png)
             Dim Neri = (From Y In Enumerable.Range(0, B.Height), X In Enumerable.Range(0, B.Width) Where B.GetPixel(X, Y).GetBrightness() < 0.1 Select New Point(X, Y)).ToList()
@@ -302,16 +304,45 @@ Public Class Pagine
     Public Shared Sub ScenarioStampa()
         Programma.NuovoProgetto("GTS_240")
         Programma.Gestori.Add(Function(F)
-                                  If TypeOf F Is LogicPaint.frmPrint Then DirectCast(F, LogicPaint.frmPrint).btnStampa.PerformClick() : F.Close() : Return True
+                                  If TypeOf F Is LogicPaint.frmPrint Then
+                                      With DirectCast(F, LogicPaint.frmPrint)
+                                          .btnStampa.PerformClick() : .btnAnteprima.PerformClick() : .btnStampa.PerformClick()
+                                      End With
+                                      F.Close() : Return True
+                                  End If
                                   ' Mono's print dialog, on the default printer
                                   If F.GetType().Name <> "DialogForm" OrElse F.AcceptButton Is Nothing Then Return False
                                   F.AcceptButton.PerformClick()
+                                  F.Tag = Nothing ' shown again for the second print
                                   Return True
                               End Function)
         Programma.Lavoro = Sub()
                                Dim M = LogicPaint.My.MyProject.Forms.MDIMain
                                M.tsmToolRettangoloPieno.PerformClick() : Trascina(10, 10, 60, 30)
                                M.tsmStampa.PerformClick()
+                           End Sub
+    End Sub
+
+    ''' <summary>Job 17: the page settings window (View menu) hides and shows again in the pages view; in the alarms view,
+    ''' whose second panel the program keeps collapsed, it stays hidden when shown again.</summary>
+    <Fact>
+    Public Sub FinestraImpostazioniPagine()
+        Dim R = Programma.Esegui(AddressOf ScenarioFinestra)
+        Assert.Equal("True False|True True", R("pagine") & "|" & R("allarmi"))
+    End Sub
+
+    Public Shared Sub ScenarioFinestra()
+        Programma.NuovoProgetto("GTS_240")
+        Programma.Lavoro = Sub()
+                               Dim M = LogicPaint.My.MyProject.Forms.MDIMain
+                               Dim Nascosta = Function() CStr(DirectCast(M.SplitContainerDisplay, SplitContainer).Panel2Collapsed)
+                               Dim Spenta As String
+                               For Each Vista In {"pagine", "allarmi"}
+                                   If Vista = "allarmi" Then LogicPaint.Funzioni_Programma.PagineAllarmiPLC(1)
+                                   M.tsmImpostazioniPagine.Checked = False : Spenta = Nascosta()
+                                   M.tsmImpostazioniPagine.Checked = True
+                                   Programma.Ris(Vista, Spenta & " " & Nascosta())
+                               Next
                            End Sub
     End Sub
 

@@ -433,8 +433,18 @@ Namespace ComponentFactory.Krypton.Toolkit
         End Property
         ' As the toolkit's splitter, it raises SplitterMoved when the user moves it, not when code sets the distance.
         ' A distance that leaves the second panel no room (Panel2MinSize 0) collapses that panel, which keeps its
-        ' size hidden, rather than giving it 0 px; a distance that leaves it room shows it again.
-        Private _daCodice As Boolean
+        ' size hidden, rather than giving it 0 px; a distance that leaves it room shows it again, unless the program
+        ' has collapsed it itself (Panel2Collapsed reads what the program set).
+        Private _daCodice As Boolean, _collassato As Boolean, _senzaSpazio As Boolean
+        Public Shadows Property Panel2Collapsed As Boolean
+            Get
+                Return _collassato
+            End Get
+            Set(value As Boolean)
+                _collassato = value
+                MyBase.Panel2Collapsed = value OrElse _senzaSpazio
+            End Set
+        End Property
         Public Shadows Property SplitterDistance As Integer
             Get
                 Return MyBase.SplitterDistance
@@ -442,8 +452,9 @@ Namespace ComponentFactory.Krypton.Toolkit
             Set(value As Integer)
                 _daCodice = True
                 Try
-                    Panel2Collapsed = Panel2MinSize = 0 AndAlso value + SplitterWidth >= If(Orientation = Orientation.Vertical, Width, Height)
-                    If Not Panel2Collapsed Then MyBase.SplitterDistance = value
+                    _senzaSpazio = Panel2MinSize = 0 AndAlso value + SplitterWidth >= If(Orientation = Orientation.Vertical, Width, Height)
+                    MyBase.Panel2Collapsed = _collassato OrElse _senzaSpazio
+                    If Not _senzaSpazio Then MyBase.SplitterDistance = value
                 Finally
                     _daCodice = False
                 End Try
