@@ -56,11 +56,15 @@ Partial Public Class ColorLabel
             CalcolaLarghezzaTesto(Me.Text, Me.Font, CInt(Me.Dimension.Substring(1, 1)), If(Flg_Text, 2, 11))
 
             If NumColors = 65536 And Me.Font > 0 Then
-                G.FillRectangle(New SolidBrush(Me.BackColor), New Rectangle(Location.X, Location.Y, CInt(LarghezzaFont * nZoom), CInt(nNoRowDouble * nZoom)))
+                Using BackBrush As New SolidBrush(Me.BackColor)
+                    G.FillRectangle(BackBrush, New Rectangle(Location.X, Location.Y, CInt(LarghezzaFont * nZoom), CInt(nNoRowDouble * nZoom)))
+                End Using
             Else
                 ' The height factor is halved, so with factor 2, 8 rows and zoom 1.5 the
                 ' background is 2*8*1.5/2 = 12 px high.
-                G.FillRectangle(New SolidBrush(Me.BackColor), New Rectangle(Location.X, Location.Y, CInt(LarghezzaFont * nZoom), CInt((CInt(Me.Dimension.Substring(2, 1)) * nNoRowDouble) * nZoom / 2)))
+                Using BackBrush As New SolidBrush(Me.BackColor)
+                    G.FillRectangle(BackBrush, New Rectangle(Location.X, Location.Y, CInt(LarghezzaFont * nZoom), CInt((CInt(Me.Dimension.Substring(2, 1)) * nNoRowDouble) * nZoom / 2)))
+                End Using
             End If
             XCursore = Location.X
         End If
@@ -95,13 +99,15 @@ Partial Public Class ColorLabel
                 destG.SmoothingMode = Drawing2D.SmoothingMode.None
                 destG.InterpolationMode = Drawing2D.InterpolationMode.NearestNeighbor
                 destG.Clear(Color.White)
-                Bmp_Char = DrawCharFromFile(Me.Font, k, nNoRowDouble)
-                destG.DrawImage(Bmp_Char, 0, 0)
+                Using CharBmp As Bitmap = DrawCharFromFile(Me.Font, k, nNoRowDouble)
+                    destG.DrawImage(CharBmp, 0, 0)
+                End Using
                 destG.Dispose()
                 Im_Char_Scaled = Bmp_Char
                 '=====================================================
                 wImage = W_Char(k) / 1
                 G.DrawImage(Im_Char_Scaled, New Rectangle(XCursore, Location.Y, CInt(wImage * nZoom), CInt((nNoRowDouble * nZoom) / 1)), 0, 0, Im_Char_Scaled.Width, Im_Char_Scaled.Height, GraphicsUnit.Pixel, imageAttrib)
+                Bmp_Char.Dispose()
                 ' No gap is added between glyphs here, unlike the +2 in the branch below.
                 XCursore += CInt((wImage + 0) * nZoom)
             Next
@@ -255,8 +261,10 @@ Partial Public Class ColorLabel
                     End If
                 End If
                 G.DrawImage(CharImage, DestinRect, 0, 0, CharImage.Width, CharImage.Height, GraphicsUnit.Pixel, imageAttrib)
+                CharImage.Dispose()
             Next
         End If
+        imageAttrib.Dispose()
     End Sub
 
 End Class
