@@ -470,13 +470,13 @@ Module CompilaLadder
                                 If FlgFirstComp Then
                                     sText = If(Not Terminale.LadderInterpretato, "RISE" & Space(8), "@LD" & Space(9))
                                 Else
-                                    sText = "AND" & Space(9)
+                                    sText = If(Not Terminale.LadderInterpretato, "RISE" & Space(8), "@LD" & Space(9))
                                 End If
 
                             Else
 
                                 Select Case Istruzione
-                                    Case "AND" : sText = "AND" & Space(9)
+                                    Case "AND" : sText = If(Not Terminale.LadderInterpretato, "RISE" & Space(8), "@LD" & Space(9))
                                     Case Else : sText = If(Not Terminale.LadderInterpretato, "RISE" & Space(8), "@LD" & Space(9))
                                 End Select
 
@@ -490,13 +490,13 @@ Module CompilaLadder
                                 If FlgFirstComp Then
                                     sText = If(Not Terminale.LadderInterpretato, "FALL" & Space(8), "%LD" & Space(9))
                                 Else
-                                    sText = "AND" & Space(9)
+                                    sText = If(Not Terminale.LadderInterpretato, "FALL" & Space(8), "%LD" & Space(9))
                                 End If
 
                             Else
 
                                 Select Case Istruzione
-                                    Case "AND" : sText = "AND" & Space(9)
+                                    Case "AND" : sText = If(Not Terminale.LadderInterpretato, "FALL" & Space(8), "%LD" & Space(9))
                                     Case Else : sText = If(Not Terminale.LadderInterpretato, "FALL" & Space(8), "%LD" & Space(9))
                                 End Select
 
@@ -527,9 +527,10 @@ Module CompilaLadder
 
                     AggiungiLineaIstruzioni(sText & TmpComp.Indirizzo, StrSimb)
 
-                    ' Edge contacts have no OR form, so an OR edge is loaded as a new block
-                    ' (RISE/FALL or @LD/%LD), and this line merges it with the previous result.
+                    ' Edge contacts have no OR or AND form, so an OR or AND edge is loaded as a new
+                    ' block (RISE/FALL or @LD/%LD), and these lines merge it with the previous result.
                     If Istruzione = "OR" And Not TmpComp.Fronte = 0 Then AggiungiLineaIstruzioni(If(Terminale.LadderInterpretato, "ORLD", "OR_LD"), String.Empty)
+                    If (Istruzione = "AND" Or (Istruzione = String.Empty And Not FlgFirstComp)) And (TmpComp.Fronte = 1 Or TmpComp.Fronte = 2) Then AggiungiLineaIstruzioni(If(Terminale.LadderInterpretato, "ANDLD", "AND_LD"), String.Empty)
 
                 End If
 
@@ -725,6 +726,17 @@ Module CompilaLadder
                 'Se l'indirizzo è maggiore di zero allora legenda le variabili di ingresso e uscita
                 'al numero del Function Block
                 Dim i As Integer = TmpComp.Fronte
+                Dim PrevFB As Integer = FlgFunctionBlock
+                Dim PrevCompFB As StrutturaComponente = CompFB
+                Dim PrevRamo As List(Of String) = RamoStrumenti
+                Dim PrevTipo As List(Of String) = TipoStrumenti
+                Dim PrevComp As Dictionary(Of String, String) = Componenti_Ramo
+                Dim PrevIdRamo As Integer = IdRamo
+                Dim PrevIniRow As Integer = IniRow
+                Dim PrevFinRow As Integer = FinRow
+                Dim PrevIniCol As Integer = IniCol
+                Dim PrevFinCol As Integer = FinCol
+                Dim NumFB As Integer = CntFB
                 CompFB = TmpComp
                 If Not TmpComp.Incondizionato Then
                     ' A conditional call jumps over the inlined body when the rung is false, and
@@ -733,6 +745,8 @@ Module CompilaLadder
                     StrOut = (If(Terminale.LadderInterpretato, "JMPNOT", "JMP_NOT")).PadRight(12, " ") & "TmpFB" & CntFB.ToString.PadLeft(4, "0")
                     StrSimb = ";; " & FunctionBlock(i).Nome & " : " & FunctionBlock(i).Titolo
                     AggiungiLineaIstruzioni(StrOut, StrSimb)
+                    ' Only conditional calls use up a label number.
+                    CntFB += 1
                 End If
 
                 If FlgAnnulla Then Throw New ApplicationException(ResourcesLang(316))
@@ -790,16 +804,23 @@ Module CompilaLadder
 
                     Loop While IniRowRamo <= FunctionBlock(i).Dimensione_Y - 1
 
-                    ' Back to -1 so the rest of the calling rung is not renamed.
-                    FlgFunctionBlock = -1
+                    ' Back to the caller's value so the rest of the calling rung keeps its own renaming.
+                    FlgFunctionBlock = PrevFB
                 End If
+                CompFB = PrevCompFB
+                RamoStrumenti = PrevRamo
+                TipoStrumenti = PrevTipo
+                Componenti_Ramo = PrevComp
+                IdRamo = PrevIdRamo
+                IniRow = PrevIniRow
+                FinRow = PrevFinRow
+                IniCol = PrevIniCol
+                FinCol = PrevFinCol
 
                 If Not TmpComp.Incondizionato Then
-                    StrOut = "LBL" & Space(9) & "TmpFB" & CntFB.ToString.PadLeft(4, "0")
+                    StrOut = "LBL" & Space(9) & "TmpFB" & NumFB.ToString.PadLeft(4, "0")
                     StrSimb = ";;  " & FunctionBlock(i).Commento
                     AggiungiLineaIstruzioni(StrOut, StrSimb)
-                    ' Only conditional calls use up a label number.
-                    CntFB += 1
                 End If
             Case 6
                 Dim StrOut As String = String.Empty
