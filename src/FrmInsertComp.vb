@@ -262,7 +262,8 @@ Public Class frmInsertComp
             txtNomeSimb.Text = Simb_Elenco
             txtCommento.Text = ElencoOperandi(IdOperandi(Sel_Elenco)).Commento
 
-            If txtBit.Text <> String.Empty AndAlso ElencoBIT_Data.ContainsKey(Sel_Elenco) Then
+            Dim BitNum As Integer
+            If Integer.TryParse(txtBit.Text, BitNum) AndAlso ElencoBIT_Data.ContainsKey(Sel_Elenco) Then
                 txtNomeSimbBIT.Text = ElencoBIT_Data(Sel_Elenco)(CInt(txtBit.Text)).Simbolico
                 txtCommentoBIT.Text = ElencoBIT_Data(Sel_Elenco)(CInt(txtBit.Text)).Commento
             Else
@@ -392,8 +393,9 @@ Public Class frmInsertComp
     Private Sub ScriviSimbBIT_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnScriviSimbBIT.Click
 
         ' Controllo se operando inserito è corretto
+        Dim BitNum As Integer
         If Not IdOperandi.ContainsKey("DATA" & Separatore & txtData.Text.ToUpper) _
-        Or txtData.Text = String.Empty Or txtBit.Text = String.Empty Then
+        Or txtData.Text = String.Empty Or Not Integer.TryParse(txtBit.Text, BitNum) Then
             MessageBox.Show(ResourcesLang(753), ResourcesLang(755), MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Exit Sub
         End If
@@ -546,8 +548,9 @@ Public Class frmInsertComp
 
 
         ' Controllo se operando inserito è corretto
+        Dim BitNum As Integer
         If Not IdOperandi.ContainsKey("DATA" & Separatore & txtData.Text.ToUpper) _
-        Or txtData.Text = String.Empty Or txtBit.Text = String.Empty Then
+        Or txtData.Text = String.Empty Or Not Integer.TryParse(txtBit.Text, BitNum) Then
             MessageBox.Show(ResourcesLang(753), ResourcesLang(755), MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Exit Sub
         End If
@@ -1172,7 +1175,8 @@ Public Class frmInsertComp
                 If txtBit.Text = String.Empty Then txtBit.Text = "0"
 
                 ' Setto gli Elementi legati al BIT
-                If txtBit.Text <> String.Empty AndAlso ElencoBIT_Data.ContainsKey(Indirizzo) Then
+                Dim BitNum As Integer
+                If Integer.TryParse(txtBit.Text, BitNum) AndAlso ElencoBIT_Data.ContainsKey(Indirizzo) Then
 
                     txtNomeSimbBIT.Text = ElencoBIT_Data(Indirizzo)(CInt(txtBit.Text)).Simbolico
                     txtCommentoBIT.Text = ElencoBIT_Data(Indirizzo)(CInt(txtBit.Text)).Commento
@@ -1199,9 +1203,10 @@ Public Class frmInsertComp
         FlgChangeInd = True
 
         ' The bound is checked before indexing, because each DATA bit table has only 16 entries.
-        If txtBit.Text <> String.Empty AndAlso CInt(txtBit.Text) <= 15 AndAlso ElencoBIT_Data.ContainsKey("DATA" & Separatore & txtData.Text) Then
-            txtNomeSimbBIT.Text = ElencoBIT_Data("DATA" & Separatore & txtData.Text)(CInt(txtBit.Text)).Simbolico
-            txtCommentoBIT.Text = ElencoBIT_Data("DATA" & Separatore & txtData.Text)(CInt(txtBit.Text)).Commento
+        Dim BitNum As Integer
+        If Integer.TryParse(txtBit.Text, BitNum) AndAlso BitNum >= 0 AndAlso BitNum <= 15 AndAlso ElencoBIT_Data.ContainsKey("DATA" & Separatore & txtData.Text) Then
+            txtNomeSimbBIT.Text = ElencoBIT_Data("DATA" & Separatore & txtData.Text)(BitNum).Simbolico
+            txtCommentoBIT.Text = ElencoBIT_Data("DATA" & Separatore & txtData.Text)(BitNum).Commento
         Else
             txtNomeSimbBIT.Text = String.Empty
             txtCommentoBIT.Text = String.Empty
