@@ -578,9 +578,9 @@ Continua:
                     If Not FlgSkip Then
 
                         ' Payload is "00F", then the address as 8 upper-case hex digits (0x8004000
-                        ' gives "08004000"), then the record text from offset 12 without its
-                        ' 2-digit checksum, then EOT.
-                        fileReader = "00F" + Hex(ValAddress).PadLeft(8, "0") + lLoad(jj).Substring(12, lLoad(jj).Length - 14) + Convert.ToChar(4)
+                        ' gives "08004000"), then the record text after its 4-, 6- or 8-digit
+                        ' address without its 2-digit checksum, then EOT.
+                        fileReader = "00F" + Hex(ValAddress).PadLeft(8, "0") + lLoad(jj).Substring(6 + 2 * CInt(lLoad(jj).Substring(1, 1)), lLoad(jj).Length - 8 - 2 * CInt(lLoad(jj).Substring(1, 1))) + Convert.ToChar(4)
                         flgOK = True
                     End If
                 Else
@@ -617,7 +617,7 @@ Continua:
                 If FlgTx = 6 Then
                     If Not FlgSkip Then
 
-                        fileReader = "00F" + Hex(ValAddress).PadLeft(8, "0") + lLoad(jj).Substring(12, lLoad(jj).Length - 14) + Convert.ToChar(4)
+                        fileReader = "00F" + Hex(ValAddress).PadLeft(8, "0") + lLoad(jj).Substring(6 + 2 * CInt(lLoad(jj).Substring(1, 1)), lLoad(jj).Length - 8 - 2 * CInt(lLoad(jj).Substring(1, 1))) + Convert.ToChar(4)
                         flgOK = True
                     End If
                 Else
