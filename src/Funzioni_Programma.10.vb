@@ -64,9 +64,9 @@ Partial Module Funzioni_Programma
                     End If
                 Next
 
-                ' The variables are looked up through PaginaText(.IdPagina), not through TmpIdPag,
-                ' so this loop reads the entry whose index equals the page's own IdPagina.
-                For Each Item In PaginaText(.IdPagina).Variabili
+                ' The variables are read from the same page selected by TmpIdPag, whatever its
+                ' IdPagina is.
+                For Each Item In .Variabili
                     Variabili_Costanti.FileWriter.WriteLine("Pag_" & .IdPagina & "_Var_" & Item.IdVar & "_Riga=" & Item.Riga)
                     Variabili_Costanti.FileWriter.WriteLine("Pag_" & .IdPagina & "_Var_" & Item.IdVar & "_Colonna=" & Item.Colonna)
                 Next
