@@ -76,12 +76,12 @@ Partial Module Funzioni_Programma
                         FileWriter.WriteLine("Alr_" & Alr.IdAllarme & "_Obj_" & i.ToString & "_ObjText.ForeColor=" & k & ":" & Alr.Oggetto(i).Testo(k).ForeColor.ToArgb)
                         FileWriter.WriteLine("Alr_" & Alr.IdAllarme & "_Obj_" & i.ToString & "_ObjText.BackColor=" & k & ":" & Alr.Oggetto(i).Testo(k).BackColor.ToArgb)
                         FileWriter.WriteLine("Alr_" & Alr.IdAllarme & "_Obj_" & i.ToString & "_ObjText.FontText=" & k & ":" & Alr.Oggetto(i).Testo(k).FontText)
-
-                        FileWriter.WriteLine("Alr_" & Alr.IdAllarme & "_Obj_" & i.ToString & "_ObjText.X_Lang=" & k & ":" & Alr.Oggetto(i).Testo(k).X_Lang)
-                        FileWriter.WriteLine("Alr_" & Alr.IdAllarme & "_Obj_" & i.ToString & "_ObjText.Y_Lang=" & k & ":" & Alr.Oggetto(i).Testo(k).Y_Lang)
-                        FileWriter.WriteLine("Alr_" & Alr.IdAllarme & "_Obj_" & i.ToString & "_ObjText.Dim_Lang=" & k & ":" & Alr.Oggetto(i).Testo(k).Dim_Lang)
-
                     End If
+
+                    FileWriter.WriteLine("Alr_" & Alr.IdAllarme & "_Obj_" & i.ToString & "_ObjText.X_Lang=" & k & ":" & Alr.Oggetto(i).Testo(k).X_Lang)
+                    FileWriter.WriteLine("Alr_" & Alr.IdAllarme & "_Obj_" & i.ToString & "_ObjText.Y_Lang=" & k & ":" & Alr.Oggetto(i).Testo(k).Y_Lang)
+                    FileWriter.WriteLine("Alr_" & Alr.IdAllarme & "_Obj_" & i.ToString & "_ObjText.Dim_Lang=" & k & ":" & Alr.Oggetto(i).Testo(k).Dim_Lang)
+
                 Next
             Next
         End If
