@@ -455,8 +455,8 @@ Partial Module Funzioni_Programma
                 .tsmInsColLadder.ToolTipText = ResourcesLang(64) & " [ F7 ]"
                 .tsmAddRowLadder.ToolTipText = ResourcesLang(63) & " [ F6 ]"
                 .tsmAddColLadder.ToolTipText = ResourcesLang(64) & " [ F8 ]"
-                .tsmAddXRowLadder.ToolTipText = ResourcesLang(949) & " [ F6 ]"
-                .tsmAddXColLadder.ToolTipText = ResourcesLang(950) & " [ F8 ]"
+                .tsmAddXRowLadder.ToolTipText = ResourcesLang(949) & " [ MAIUSC + F8 ]"
+                .tsmAddXColLadder.ToolTipText = ResourcesLang(950) & " [ MAIUSC + F9 ]"
                 .tsmDelRowLadder.ToolTipText = ResourcesLang(63) & " [ MAIUSC + F2 ]"
                 .tsmDelColLadder.ToolTipText = ResourcesLang(64) & " [ MAIUSC + F4 ]"
                 '-------------------------------------------------------------
@@ -500,10 +500,10 @@ Partial Module Funzioni_Programma
             ' the Try release the file.
             bReader.Close()
         Catch ex As Exception
-            ' The caption is taken from the texts just loaded. It therefore needs key 112 to exist
-            ' in the dictionary.
-            MessageBox.Show(ex.Message, ResourcesLang(112), MessageBoxButtons.OK, MessageBoxIcon.Error)
+            ' The caption is taken from the texts just loaded when key 112 exists in the
+            ' dictionary, and is fixed English otherwise.
             bReader.Close()
+            MessageBox.Show(ex.Message, If(ResourcesLang IsNot Nothing AndAlso ResourcesLang.ContainsKey(112), ResourcesLang(112), "Error"), MessageBoxButtons.OK, MessageBoxIcon.Error)
         Finally
             ' Lowered here whatever happened above, so a failed relabelling never leaves the flag
             ' raised.
