@@ -405,6 +405,14 @@ Partial Module Funzioni_Programma
 
     End Sub
 
+    Private Sub ImpostaImmagineStatus(ByVal Voce As ToolStripItem, ByVal NomeFile As String)
+        Dim Vecchia As System.Drawing.Image = Voce.Image
+        Using TmpImg As System.Drawing.Image = System.Drawing.Image.FromFile(NomeFile)
+            Voce.Image = New System.Drawing.Bitmap(TmpImg)
+        End Using
+        If Vecchia IsNot Nothing Then Vecchia.Dispose()
+    End Sub
+
     Public Sub AggiornaStatusStripMain()
         Dim ConnessioneAttiva As Boolean
         Dim SpeedComunicazione() As String
@@ -416,22 +424,22 @@ Partial Module Funzioni_Programma
 
                 'Gestione SerRemota
                 If My.Settings.SerRem = False Then
-                    .tssSelCOM.Image = System.Drawing.Image.FromFile(WorkDirectory & "\Resources\Icone_16\PortaCOM.png")
+                    ImpostaImmagineStatus(.tssSelCOM, WorkDirectory & "\Resources\Icone_16\PortaCOM.png")
                     ' PortaComPC is zero-based, so 0 shows "COM 1".
                     .tssSelCOM.Text = ResourcesLang(75) & " : " & "COM " & CStr(My.Settings.PortaComPC + 1)
                     ' BaudRateOnLine is an index into this table: 0 shows 9600 and 3 shows 115200.
                     ' A value outside 0..5 raises, the Catch below shows it, and the rest of the
                     ' strip is not updated.
                     SpeedComunicazione = {"9600", "19200", "38400", "115200", "230400", "460800"}
-                    .tssBaudRateOnline.Image = System.Drawing.Image.FromFile(WorkDirectory & "\Resources\Icone_16\PortaCOM.png")
+                    ImpostaImmagineStatus(.tssBaudRateOnline, WorkDirectory & "\Resources\Icone_16\PortaCOM.png")
                     .tssBaudRateOnline.Text = ResourcesLang(90) & " : " & SpeedComunicazione(My.Settings.BaudRateOnLine)
                 Else
-                    .tssSelCOM.Image = System.Drawing.Image.FromFile(WorkDirectory & "\Resources\Icone_16\Remote.png")
+                    ImpostaImmagineStatus(.tssSelCOM, WorkDirectory & "\Resources\Icone_16\Remote.png")
                     ' Terminale can be Nothing here, so a placeholder text is shown instead of the
                     ' four address bytes.
                     If Terminale IsNot Nothing Then ServerAddress = Terminale.IP_Addr(0) & "." & Terminale.IP_Addr(1) & "." & Terminale.IP_Addr(2) & "." & Terminale.IP_Addr(3) Else ServerAddress = "xxx.xxx.xxx.xxx"
                     .tssSelCOM.Text = ResourcesLang(991) & " : " & ServerAddress
-                    .tssBaudRateOnline.Image = System.Drawing.Image.FromFile(WorkDirectory & "\Resources\Icone_16\Remote.png")
+                    ImpostaImmagineStatus(.tssBaudRateOnline, WorkDirectory & "\Resources\Icone_16\Remote.png")
                     If Terminale IsNot Nothing Then .tssBaudRateOnline.Text = ResourcesLang(992) & " : " & Terminale.IP_Port Else .tssBaudRateOnline.Text = ResourcesLang(992) & " : xx"
                 End If
 
