@@ -210,6 +210,8 @@ Partial Module Funzioni_Programma
 
                                 Case 1
 
+                                    If linea.Substring(0, 1) = "[" Then Exit While
+
                                     IndEq = linea.IndexOf("=")
 
                                     ' IndEq > 0 skips lines that start with "=". The value is
