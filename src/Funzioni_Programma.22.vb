@@ -394,8 +394,8 @@ Partial Module Funzioni_Programma
 
     ''' <summary>
     ''' Splits a comma list without trimming. "a,,b " gives {"a", "", "b "}, a trailing comma gives
-    ''' a final empty item, and "" gives one empty item. A comma at index 0 is not taken as a
-    ''' separator, so ",a" returns the single item ",a". A Nothing argument throws on the first
+    ''' a final empty item, and "" gives one empty item. A comma at index 0 is a separator too,
+    ''' so ",a" gives {"", "a"}. A Nothing argument throws on the first
     ''' IndexOf.
     ''' </summary>
     Function RiempiCombo(ByVal ElencoDati As String) As String()
@@ -405,14 +405,14 @@ Partial Module Funzioni_Programma
         Dim CounterArray As Integer = 1
         Do
             IPunto = ElencoDati.IndexOf(",", IZ)
-            If IPunto > 0 Then
+            If IPunto >= 0 Then
                 ' The array grows by one slot per item and is copied on each resize.
                 Array.Resize(Valori, CounterArray)
                 Valori(CounterArray - 1) = ElencoDati.Substring(IZ, IPunto - IZ)
                 IZ = IPunto + 1
                 CounterArray += 1
             End If
-        Loop While IPunto > 0
+        Loop While IPunto >= 0
         ' CounterArray is always one more than the commas consumed. So this last slot takes the
         ' text after the final comma, or the whole string when no separator was found.
         Array.Resize(Valori, CounterArray)
