@@ -193,17 +193,19 @@ Partial Module Funzioni_Programma
     Sub AggiornaZoom()
 
         Dim Pos As Integer = Terminale.DisplayPosition.IndexOf(";") 'trova in quale punto è il simbolo di separazione delle coordinate X,Y 
+        Dim ImgPrecedente As Image = MDIMain.picPagine.StateCommon.Image
         If Terminale.XMax = 240 And Terminale.YMax = 128 AndAlso Terminale.DisplayColori = False AndAlso Terminale.Key.Count = 0 Then
-            MDIMain.picPagine.StateCommon.Image = Zoom(System.Drawing.Image.FromFile(WorkDirectory & "\Resources\Img_Tast\240x128_BW.jpg"), nZoom)
+            MDIMain.picPagine.StateCommon.Image = ZoomDaFile(WorkDirectory & "\Resources\Img_Tast\240x128_BW.jpg", nZoom)
         ElseIf Terminale.XMax = 320 And Terminale.YMax = 240 AndAlso Terminale.DisplayColori = False AndAlso Terminale.Key.Count = 0 Then
-            MDIMain.picPagine.StateCommon.Image = Zoom(System.Drawing.Image.FromFile(WorkDirectory & "\Resources\Img_Tast\320x240_BW.jpg"), nZoom)
+            MDIMain.picPagine.StateCommon.Image = ZoomDaFile(WorkDirectory & "\Resources\Img_Tast\320x240_BW.jpg", nZoom)
         ElseIf Terminale.XMax = 320 And Terminale.YMax = 240 AndAlso Terminale.DisplayColori = True AndAlso Terminale.Key.Count = 0 Then
-            MDIMain.picPagine.StateCommon.Image = Zoom(System.Drawing.Image.FromFile(WorkDirectory & "\Resources\Img_Tast\320x240_Color.jpg"), nZoom)
+            MDIMain.picPagine.StateCommon.Image = ZoomDaFile(WorkDirectory & "\Resources\Img_Tast\320x240_Color.jpg", nZoom)
         ElseIf IO.File.Exists(WorkDirectory & "\Resources\Img_Tast\" & Terminale.Nome & ".jpg") = True Then
-            MDIMain.picPagine.StateCommon.Image = Zoom(System.Drawing.Image.FromFile(WorkDirectory & "\Resources\Img_Tast\" & Terminale.Nome & ".jpg"), nZoom)
+            MDIMain.picPagine.StateCommon.Image = ZoomDaFile(WorkDirectory & "\Resources\Img_Tast\" & Terminale.Nome & ".jpg", nZoom)
         Else
-            MDIMain.picPagine.StateCommon.Image = Zoom(System.Drawing.Image.FromFile(WorkDirectory & "\Resources\Img_Term\" & Terminale.Nome & ".jpg"), nZoom)
+            MDIMain.picPagine.StateCommon.Image = ZoomDaFile(WorkDirectory & "\Resources\Img_Term\" & Terminale.Nome & ".jpg", nZoom)
         End If
+        If ImgPrecedente IsNot Nothing AndAlso ImgPrecedente IsNot MDIMain.picPagine.StateCommon.Image Then ImgPrecedente.Dispose()
         ' The control is sized from the already zoomed image, so the scroll bars must be refreshed
         ' after this line.
         MDIMain.picPagine.Size = New Size(MDIMain.picPagine.StateCommon.Image.Size.Width - 2, MDIMain.picPagine.StateCommon.Image.Size.Height - 2)
@@ -233,6 +235,14 @@ Partial Module Funzioni_Programma
         fVal = fattoreZoom - 1 + 1
         Dim bm As Bitmap = New Bitmap(imgInput, Convert.ToInt32(imgInput.Width * fVal), Convert.ToInt32(imgInput.Height * fVal))
         Return bm
+
+    End Function
+
+    Private Function ZoomDaFile(ByVal percorso As String, ByVal fattoreZoom As Double) As Image
+
+        Using imgFile As Image = System.Drawing.Image.FromFile(percorso)
+            Return Zoom(imgFile, fattoreZoom)
+        End Using
 
     End Function
 
