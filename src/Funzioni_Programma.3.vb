@@ -148,7 +148,7 @@ Partial Module Funzioni_Programma
     ''' </summary>
     Public Function ApriFileListaIstruzioni() As Boolean
         Dim myStream As Stream = Nothing
-        Dim openFileDialog1 As New OpenFileDialog()
+        Using openFileDialog1 As New OpenFileDialog()
         Dim nomefile As String
 
         openFileDialog1.InitialDirectory = If(My.Settings.NomeFileLista = String.Empty, String.Empty, Path.GetDirectoryName(My.Settings.NomeFileLista))
@@ -171,6 +171,7 @@ Partial Module Funzioni_Programma
 
             Return True
         End If
+        End Using
 
         Return False
     End Function
