@@ -159,10 +159,9 @@ Partial Module Funzioni_Programma
                         Sfondo_Vuoto = ConvertiBmpPixel(New Bitmap(Terminale.Griglia_X, Terminale.Griglia_Y, Imaging.PixelFormat.Format24bppRgb))
                         Var_OBJ.ElencoImmaginiV(0) = TrovaIdImmagine(Sfondo_Vuoto).ToString
                     End If
+                    ' These types use only the V image list, so the F list is emptied.
                     If Not Var_OBJ.ElencoImmaginiF.Count = 0 Then
                         ReDim Preserve Var_OBJ.ElencoImmaginiF(-1)
-                        Sfondo_Filtrato = ConvertiBmpPixel(New Bitmap(Terminale.Griglia_X, Terminale.Griglia_Y, Imaging.PixelFormat.Format24bppRgb))
-                        Var_OBJ.ElencoImmaginiF(0) = TrovaIdImmagine(Sfondo_Filtrato).ToString
                     End If
                 Case "BIT_OBJ"
                     ' A BIT_OBJ keeps exactly one V and one F image. Any other count is resized to
