@@ -882,10 +882,6 @@ Partial Module Funzioni_Programma
                 ' resets the title.
                 MDIMain.Text = My.Application.Info.Title & If(FileName = String.Empty, String.Empty, " : " & FileName)
 
-                If Not FlgSaltaNome Then
-                    FlgEditPrj = False
-                End If
-
                 ' The writer must be closed before the copy. That flushes buffered text into
                 ' TmpSave.ker and releases the file so File.Copy can read it.
                 FileWriter.Close()
@@ -908,6 +904,10 @@ Partial Module Funzioni_Programma
                     System.IO.File.Copy(WorkDirectory & "\Resources\TmpSave.ker", NomeFile)
 
                 End If 'If Not NomeFile.Contains("\Resources\FileUndo\TmpUndo") Then
+
+                If Not FlgSaltaNome Then
+                    FlgEditPrj = False
+                End If
 
             End If 'If Risposta = Windows.Forms.DialogResult.OK Or System.IO.File.Exists(NomeFile) Then
 
