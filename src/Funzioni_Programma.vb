@@ -80,6 +80,7 @@ Partial Module Funzioni_Programma
 
          If Not System.IO.File.Exists(FileName) Then
             MessageBox.Show(ResourcesLang(454) & " : " & FileName, ResourcesLang(111), MessageBoxButtons.OK, MessageBoxIcon.Error)
+            FileName = Estensione
             Exit Sub
          End If
 
