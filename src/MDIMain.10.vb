@@ -35,10 +35,10 @@ Partial Public Class MDIMain
                     If Not AllarmeText(IdAlr).Testo(SelLang).Substring(0, 7) = "***/***" Then AllarmeText(IdAlr).Testo(SelLang) = "***/***" + AllarmeText(IdAlr).Testo(SelLang).Substring(7)
                 End If
 
-                If AllarmeText(IdAlr).Testo(SelLang).Length < Terminale.NumCols * Terminale.NumRows Then AllarmeText(IdAlr).Testo(SelLang) = AllarmeText(IdAlr).Testo(SelLang).PadLeft(Terminale.NumCols * Terminale.NumRows, " "c)
+                If AllarmeText(IdAlr).Testo(SelLang).Length < Terminale.NumCols * Terminale.NumRows Then AllarmeText(IdAlr).Testo(SelLang) = AllarmeText(IdAlr).Testo(SelLang).PadRight(Terminale.NumCols * Terminale.NumRows, " "c)
 
                 If AllarmeText(IdAlr).Testo(SelLang).Length > Terminale.NumCols * Terminale.NumRows Then
-                    AllarmeText(IdAlr).Testo(SelLang) = AllarmeText(IdAlr).Testo(SelLang).Substring(Terminale.NumCols * Terminale.NumRows)
+                    AllarmeText(IdAlr).Testo(SelLang) = AllarmeText(IdAlr).Testo(SelLang).Substring(0, Terminale.NumCols * Terminale.NumRows)
                 End If
 
                 For intR As Integer = 0 To Terminale.NumRows - 1
@@ -249,6 +249,7 @@ Partial Public Class MDIMain
                 ' nothing changes.
                 If curRiga.Riga = CursoreDisplay.Row Then
                     MessageBox.Show(ResourcesLang(338), ResourcesLang(100), MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    SalvaUndo(2, False)
                     Exit Sub
                 End If
             Next
