@@ -419,36 +419,58 @@ Partial Public Class MDIMain
                                 If SelObj.Tipo = 3 Then
                                     ' Object geometry is stored unzoomed and scaled here. The
                                     ' rubber-band shapes below use raw screen points.
-                                    e.Graphics.DrawLine(New Pen(SelObj.ForeColor), CInt(SelObj.X * nZoom), CInt(SelObj.Y * nZoom), CInt(SelObj.Width * nZoom), CInt(SelObj.Height * nZoom))
+                                    Using pn As New Pen(SelObj.ForeColor)
+                                        e.Graphics.DrawLine(pn, CInt(SelObj.X * nZoom), CInt(SelObj.Y * nZoom), CInt(SelObj.Width * nZoom), CInt(SelObj.Height * nZoom))
+                                    End Using
                                 Else
                                     ' In 65536-colour mode, the move preview is one unit larger on
                                     ' each axis. Alpha 130 keeps the shapes underneath visible.
                                     If NumColors = 65536 Then
-                                        e.Graphics.FillRectangle(New SolidBrush(Color.FromArgb(130, SelObj.ForeColor)), CInt(SelObj.X * nZoom), CInt(SelObj.Y * nZoom), CInt((SelObj.Width + 1) * nZoom), CInt((SelObj.Height + 1) * nZoom))
+                                        Using br As New SolidBrush(Color.FromArgb(130, SelObj.ForeColor))
+                                            e.Graphics.FillRectangle(br, CInt(SelObj.X * nZoom), CInt(SelObj.Y * nZoom), CInt((SelObj.Width + 1) * nZoom), CInt((SelObj.Height + 1) * nZoom))
+                                        End Using
                                     Else
-                                        e.Graphics.FillRectangle(New SolidBrush(Color.FromArgb(130, SelObj.ForeColor)), CInt(SelObj.X * nZoom), CInt(SelObj.Y * nZoom), CInt(SelObj.Width * nZoom), CInt(SelObj.Height * nZoom))
+                                        Using br As New SolidBrush(Color.FromArgb(130, SelObj.ForeColor))
+                                            e.Graphics.FillRectangle(br, CInt(SelObj.X * nZoom), CInt(SelObj.Y * nZoom), CInt(SelObj.Width * nZoom), CInt(SelObj.Height * nZoom))
+                                        End Using
                                     End If
                                 End If
                             End If
                         Else
-                            e.Graphics.DrawRectangle(New Pen(PenColor), Math.Min(StartPoint.X, EndPoint.X), Math.Min(StartPoint.Y, EndPoint.Y), Math.Abs(StartPoint.X - EndPoint.X), Math.Abs(StartPoint.Y - EndPoint.Y))
+                            Using pn As New Pen(PenColor)
+                                e.Graphics.DrawRectangle(pn, Math.Min(StartPoint.X, EndPoint.X), Math.Min(StartPoint.Y, EndPoint.Y), Math.Abs(StartPoint.X - EndPoint.X), Math.Abs(StartPoint.Y - EndPoint.Y))
+                            End Using
                         End If
                     Case 3
-                        e.Graphics.DrawLine(New Pen(PenColor), StartPoint.X, StartPoint.Y, EndPoint.X, EndPoint.Y)
+                        Using pn As New Pen(PenColor)
+                            e.Graphics.DrawLine(pn, StartPoint.X, StartPoint.Y, EndPoint.X, EndPoint.Y)
+                        End Using
                     Case 6, 10, 12, 14, 15, 16, 17, 18, 19, 21
-                        e.Graphics.DrawRectangle(New Pen(PenColor), Math.Min(StartPoint.X, EndPoint.X), Math.Min(StartPoint.Y, EndPoint.Y), Math.Abs(StartPoint.X - EndPoint.X), Math.Abs(StartPoint.Y - EndPoint.Y))
+                        Using pn As New Pen(PenColor)
+                            e.Graphics.DrawRectangle(pn, Math.Min(StartPoint.X, EndPoint.X), Math.Min(StartPoint.Y, EndPoint.Y), Math.Abs(StartPoint.X - EndPoint.X), Math.Abs(StartPoint.Y - EndPoint.Y))
+                        End Using
                     Case 7
-                        e.Graphics.FillRectangle(New SolidBrush(PenColor), Math.Min(StartPoint.X, EndPoint.X), Math.Min(StartPoint.Y, EndPoint.Y), Math.Abs(StartPoint.X - EndPoint.X), Math.Abs(StartPoint.Y - EndPoint.Y))
+                        Using br As New SolidBrush(PenColor)
+                            e.Graphics.FillRectangle(br, Math.Min(StartPoint.X, EndPoint.X), Math.Min(StartPoint.Y, EndPoint.Y), Math.Abs(StartPoint.X - EndPoint.X), Math.Abs(StartPoint.Y - EndPoint.Y))
+                        End Using
                     Case 4
                         ' Raggio is already in screen pixels here, unlike the object coordinates.
-                        e.Graphics.DrawEllipse(New Pen(PenColor), StartPoint.X - Raggio, StartPoint.Y - Raggio, Raggio * 2, Raggio * 2)
+                        Using pn As New Pen(PenColor)
+                            e.Graphics.DrawEllipse(pn, StartPoint.X - Raggio, StartPoint.Y - Raggio, Raggio * 2, Raggio * 2)
+                        End Using
                     Case 5
-                        e.Graphics.FillEllipse(New SolidBrush(PenColor), StartPoint.X - Raggio, StartPoint.Y - Raggio, Raggio * 2, Raggio * 2)
+                        Using br As New SolidBrush(PenColor)
+                            e.Graphics.FillEllipse(br, StartPoint.X - Raggio, StartPoint.Y - Raggio, Raggio * 2, Raggio * 2)
+                        End Using
 
                     Case 8
-                        e.Graphics.DrawRectangle(New Pen(PenColor), Math.Min(StartPoint.X, EndPoint.X), Math.Min(StartPoint.Y, EndPoint.Y), Math.Abs(StartPoint.X - EndPoint.X), Math.Abs(StartPoint.Y - EndPoint.Y))
+                        Using pn As New Pen(PenColor)
+                            e.Graphics.DrawRectangle(pn, Math.Min(StartPoint.X, EndPoint.X), Math.Min(StartPoint.Y, EndPoint.Y), Math.Abs(StartPoint.X - EndPoint.X), Math.Abs(StartPoint.Y - EndPoint.Y))
+                        End Using
                     Case 9
-                        e.Graphics.FillRectangle(New SolidBrush(PenColor), Math.Min(StartPoint.X, EndPoint.X), Math.Min(StartPoint.Y, EndPoint.Y), Math.Abs(StartPoint.X - EndPoint.X), Math.Abs(StartPoint.Y - EndPoint.Y))
+                        Using br As New SolidBrush(PenColor)
+                            e.Graphics.FillRectangle(br, Math.Min(StartPoint.X, EndPoint.X), Math.Min(StartPoint.Y, EndPoint.Y), Math.Abs(StartPoint.X - EndPoint.X), Math.Abs(StartPoint.Y - EndPoint.Y))
+                        End Using
                 End Select
             End If
         Catch ex As Exception
@@ -493,7 +515,9 @@ Partial Public Class MDIMain
         ' the control is resized later.
         ImgDisegni = New Bitmap(picPagineGraph.Width, picPagineGraph.Height)
         Dim g As Graphics = Graphics.FromImage(ImgDisegni)
-        g.FillRectangle(New SolidBrush(Color), 0, 0, ImgDisegni.Width, ImgDisegni.Height)
+        Using br As New SolidBrush(Color)
+            g.FillRectangle(br, 0, 0, ImgDisegni.Width, ImgDisegni.Height)
+        End Using
         g.Dispose()
     End Sub
 
