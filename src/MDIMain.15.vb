@@ -357,8 +357,8 @@ Partial Public Class MDIMain
             Dim ResStr, Check, StringToSend As String
             Dim CntErr As Integer = 0
             For Addr As Integer = 0 To 15
-                ' An exception here is swallowed and the loop moves on to the next address without
-                ' counting it. Ris then stays below 16 and the error message is shown.
+                ' An exception counts as a failed attempt like a missing ACK: the address is resent,
+                ' and the fourth failure in a row shows the error and ends the loop.
                 Try
                     ' Frame for address 10: STX, "00E000AFFFF", EOT, checksum, ETX.
                     ResStr = "00E" & Hex(Addr).PadLeft(4, "0"c) & "FFFF" & Convert.ToChar(EOT)
@@ -385,7 +385,14 @@ Partial Public Class MDIMain
                     End If
                     frmWait.Refresh()
                 Catch ex As Exception
-
+                    frmWait.lblInfo.Text = ex.Message
+                    Addr = Addr - 1
+                    CntErr += 1
+                    If CntErr > 3 Then
+                        MessageBox.Show(ex.Message, ResourcesLang(112), MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        Ris = 0
+                        Exit For
+                    End If
                 End Try
             Next
 
