@@ -78,6 +78,7 @@ Partial Public Class MDIMain
                     If i + CursoreLadder.Row > MAX_COLLAPSED_ROWS - 1 Then
                         StringaApp = ResourcesLang(894) & vbNewLine & "Max Num Col.: " & MAX_COLLAPSED_COLUMNS.ToString & vbNewLine & "Max Num Row.: " & MAX_COLLAPSED_ROWS.ToString
                         MessageBox.Show(StringaApp, ResourcesLang(572), MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        SalvaUndo(2, False)
                         Exit Sub
                     End If
 
@@ -89,6 +90,7 @@ Partial Public Class MDIMain
                         If (StrLadder_4_Caselle(TagliaCopiaIncollaNetwork.Componenti(i)(j).Strumento) And (TagliaCopiaIncollaNetwork.Componenti(i)(j).CasellaFunzione = 1 Or TagliaCopiaIncollaNetwork.Componenti(i)(j).CasellaFunzione = 3) And (j + CursoreLadder.Col >= MAX_COLLAPSED_COLUMNS - 1) And (i + CursoreLadder.Row >= MAX_COLLAPSED_ROWS - 1)) OrElse j + CursoreLadder.Col > MAX_COLLAPSED_COLUMNS - 1 Then
                             StringaApp = ResourcesLang(894) & vbNewLine & "Max Num Col.: " & MAX_COLLAPSED_COLUMNS.ToString & vbNewLine & "Max Num Row.: " & MAX_COLLAPSED_ROWS.ToString
                             MessageBox.Show(StringaApp, ResourcesLang(572), MessageBoxButtons.OK, MessageBoxIcon.Error)
+                            SalvaUndo(2, False)
                             Exit Sub
                         End If
                     Next
