@@ -36,7 +36,7 @@ Partial Public Class MDIMain
             CreaRigaVuotaComponenti(2, 0, True)
 
         ElseIf SelectView = 3 Then
-            If Terminale.Programmazione = False Then Exit Sub
+            If Terminale.Programmazione = False Then SalvaUndo(2, False) : Exit Sub
             ' Same reset for the function block, keeping its index as position and in the name.
             FunctionBlock(IdFB) = New StrutturaFunctionBlock
             FunctionBlock(IdFB).Posizione = IdFB
@@ -107,6 +107,7 @@ Partial Public Class MDIMain
             If Terminale.Programmazione = False Then Exit Sub
             'COPIA IL NETWORK CORRENTE
             TagliaCopiaIncollaNetwork.Componenti.Clear()
+            TagliaCopiaIncollaNetwork.CommentiLinea.Clear()
             With Network(IdNet)
                 TagliaCopiaIncollaNetwork.Commento = .Commento
                 TagliaCopiaIncollaNetwork.Dimensione_X = .Dimensione_X
@@ -119,8 +120,8 @@ Partial Public Class MDIMain
                     TagliaCopiaIncollaNetwork.CommentiLinea(i) = .CommentiLinea(i)
                 Next
                 For rg = 0 To .Componenti.Count - 1
+                    TagliaCopiaIncollaNetwork.Componenti.Add(New List(Of StrutturaComponente))
                     For cl = 0 To .Componenti(rg).Count - 1
-                        TagliaCopiaIncollaNetwork.Componenti.Add(New List(Of StrutturaComponente))
                         TagliaCopiaIncollaNetwork.Componenti(rg).Add(New StrutturaComponente)
                         ' Each cell is copied into a freshly created StrutturaComponente rather
                         ' than by adding the original one.
@@ -147,6 +148,8 @@ Partial Public Class MDIMain
                     SaveElencoVarFB(i).Operando = .ElencoVarFB(i).Operando
                 Next
                 'POI SALVA IL BLOCCO
+                TagliaCopiaIncollaNetwork.Componenti.Clear()
+                TagliaCopiaIncollaNetwork.CommentiLinea.Clear()
                 TagliaCopiaIncollaNetwork.Commento = .Commento
                 TagliaCopiaIncollaNetwork.Dimensione_X = .Dimensione_X
                 TagliaCopiaIncollaNetwork.Dimensione_Y = .Dimensione_Y
@@ -158,8 +161,8 @@ Partial Public Class MDIMain
                     TagliaCopiaIncollaNetwork.CommentiLinea(i) = .CommentiLinea(i)
                 Next
                 For rg = 0 To .Componenti.Count - 1
+                    TagliaCopiaIncollaNetwork.Componenti.Add(New List(Of StrutturaComponente))
                     For cl = 0 To .Componenti(rg).Count - 1
-                        TagliaCopiaIncollaNetwork.Componenti.Add(New List(Of StrutturaComponente))
                         TagliaCopiaIncollaNetwork.Componenti(rg).Add(New StrutturaComponente)
                         CopiaComponenteLadder(.Componenti(rg)(cl), TagliaCopiaIncollaNetwork.Componenti(rg)(cl))
                     Next
