@@ -17,7 +17,7 @@ Partial Public Class MDIMain
         SalvaUndo(2, True)
 
         If SelectView = 2 Then
-            If Not Terminale.Programmazione Then Exit Sub
+            If Not Terminale.Programmazione Then SalvaUndo(2, False) : Exit Sub
 
             With Network(IdNet)
                 .Commento = TagliaCopiaIncollaNetwork.Commento
@@ -34,8 +34,8 @@ Partial Public Class MDIMain
 
                 .Componenti.Clear()
                 For R = 0 To TagliaCopiaIncollaNetwork.Componenti.Count - 1
+                    .Componenti.Add(New List(Of StrutturaComponente))
                     For C = 0 To TagliaCopiaIncollaNetwork.Componenti(R).Count - 1
-                        .Componenti.Add(New List(Of StrutturaComponente))
                         .Componenti(R).Add(New StrutturaComponente)
                         .Componenti(R).Item(C) = TagliaCopiaIncollaNetwork.Componenti(R).Item(C)
                     Next
@@ -45,7 +45,7 @@ Partial Public Class MDIMain
 
         ElseIf SelectView = 3 Then
 
-            If Not Terminale.Programmazione Then Exit Sub
+            If Not Terminale.Programmazione Then SalvaUndo(2, False) : Exit Sub
 
             ' A function block is pasted from the same buffer as a ladder network.
             With FunctionBlock(IdFB)
@@ -77,8 +77,8 @@ Partial Public Class MDIMain
 
                 .Componenti.Clear()
                 For R = 0 To TagliaCopiaIncollaNetwork.Componenti.Count - 1
+                    .Componenti.Add(New List(Of StrutturaComponente))
                     For C = 0 To TagliaCopiaIncollaNetwork.Componenti(R).Count - 1
-                        .Componenti.Add(New List(Of StrutturaComponente))
                         .Componenti(R).Add(New StrutturaComponente)
                         .Componenti(R).Item(C) = TagliaCopiaIncollaNetwork.Componenti(R).Item(C)
                     Next
@@ -133,6 +133,7 @@ Partial Public Class MDIMain
                 ' The text branch has no such check on its buffer.
                 If TagliaCopiaIncollaPagGraph Is Nothing Then
                     MessageBox.Show(ResourcesLang(650), ResourcesLang(524), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                    SalvaUndo(2, False)
                     Exit Sub
                 End If
                 PaginaGraph(IdPag).NomePagina = TagliaCopiaIncollaPagGraph.NomePagina
@@ -164,6 +165,7 @@ Partial Public Class MDIMain
 
                 If TagliaCopiaIncollaAlrGraph Is Nothing Then
                     MessageBox.Show(ResourcesLang(651), ResourcesLang(527), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                    SalvaUndo(2, False)
                     Exit Sub
                 End If
                 AllarmeGraph(IdAlr).NomeAllarme = TagliaCopiaIncollaAlrGraph.NomeAllarme
