@@ -44,7 +44,7 @@ Partial Public Class MDIMain
         End If
 
         ' Waits until RemoteControl.exe exits, so the editor stays blocked while it runs.
-        Shell(PathDeB & "\RemoteControl.exe" & " " & FileName, AppWinStyle.NormalFocus, True)
+        Shell(Chr(34) & PathDeB & "\RemoteControl.exe" & Chr(34) & " " & Chr(34) & FileName & Chr(34), AppWinStyle.NormalFocus, True)
         FlgOK = True
 
     End Sub
