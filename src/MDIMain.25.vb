@@ -328,6 +328,7 @@ Partial Public Class MDIMain
         Finally
             ' Runs on every exit, including early ones. It closes the wait and transmit windows
             ' and restarts the debugger if it was on.
+            If FileReader IsNot Nothing Then FileReader.Close()
             frmTrasmetti.Termina()
             If frmWait.Visible Then frmWait.Close()
             If FlgCarattere Then AccendiDebugger()
