@@ -185,7 +185,7 @@ Partial Public Class MDIMain
                 TreeViewSelezione.SelectedNode = con.Nodes(IdNet)
             Else
                 TreeViewSelezione.Nodes(TrovaIndice(2)).ImageIndex = IdImage
-                TreeViewSelezione.SelectedNode = TreeViewSelezione.Nodes(If(Terminale.Display.ToUpper <> "NONE", 2, 0))
+                TreeViewSelezione.SelectedNode = TreeViewSelezione.Nodes(TrovaIndice(2))
             End If
         Else
             con = TreeViewSelezione.Nodes(TrovaIndice(3))
@@ -202,7 +202,7 @@ Partial Public Class MDIMain
             If FlgOnLoad Then Return
 
             If Terminale.Plc AndAlso Not Terminale.Programmazione Then
-                TreeViewSelezione.Nodes(2).ImageIndex = 3
+                TreeViewSelezione.Nodes(TrovaIndice(2)).ImageIndex = 3
             End If
 
             ' Root headers only group their children and open nothing.
@@ -302,7 +302,7 @@ Partial Public Class MDIMain
                 Else
                     ' Without programming the PLC root has no children; selecting it opens the PLC
                     ' view directly.
-                    If TreeViewSelezione.SelectedNode.Text = TreeViewSelezione.Nodes(2).Text Then Call PagineAllarmiPLC(2)
+                    If TreeViewSelezione.SelectedNode.Text = TreeViewSelezione.Nodes(TrovaIndice(2)).Text Then Call PagineAllarmiPLC(2)
                 End If
             End If
         Catch ex As Exception
