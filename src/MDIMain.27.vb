@@ -54,6 +54,8 @@ Partial Public Class MDIMain
             If FlgOperando Then
 
                 lblSimbolico.Text = ResourcesLang(273) & " : " & ElencoOperandi(IdOperandi.Item(ElencoVariabili(Var.IdVar).IndirizzoVar)).Simbolico
+            Else
+                lblSimbolico.Text = String.Empty
             End If
         End If
 
