@@ -109,7 +109,7 @@ Partial Public Class MDIMain
     Private Sub picBoxSpicchi_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles picBoxSpicchi.MouseDown
         If ModificheAttive(True) = False Then Exit Sub
         Dim NumSpicc As Integer = TrovaSpicchioSelezionato(e.X, e.Y)
-        If NumSpicc >= 0 Then
+        If NumSpicc >= 0 AndAlso Variabili_Costanti.OggettiSelezionati IsNot Nothing AndAlso Variabili_Costanti.OggettiSelezionati.Count > 0 Then
             SalvaUndo(2, True)
             If Variabili_Costanti.SelectView = 0 Then
                 Variabili_Costanti.PaginaGraph(Variabili_Costanti.IdPag).Oggetto(Variabili_Costanti.OggettiSelezionati(0)).Spicchi(NumSpicc) = Not (Variabili_Costanti.PaginaGraph(Variabili_Costanti.IdPag).Oggetto(Variabili_Costanti.OggettiSelezionati(0)).Spicchi(NumSpicc))
@@ -153,9 +153,13 @@ Partial Public Class MDIMain
                 For I As Integer = 0 To .Spicchi.Count - 1
                     If .Spicchi(I) = True Then
                         If .Tipo = 4 Then
-                            e.Graphics.DrawPie(New Pen(lblColoreColor.BackColor), 0, 0, picBoxSpicchi.Width - 1, picBoxSpicchi.Height - 1, I * 45, 45)
+                            Using Penna As New Pen(lblColoreColor.BackColor)
+                                e.Graphics.DrawPie(Penna, 0, 0, picBoxSpicchi.Width - 1, picBoxSpicchi.Height - 1, I * 45, 45)
+                            End Using
                         Else
-                            e.Graphics.FillPie(New SolidBrush(lblColoreColor.BackColor), 0, 0, picBoxSpicchi.Width - 1, picBoxSpicchi.Height - 1, I * 45, 45)
+                            Using Pennello As New SolidBrush(lblColoreColor.BackColor)
+                                e.Graphics.FillPie(Pennello, 0, 0, picBoxSpicchi.Width - 1, picBoxSpicchi.Height - 1, I * 45, 45)
+                            End Using
                         End If
                     End If
                 Next
@@ -163,10 +167,12 @@ Partial Public Class MDIMain
             End With
 
             ' The two diagonals and two centre lines mark the borders of the eight sectors.
-            e.Graphics.DrawLine(New Pen(Color.DarkBlue), 0, 0, picBoxSpicchi.Width, picBoxSpicchi.Height)
-            e.Graphics.DrawLine(New Pen(Color.DarkBlue), 0, picBoxSpicchi.Height, picBoxSpicchi.Width, 0)
-            e.Graphics.DrawLine(New Pen(Color.DarkBlue), CInt(picBoxSpicchi.Width / 2), 0, CInt(picBoxSpicchi.Width / 2), picBoxSpicchi.Height)
-            e.Graphics.DrawLine(New Pen(Color.DarkBlue), 0, CInt(picBoxSpicchi.Height / 2), picBoxSpicchi.Width, CInt(picBoxSpicchi.Height / 2))
+            Using PennaBordi As New Pen(Color.DarkBlue)
+                e.Graphics.DrawLine(PennaBordi, 0, 0, picBoxSpicchi.Width, picBoxSpicchi.Height)
+                e.Graphics.DrawLine(PennaBordi, 0, picBoxSpicchi.Height, picBoxSpicchi.Width, 0)
+                e.Graphics.DrawLine(PennaBordi, CInt(picBoxSpicchi.Width / 2), 0, CInt(picBoxSpicchi.Width / 2), picBoxSpicchi.Height)
+                e.Graphics.DrawLine(PennaBordi, 0, CInt(picBoxSpicchi.Height / 2), picBoxSpicchi.Width, CInt(picBoxSpicchi.Height / 2))
+            End Using
         Catch ex As Exception
             System.Windows.Forms.MessageBox.Show(ex.Message, Variabili_Costanti.ResourcesLang(112), System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
         End Try
@@ -263,6 +269,7 @@ Partial Public Class MDIMain
             frmProprieta.ShowDialog()
 
             Dim Progress As Boolean = False
+            Dim TastiCampi() As ComponentFactory.Krypton.Toolkit.KryptonButton = {btnSinistraG, btnAltoG, btnLarghezzaG, btnAltezzaG, btnSpessore}
             For CntX As Integer = 0 To 4
                 ' Risposta holds five four-digit fields, one every five characters, in the order
                 ' X, Y, width, height, line width. These match indices 0 to 4 of the limit arrays;
@@ -307,7 +314,7 @@ Partial Public Class MDIMain
                     ValSpes = CInt(str)
                 End If
 
-                TastoPremuto.Text = ValSpes.ToString
+                If TastoPremuto Is TastiCampi(CntX) Then TastoPremuto.Text = ValSpes.ToString
 
                 Select Case CntX
                     Case 0
