@@ -823,7 +823,7 @@ Partial Class MDIMain
         Me.tsmLibreriaImmaginiKernel.CheckOnClick = True
         Me.tsmLibreriaImmaginiKernel.Name = "tsmLibreriaImmaginiKernel"
         Me.tsmLibreriaImmaginiKernel.ShortcutKeys = CType(((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Shift) _
-            Or System.Windows.Forms.Keys.F7), System.Windows.Forms.Keys)
+            Or System.Windows.Forms.Keys.F8), System.Windows.Forms.Keys)
         Me.tsmLibreriaImmaginiKernel.Size = New System.Drawing.Size(402, 22)
         Me.tsmLibreriaImmaginiKernel.Text = "Cartella Iniziale = Libreria Immagini Kernel"
         '
