@@ -246,7 +246,11 @@ Partial Public Class MDIMain
         If txtVelocitaScrittura.Text.Length = 0 Then
             txtVelocitaScrittura.Text = "1"
         End If
-        If CInt(Terminale.VelocitaScrittura) < 100 Then
+        Dim Vel As Integer
+        If Not Integer.TryParse(txtVelocitaScrittura.Text, Vel) Then
+            Exit Sub
+        End If
+        If Vel < 100 Then
             txtVelocitaScrittura.Text = "100"
         End If
         Terminale.VelocitaScrittura = txtVelocitaScrittura.Text
