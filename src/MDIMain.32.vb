@@ -636,7 +636,7 @@ Partial Public Class MDIMain
 
             If chkParoleIntere.Checked Then
                 'Restituisce 0 o -1
-                Return If(StrFind = TmpStr, 0, -1)
+                Return If(StartIndex <= 0 AndAlso String.Equals(StrFind, TmpStr), 0, -1)
             Else
                 ' Callers may pass -1 left over from an earlier search; it is treated as 0.
                 If StartIndex < 0 Then StartIndex = 0
