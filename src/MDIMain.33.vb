@@ -429,6 +429,7 @@ Partial Public Class MDIMain
 
         ' Drops are placed only in view 0 on a TEXT display; in any other case nothing is added.
         If SelectView = 0 Then
+            If Not Integer.TryParse(IdVar, NumVar) Then Exit Sub
             SelectVar = Convert.ToInt32(IdVar)
             CurrentPos = New Point(e.X, e.Y)
             PosCorrette = DisplayPagine.PointToClient(CurrentPos)
