@@ -396,17 +396,19 @@ Partial Public Class MDIMain
         If e.Button = Windows.Forms.MouseButtons.Left Then
             ' The rectangle spans from the MouseDown start cell to the current cell. Moving above
             ' or left of the start makes the current cell the new top or left edge.
-            If Y <= CursoreDisplay.Row Then
+            If Y <= PosStartY Then
                 CursoreDisplay.DimRow = PosStartY - Y + 1
                 CursoreDisplay.Row = Y
             Else
-                CursoreDisplay.DimRow = Y - CursoreDisplay.Row + 1
+                CursoreDisplay.Row = PosStartY
+                CursoreDisplay.DimRow = Y - PosStartY + 1
             End If
-            If X <= CursoreDisplay.Col Then
+            If X <= PosStartX Then
                 CursoreDisplay.DimCol = PosStartX - X + 1
                 CursoreDisplay.Col = X
             Else
-                CursoreDisplay.DimCol = X - CursoreDisplay.Col + 1
+                CursoreDisplay.Col = PosStartX
+                CursoreDisplay.DimCol = X - PosStartX + 1
             End If
             ' Limits the size so the rectangle ends at the terminal's last row and column.
             If CursoreDisplay.DimRow >= Terminale.NumRows - CursoreDisplay.Row Then CursoreDisplay.DimRow = Terminale.NumRows - CursoreDisplay.Row
