@@ -36,7 +36,7 @@ Partial Public Class MDIMain
                 If Line.Length > 0 AndAlso Line.Substring(0, 1) <> ControlChars.Tab AndAlso Line.Substring(0, 1) <> ";" Then
                     'Devo aggiungere TAB per forzare la indentazione
                     rtbListaIstruzioniSmall.SelectionStart = rtbListaIstruzioniSmall.GetFirstCharIndexFromLine(SelectLine)
-                    If rtbListaIstruzioniSmall.Lines.Count <= SelectLine Then
+                    If rtbListaIstruzioniSmall.Lines.Count <= SelectLine + 1 Then
                         rtbListaIstruzioniSmall.SelectionLength = rtbListaIstruzioniSmall.TextLength - rtbListaIstruzioniSmall.SelectionStart - 1
                     Else
                         ' The length stops one character before the next line's first index, so
@@ -51,7 +51,7 @@ Partial Public Class MDIMain
                 If Line.Length > 0 AndAlso Line.Substring(0, 1) <> ControlChars.Tab AndAlso Line.Substring(0, 1) <> ";" Then
                     'Devo aggiungere TAB per forzare la indentazione
                     rtbListaIstruzioni.SelectionStart = rtbListaIstruzioni.GetFirstCharIndexFromLine(SelectLine)
-                    If rtbListaIstruzioni.Lines.Count <= SelectLine Then
+                    If rtbListaIstruzioni.Lines.Count <= SelectLine + 1 Then
                         rtbListaIstruzioni.SelectionLength = rtbListaIstruzioni.TextLength - rtbListaIstruzioni.SelectionStart - 1
                     Else
                         ' The length stops one character before the next line's first index, so
@@ -81,7 +81,7 @@ Partial Public Class MDIMain
                         If Line2(idWord) = ";" Then
                             If FlgListSmall Then
                                 rtbListaIstruzioniSmall.SelectionStart = rtbListaIstruzioniSmall.GetFirstCharIndexFromLine(SelectLine)
-                                If rtbListaIstruzioniSmall.Lines.Count <= SelectLine Then
+                                If rtbListaIstruzioniSmall.Lines.Count <= SelectLine + 1 Then
                                     rtbListaIstruzioniSmall.SelectionLength = rtbListaIstruzioniSmall.TextLength - rtbListaIstruzioniSmall.SelectionStart - 1
                                 Else
                                     rtbListaIstruzioniSmall.SelectionLength = rtbListaIstruzioniSmall.GetFirstCharIndexFromLine(SelectLine + 1) - rtbListaIstruzioniSmall.SelectionStart - 1
@@ -89,7 +89,7 @@ Partial Public Class MDIMain
                                 rtbListaIstruzioniSmall.SelectionColor = My.Settings.ColoreCommenti
                             Else
                                 rtbListaIstruzioni.SelectionStart = rtbListaIstruzioni.GetFirstCharIndexFromLine(SelectLine)
-                                If rtbListaIstruzioni.Lines.Count <= SelectLine Then
+                                If rtbListaIstruzioni.Lines.Count <= SelectLine + 1 Then
                                     rtbListaIstruzioni.SelectionLength = rtbListaIstruzioni.TextLength - rtbListaIstruzioni.SelectionStart - 1
                                 Else
                                     rtbListaIstruzioni.SelectionLength = rtbListaIstruzioni.GetFirstCharIndexFromLine(SelectLine + 1) - rtbListaIstruzioni.SelectionStart - 1
