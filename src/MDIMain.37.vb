@@ -250,9 +250,8 @@ Partial Public Class MDIMain
 
         If SelectView = 2 Then 'LADDER
             If VScroll_Ladder.Visible = True Then
-                ' Only a delta of exactly -120 scrolls down. Every other delta, positive or a
-                ' multiple of a notch, scrolls up.
-                If e.Delta = -120 Then
+                ' Any negative delta scrolls down. Every other delta scrolls up.
+                If e.Delta < 0 Then
                     If VScroll_Ladder.Value < (VScroll_Ladder.Maximum - 1) Then
                         VScroll_Ladder.Value += 1
                     Else
@@ -268,7 +267,7 @@ Partial Public Class MDIMain
             End If
         Else
             If VScrollPagine.Visible = True Then
-                If e.Delta = -120 Then
+                If e.Delta < 0 Then
                     If VScrollPagine.Value < (VScrollPagine.Maximum - Scroll) Then
                         VScrollPagine.Value += Scroll
                     Else
@@ -468,6 +467,10 @@ Partial Public Class MDIMain
                 Exit Sub
             End If
 
+            If dgvNetwork.SelectedCells.Count = 0 Then
+                Exit Sub
+            End If
+
             ' These sentinels are replaced by the first selected cell.
             Dim MinSelezRow As Integer = 999999
             Dim MaxSelezRow As Integer = 0
@@ -531,6 +534,13 @@ Partial Public Class MDIMain
             AggiornaPosizioneCursore()
 
         Catch ex As Exception
+            If CursoreLadder IsNot Nothing Then
+                CursoreLadder.Col = 0
+                CursoreLadder.DimCol = 1
+
+                CursoreLadder.Row = 0
+                CursoreLadder.DimRow = 1
+            End If
         End Try
 
     End Sub
