@@ -118,6 +118,7 @@ Partial Public Class MDIMain
             dgvNetwork.ColumnHeadersDefaultCellStyle.Font = New Font("Agency FB", 8, FontStyle.Regular)
 
             Dim newImage As Image = Image.FromFile(WorkDirectory & "\Resources\Ladder\00.bmp")
+            newImage.Dispose()
             Dim edgeMaterial As New Padding(0)
             For i As Integer = 0 To If(SelectView = 2, Network(IdNet).Dimensione_X - 1, FunctionBlock(IdFB).Dimensione_X - 1)
                 dgvNetwork.Columns.Add(New DataGridViewImageColumn)
