@@ -296,6 +296,7 @@ Partial Public Class MDIMain
                 ' reached the last one is. A non-numeric answer makes CInt throw, and the Catch
                 ' reports it.
                 For i As Integer = 0 To CInt(Risposta) - 1
+                    If Network.Count = 1 Then Exit For
                     EseguiCancellazioneNetwork(IdNet)
                 Next
                 SalvaUndo(UndoInfo.CancXNetwork, False)
