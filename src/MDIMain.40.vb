@@ -23,6 +23,7 @@ Partial Public Class MDIMain
             frmRichiesta.ShowDialog()
             ' An empty answer ends the command before SalvaUndo, so no undo step is opened.
             If Risposta = String.Empty Then Exit Sub
+            If SelectView = 3 Then Risposta = CStr(Math.Min(CInt(Risposta), 2000 - FunctionBlock(IdFB).Dimensione_Y)) Else Risposta = CStr(Math.Min(CInt(Risposta), 2000 - Network(IdNet).Dimensione_Y))
 
             ' SalvaUndo is called with True before the change and False after it, bracketing every
             ' added row.
@@ -284,6 +285,7 @@ Partial Public Class MDIMain
             frmRichiesta.txtRisposta.MaxLength = 3
             frmRichiesta.ShowDialog()
             If Risposta = String.Empty Then Exit Sub
+            If SelectView = 3 Then Risposta = CStr(Math.Min(CInt(Risposta), 100 - FunctionBlock(IdFB).Dimensione_X)) Else Risposta = CStr(Math.Min(CInt(Risposta), 100 - Network(IdNet).Dimensione_X))
 
             SalvaUndo(2, True)
 
