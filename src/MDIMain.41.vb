@@ -181,7 +181,7 @@ Partial Public Class MDIMain
                     ' twice.
                     For i As Integer = PosFB + 1 To FunctionBlock.Count - 1
 
-                        CercaIstanzeBloccoFunzione(2, i)
+                        If Network IsNot Nothing Then CercaIstanzeBloccoFunzione(2, i)
 
                     Next
 
