@@ -367,6 +367,7 @@ Partial Public Class MDIMain
 
             If Risposta = DialogResult.Cancel Then
                 e.Cancel = True
+                Exit Sub
             Else
                 e.Cancel = False
             End If
