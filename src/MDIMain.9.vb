@@ -182,7 +182,8 @@ Partial Public Class MDIMain
                 ' Deletion always happens at the same index, because each removal shifts the
                 ' following pages down into it; an answer of 3 removes the current page and the
                 ' two after it.
-                LastAct = CInt(Risposta) - 1
+                Dim NrPagine As Integer = If(Terminale.Display.ToUpper = "TEXT", PaginaText.Count, PaginaGraph.Count)
+                LastAct = Math.Min(CInt(Risposta), Math.Min(NrPagine - IdPag, NrPagine - 1)) - 1
 
                 ' An answer of 0 gives LastAct = -1, so the loop body never runs, but the group
                 ' undo record is still opened and closed.
@@ -277,7 +278,7 @@ Partial Public Class MDIMain
                 Next
 
                 ' The bitmap stays in use as the panel background, so only the Graphics object is
-                ' disposed.
+                ' disposed; the previous background bitmap is released once replaced.
                 Dim ButtonImage As New Bitmap(DisplayPagine.Width, DisplayPagine.Height)
                 Dim gx As Graphics
                 gx = Graphics.FromImage(ButtonImage)
@@ -289,7 +290,9 @@ Partial Public Class MDIMain
                 Next
 
                 DisplayPagine.BackColor = My.Settings.BackPagine
+                Dim OldImage As Image = DisplayPagine.BackgroundImage
                 DisplayPagine.BackgroundImage = ButtonImage
+                If OldImage IsNot Nothing Then OldImage.Dispose()
 
                 gx.Dispose()
 
@@ -373,7 +376,8 @@ Partial Public Class MDIMain
                 If Risposta = String.Empty Then Exit Sub
 
                 SalvaUndo(enTipoUndo.Group, True)
-                NrDelete = CInt(Risposta) - 1
+                Dim NrAllarmi As Integer = If(Terminale.Display.ToUpper = "TEXT", AllarmeText.Count, AllarmeGraph.Count)
+                NrDelete = Math.Min(CInt(Risposta), Math.Min(NrAllarmi - IdAlr, NrAllarmi - 1)) - 1
 
                 For i = 0 To NrDelete
                     EseguiCancellazioneAllarme(IdAlr)
