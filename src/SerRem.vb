@@ -77,8 +77,8 @@ Module SerRem
         Dim FlgDebug As Boolean = FlgStartDebug, FlgOk As Boolean
         Dim CmdStr As String
         Dim RispStr As String, ChkStr As String, StrCmd As String
-        ' The debugger is stopped before the port is used. Finally restarts it only if it was
-        ' running on entry.
+        ' The debugger is stopped before the port is used. It is restarted at the end only if it
+        ' was running on entry.
         If FlgDebug Then
             MDIMain.SpegniDebugger(True) : Thread.Sleep(500)
         End If
@@ -169,6 +169,8 @@ Module SerRem
                 If frmWait.Visible Then frmWait.Close()
                 If FlgDebug Then MDIMain.AccendiDebugger()
             End Try
+        ElseIf FlgDebug Then
+            MDIMain.AccendiDebugger()
         End If
     End Sub
 
@@ -252,7 +254,7 @@ Module SerRem
                 Do
                     frmWait.lblInfo.Text = String.Empty
                     Risposta += Convert.ToChar(ComRS232.ReadByte)
-                Loop Until Risposta.Contains("ok")
+                Loop Until Risposta.ToUpper.Contains("OK")
                 Thread.Sleep(1000)
                 frmWait.lblMessaggio.Text = "ATD" + ModemNumber
                 ComRS232.DiscardInBuffer()
@@ -261,10 +263,10 @@ Module SerRem
                 Do
                     frmWait.lblInfo.Text = String.Empty
                     Risposta += Convert.ToChar(ComRS232.ReadByte)
-                    If Risposta.Contains("busy") Then
+                    If Risposta.ToUpper.Contains("BUSY") Then
                         Throw New ApplicationException(ResourcesLang(495))
                     End If
-                Loop Until Risposta.Contains("connect")
+                Loop Until Risposta.ToUpper.Contains("CONNECT")
                 ' With this set, OpenSerRemPort uses the 3000 ms timeout.
                 FlgModemConnesso = True
                 frmWait.lblMessaggio.Text = ResourcesLang(487)
@@ -300,7 +302,7 @@ Module SerRem
             Do
                 frmWait.lblInfo.Text = String.Empty
                 Risposta += Convert.ToChar(ComRS232.ReadByte)
-            Loop Until Risposta.Contains("ok")
+            Loop Until Risposta.ToUpper.Contains("OK")
             Thread.Sleep(1000)
             ComRS232.DiscardInBuffer()
             ComRS232.ReadTimeout = 10000
@@ -309,7 +311,7 @@ Module SerRem
             Do
                 frmWait.lblInfo.Text = String.Empty
                 Risposta += Convert.ToChar(ComRS232.ReadByte)
-            Loop Until Risposta.Contains("ok")
+            Loop Until Risposta.ToUpper.Contains("OK")
             FlgModemConnesso = False
             frmTrasmetti.Termina()
             frmWait.lblMessaggio.Text = ResourcesLang(488)
@@ -339,7 +341,7 @@ Module SerRem
             Do
                 frmWait.lblInfo.Text = String.Empty
                 Risposta += Convert.ToChar(ComRS232.ReadByte)
-            Loop Until Risposta.Contains("ok")
+            Loop Until Risposta.ToUpper.Contains("OK")
             Thread.Sleep(1000)
             ComRS232.DiscardInBuffer()
             ComRS232.ReadTimeout = 10000
@@ -348,7 +350,7 @@ Module SerRem
             Do
                 frmWait.lblInfo.Text = String.Empty
                 Risposta += Convert.ToChar(ComRS232.ReadByte)
-            Loop Until Risposta.Contains("ok")
+            Loop Until Risposta.ToUpper.Contains("OK")
 
             ' Unlike the GSM path, the number is asked for after the modem is initialized. An
             ' empty number skips both dialing and hanging up.
@@ -360,7 +362,7 @@ Module SerRem
                 Do
                     frmWait.lblInfo.Text = String.Empty
                     Risposta += Convert.ToChar(ComRS232.ReadByte)
-                Loop Until Risposta.Contains("connect")
+                Loop Until Risposta.ToUpper.Contains("CONNECT")
                 frmWait.lblMessaggio.Text = ResourcesLang(487)
                 frmTrasmetti.Termina()
                 Thread.Sleep(1000)
@@ -382,7 +384,7 @@ Module SerRem
                 Do
                     frmWait.lblInfo.Text = String.Empty
                     Risposta += Convert.ToChar(ComRS232.ReadByte)
-                Loop Until Risposta.Contains("ok")
+                Loop Until Risposta.ToUpper.Contains("OK")
             End If
             frmWait.lblMessaggio.Text = ResourcesLang(488)
             frmTrasmetti.Termina()
