@@ -277,6 +277,7 @@ Public Class frmColoriSfondo
                 For Each oggetto As GraphItem In ListaOggetti
                     oggetto.Draw(g)
                 Next
+                If picAnteprimaPagine.BackgroundImage IsNot Nothing Then picAnteprimaPagine.BackgroundImage.Dispose()
                 picAnteprimaPagine.BackgroundImage = img
                 g.Dispose()
                 lblForePagine.BackColor = ForePagine
@@ -300,6 +301,7 @@ Public Class frmColoriSfondo
                 For Each oggetto As GraphItem In ListaOggetti
                     oggetto.Draw(g)
                 Next
+                If picAnteprimaAllarmi.BackgroundImage IsNot Nothing Then picAnteprimaAllarmi.BackgroundImage.Dispose()
                 picAnteprimaAllarmi.BackgroundImage = img
                 g.Dispose()
                 lblForeAllarmi.BackColor = ForeAllarmi
