@@ -51,6 +51,7 @@ Partial Public Class frmCompila
 				Return False
 			End If
 			' Waits for the batch to exit before checking for user.s20.
+			ChDrive(PathFile.Substring(0, 1))
 			Shell(PathFile & "\go_font.bat", AppWinStyle.NormalFocus, True)
 			If System.IO.File.Exists(PathFile & "\user.s20") Then
 				System.IO.File.Copy(PathFile & "\user.s20", PathFile & "\user_font.s20", True)
