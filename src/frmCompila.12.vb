@@ -440,7 +440,7 @@ Partial Public Class frmCompila
                                     IdObjMap_16MB = NumImgFind
                                     ' For example, Img1 = 16773120 gives a difference of 16777216
                                     ' - 16773120 = 4096 bytes.
-                                    Diff_IdObjMap_16MB = MB_16 - Img1
+                                    Diff_IdObjMap_16MB = (MB_16 * Cont) - Img1
                                     Return False
                                 End If
                             Next
