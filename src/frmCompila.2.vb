@@ -54,7 +54,7 @@ Partial Public Class frmCompila
 
             ' se file non prensente lo crea vuoto   
             If IO.File.Exists(Variabili_Costanti.WorkDirectory + "\pages.s20") = False Then
-                Fs = IO.File.Create(NomeFile + "\pages.s20")
+                Fs = IO.File.Create(Variabili_Costanti.WorkDirectory + "\pages.s20")
                 Fs.Close()
             End If
 
