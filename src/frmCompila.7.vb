@@ -194,7 +194,7 @@ Partial Public Class frmCompila
         If Variabili_Costanti.Terminale.Display.ToUpper <> "NONE" Then
             ' Only the first alarm is re-placed here. The others keep the offsets chained in
             ' s20AllarmiGraph.
-            For c = 0 To 0
+            For c = 0 To Min(0, AllarmeS20.Count - 1)
 
                 If Variabili_Costanti.FlgAnnulla Then Throw New ApplicationException(Variabili_Costanti.ResourcesLang(316)) 'Interrotto dall'utente!..
 
@@ -212,6 +212,7 @@ Partial Public Class frmCompila
             ' offset.
             If AllarmeS20.Count = 0 Then
                 AllarmeS20.Add(New StrutturaAllarmeS20)
+                Array.Resize(ArrayListS20.PtrAlrm, 1)
                 Dim i1 As Integer = Convert.ToInt32(PaginaS20(NumPag - 1).ORG, 16) + PaginaS20(NumPag - 1).Dimensione + TmpDimVariabiliGraf + TmpDimStringa + TmpDimBitString
                 AllarmeS20(0).ORG = Convert.ToString(i1, 16).PadLeft(6, "0"c).ToUpper
                 ArrayListS20.PtrAlrm(0) = AllarmeS20(0).ORG.PadLeft(8, "0"c).ToUpper
@@ -246,7 +247,7 @@ Partial Public Class frmCompila
         Next
 
         For i = 0 To NumPag - 1
-            For j = 0 To PaginaS20(i).Oggetto.Count - 1 - 1
+            For j = 0 To PaginaS20(i).Oggetto.Count - 1
                 If Variabili_Costanti.FlgAnnulla Then Throw New ApplicationException(Variabili_Costanti.ResourcesLang(316)) 'Interrotto dall'utente!..
                 If PaginaS20(i).Oggetto(j).Tipo = Tipo_Oggetto.Immagine Then
                     PaginaS20(i).Oggetto(j).ptrObjPagina = Variabili_Costanti.ImgCompilate(PaginaS20(i).Oggetto(j).IdVar).ORG.PadLeft(8, "0"c)
