@@ -129,7 +129,7 @@ Partial Public Class frmCompila
                                 PtrTemp += 1
                                 'Aggiungo la conta di lingue dell'immagine
                                 For tooo As Integer = 0 To PaginaS20(k).Oggetto(i3).KeyTouch(0).TextTouch.Count - 1
-                                    PtrTemp += 5 + PaginaS20(k).Oggetto(i3).KeyTouch(0).TextTouch(0).Testo(j - 1).Testo.Length  '5 byte intestazione immagine
+                                    PtrTemp += 5 + PaginaS20(k).Oggetto(i3).KeyTouch(0).TextTouch(tooo).Testo(j - 1).Testo.Length  '5 byte intestazione immagine
                                 Next
                                 PaginaS20(k).Oggetto(i3).KeyTouch(0).PtrKeyText(j) = Hex(PtrTemp).PadLeft(8, "0")
                             Else
