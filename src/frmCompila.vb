@@ -265,10 +265,10 @@ Partial Public Class frmCompila
                         MessageBox.Show(MsgCompila, TitCompila, MessageBoxButtons.OK, If(FlgOK, MessageBoxIcon.Information, MessageBoxIcon.Error))
                     End If
                 End If
-            ElseIf FlgAnnulla Then
-                ' The form closes on the next tick even while the worker is in a step that does
-                ' not check FlgAnnulla. The worker sets the same values itself when it sees the
-                ' flag inside the wait loop.
+            ElseIf FlgAnnulla AndAlso Not ThreadTx.IsAlive Then
+                ' The form closes only once the worker has ended; a step that does not check
+                ' FlgAnnulla runs to its end first. The worker sets the same values itself when it
+                ' sees the flag inside the wait loop.
                 MsgCompila = ResourcesLang(316)                                       ' Compilazione annullata
                 TitCompila = ResourcesLang(191)                                       ' Avviso
                 FlgOK = False                                                         ' Flag errore = True
@@ -387,6 +387,7 @@ Partial Public Class frmCompila
                         End If
                         Exit For
                     Catch ex As Exception
+                        If cnt = 10 Then Throw
                         Thread.Sleep(500)
                     End Try
                 Next
@@ -418,7 +419,7 @@ Partial Public Class frmCompila
                                 Try
                                     ' Closes the reader left by an earlier pass or attempt before
                                     ' opening a new one, so each retry holds at most one handle.
-                                    If Not (erSys Is Nothing) Then erSys.Close()
+                                    If Not (erSys Is Nothing) Then erSys.Close() : erSys = Nothing
                                     erSys = New StreamReader(fNameErr, Encoding.UTF8)
                                     Exit For
                                 Catch ex As Exception
@@ -428,7 +429,7 @@ Partial Public Class frmCompila
                             ' Only the first non-empty line of the report decides the outcome. It
                             ' must read "ERRORS: NONE", in any case, for success; any other text
                             ' becomes the error message.
-                            While Not (erSys.EndOfStream)                                 '-------------------------------------------------
+                            While erSys IsNot Nothing AndAlso Not (erSys.EndOfStream)     '-------------------------------------------------
                                 RigaErr = erSys.ReadLine
                                 If Not (RigaErr = String.Empty) Then                      '
                                     FlgRiavvioCompilatore = (RigaErr.ToUpper = "ERRORS: NONE")
@@ -436,7 +437,7 @@ Partial Public Class frmCompila
                                     Exit While
                                 End If
                             End While                                                     '-------------------------------------------------
-                            erSys.Close()
+                            If Not (erSys Is Nothing) Then erSys.Close()
                             If NumErr Then
                                 System.Threading.Thread.Sleep(100)
                                 Exit For
