@@ -29,7 +29,7 @@ Public Class frmConfigEth
 
             ' Option Compare Text makes these "<>" tests ignore letter case, so a change of case
             ' alone does not count as a change and takes no undo backup.
-            If FTP_Server(1) <> "DATA" & Separatore & txtFTP_Server_DATA.Text.Trim OrElse FTP_Port <> "DATA" & Separatore & txtFTP_Port_DATA.Text.Trim OrElse FTP_Username(1) <> "DATA" & Separatore & txtFTP_Username_DATA.Text.Trim OrElse FTP_Password(1) <> "DATA" & Separatore & txtFTP_Password_DATA.Text.Trim OrElse PathFileScript(1) <> "DATA" & Separatore & txtPercorsoFile_DATA.Text.Trim Then ImpostazioniCambiate = True
+            If FTP_Server(1) <> "DATA" & Separatore & txtFTP_Server_DATA.Text.Trim OrElse FTP_Port <> "DATA" & Separatore & txtFTP_Port_DATA.Text.Trim OrElse FTP_Username(1) <> "DATA" & Separatore & txtFTP_Username_DATA.Text.Trim OrElse FTP_Password(1) <> "DATA" & Separatore & txtFTP_Password_DATA.Text.Trim OrElse PathFileScript(1) <> "DATA" & Separatore & txtPercorsoFile_DATA.Text.Trim OrElse FTP_Authentication(1) <> chkFTPAuthenticationRequired.Checked Then ImpostazioniCambiate = True
 
         Else
 
@@ -200,6 +200,9 @@ Public Class frmConfigEth
             If PosSepFTP_Server > 0 Then txtFTP_Password_DATA.Text = FTP_Password(1).Substring(PosSepFTP_Server + 1) Else txtFTP_Password_DATA.Text = String.Empty
             PosSepFTP_Server = PathFileScript(1).IndexOf(".", 0)
             If PosSepFTP_Server > 0 Then txtPercorsoFile_DATA.Text = PathFileScript(1).Substring(PosSepFTP_Server + 1) Else txtPercorsoFile_DATA.Text = String.Empty
+            chkFTPAuthenticationRequired.Checked = FTP_Authentication(1)
+            txtFTP_Username.Enabled = chkFTPAuthenticationRequired.Checked
+            txtFTP_Password.Enabled = chkFTPAuthenticationRequired.Checked
             txtFTP_Server.Text = String.Empty
             txtFTP_Username.Text = String.Empty
             txtFTP_Password.Text = String.Empty
@@ -478,8 +481,10 @@ Public Class frmConfigEth
     Private Sub txtFTP_TextChanged(sender As Object, e As System.EventArgs) Handles txtFTP_Server_DATA.TextChanged, txtFTP_Port_DATA.TextChanged, txtFTP_Port.TextChanged, txtFTP_Username_DATA.TextChanged, txtFTP_Password_DATA.TextChanged, txtPercorsoFile_DATA.TextChanged
         Dim Testo As ComponentFactory.Krypton.Toolkit.KryptonTextBox = CType(sender, ComponentFactory.Krypton.Toolkit.KryptonTextBox)
         Dim MaxPortNum As Integer
+        Dim Valore As Long
 
         If Testo.Text = String.Empty Then Exit Sub
+        If Not Long.TryParse(Testo.Text, Valore) Then Exit Sub
         MaxPortNum = NumDATA
         ' This is the only fixed-value box among those handled here, so it alone gets the 9999
         ' port limit.
@@ -487,7 +492,7 @@ Public Class frmConfigEth
         ' Clamps to the limit: the port stops at 9999 and the DATA numbers at NumDATA. For
         ' example, typing 12345 in the port box leaves "9999". Setting Text raises this handler
         ' once more, with a value that no longer changes.
-        If Convert.ToInt64(Testo.Text) > MaxPortNum Then Testo.Text = MaxPortNum.ToString
+        If Valore > MaxPortNum Then Testo.Text = MaxPortNum.ToString
 
     End Sub
 
