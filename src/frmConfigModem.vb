@@ -189,6 +189,7 @@ Public Class frmConfigModem
             ' Runs on every path, including No, early exit and exceptions. frmWait is closed only
             ' if it is showing.
             frmTrasmetti.Termina()
+            If Sf IsNot Nothing Then Sf.Close()
             If frmWait.Visible = True Then
                 frmWait.Close()
             End If
