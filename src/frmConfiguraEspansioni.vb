@@ -156,7 +156,8 @@ Public Class frmConfiguraEspansioni
         If dgvConfigEspansioni.CurrentCellAddress.X = 4 Then
             ' Setting the clamped value raises this event again, and the second pass leaves it
             ' unchanged.
-            If CInt(dgvConfigEspansioni(4, e.RowIndex).Value) >= NumDATA Then
+            Dim ValoreData As Integer
+            If Integer.TryParse(Convert.ToString(dgvConfigEspansioni(4, e.RowIndex).Value), ValoreData) AndAlso ValoreData >= NumDATA Then
                 dgvConfigEspansioni(4, e.RowIndex).Value = NumDATA - 1
             End If
         End If
