@@ -300,7 +300,9 @@ Partial Public Class frmCreaPagineHTML
             Exit Sub
         End If
 
-        ImageBmp = Image.FromFile(nome_file_bmp)
+        Using img As Image = Image.FromFile(nome_file_bmp)
+            ImageBmp = New Bitmap(img)
+        End Using
         Dim flg_disp_col As Boolean = Terminale.DisplayColori
         Terminale.DisplayColori = True
         TmpLogo = ConvertiBmpPixel(ImageBmp)
@@ -462,10 +464,10 @@ Partial Public Class frmCreaPagineHTML
             MessageBox.Show(ex.Message, ResourcesLang(112), MessageBoxButtons.OK, MessageBoxIcon.Error)
         Finally
             If IsNumeric(startText) Then
-                If Convert.ToInt64(startText) < minimo Then
+                If CDbl(startText) < minimo Then
                     txt.Text = minimo.ToString.PadLeft(2, "0"c)
                 End If
-                If Convert.ToInt64(startText) > massimo Then
+                If CDbl(startText) > massimo Then
                     txt.Text = massimo.ToString
                 End If
             End If
