@@ -188,6 +188,13 @@ Partial Public Class frmDebug
         ' empty box becomes 1.
         If txtVelocitaScrittura.Text.Length = 0 Then txtVelocitaScrittura.Text = 1
 
+        ' Text that is not a valid Integer becomes 100 when it is only digits, otherwise 1.
+        Dim Valore As Integer
+        If Not Integer.TryParse(txtVelocitaScrittura.Text, Valore) Then
+            If txtVelocitaScrittura.Text.Trim("0123456789".ToCharArray()).Length = 0 Then txtVelocitaScrittura.Text = 100 Else txtVelocitaScrittura.Text = 1
+            Exit Sub
+        End If
+
         ' Values above 100 are clamped, for example 250 becomes 100.
         If CInt(txtVelocitaScrittura.Text) > 100 Then txtVelocitaScrittura.Text = 100
 
