@@ -228,8 +228,8 @@ Partial Public Class frmDebug
         ' even though the form is not visible yet.
         If Not (Me.Visible = True OrElse FlgOpenDebug) Then Exit Sub
 
-        btnDataDefault.Enabled = CheckSetDebug.CheckedButton.Tag.ToString = "ALL"
-        btnCopiaPrimoData.Enabled = CheckSetDebug.CheckedButton.Tag.ToString = "ALL"
+        btnDataDefault.Enabled = Not CheckSetDebug.CheckedButton.Tag.ToString = "ALL"
+        btnCopiaPrimoData.Enabled = Not CheckSetDebug.CheckedButton.Tag.ToString = "ALL"
 
         ' Remembers whether the debugger was running, so it is restarted only if it was on before
         ' ElencoDebug was replaced.
