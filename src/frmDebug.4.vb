@@ -181,7 +181,7 @@ Partial Class frmDebug
 
                                     ElseIf Formt = "INT_0" Then         'Integer_0
                                         If ElencoDebug(IndexDebug).Dimensione = "WORD_WIDE" Then
-                                            If Convert.ToInt32(ValueDATA(IndexDebug), 16) > CLng(maxValue / 2) Then
+                                            If Convert.ToInt32(ValueDATA(IndexDebug), 16) > maxValue \ 2 Then
                                                 ' The sign goes in front of the zero padding. For
                                                 ' example, FFFE gives "-00002".
                                                 ValueDATA(IndexDebug) = "-" & (maxValue + 1 - Convert.ToInt32(ValueDATA(IndexDebug), 16)).ToString.PadLeft(maxLen, "0")
@@ -189,8 +189,8 @@ Partial Class frmDebug
                                                 ValueDATA(IndexDebug) = "+" & Convert.ToInt32(ValueDATA(IndexDebug), 16).ToString.PadLeft(maxLen, "0")
                                             End If
                                         Else
-                                            ValueDATA(IndexDebug) = Convert.ToInt32(ValueDATA(IndexDebug), 16).ToString.PadLeft(maxLen, "0")
-                                            If ValueDATA(IndexDebug).StartsWith("-") = False Then ValueDATA(IndexDebug) = "+" & ValueDATA(IndexDebug)
+                                            Dim ValInt32 As Integer = Convert.ToInt32(ValueDATA(IndexDebug), 16)
+                                            ValueDATA(IndexDebug) = If(ValInt32 < 0, "-", "+") & Math.Abs(CLng(ValInt32)).ToString.PadLeft(maxLen, "0")
                                         End If
                                     ElseIf Formt = "HEXA" Then
                                         ' The value is padded to at least four hex digits; longer
