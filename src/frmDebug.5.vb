@@ -49,7 +49,7 @@ Partial Public Class frmDebug
 
                     Case 6
                         'Modifica per Variabile Ladder Structure
-                        If FunzioniLadder(IdFunzioni(CompToCheck.Indirizzo)).Operandi(0) = "LABEL" Then
+                        If IdFunzioni.ContainsKey(CompToCheck.Indirizzo) AndAlso FunzioniLadder(IdFunzioni(CompToCheck.Indirizzo)).Operandi(0) = "LABEL" Then
                             'L'UNICA variazione è per il label
                             OperandoFB = String.Empty
                         Else
@@ -185,7 +185,7 @@ Partial Public Class frmDebug
 
                         ' The multiline element is fully handled here, so it skips the address
                         ' dispatch below.
-                        Copia_4_Caselle(2, True, CompToCheck, If(Variabili_Costanti.SelectView = 2, Variabili_Costanti.IdNet, Variabili_Costanti.IdFB), r, c)
+                        Copia_4_Caselle(Variabili_Costanti.SelectView, True, CompToCheck, If(Variabili_Costanti.SelectView = 2, Variabili_Costanti.IdNet, Variabili_Costanti.IdFB), r, c)
                         Exit Sub
                     Case Else
                         OperandoFB = CompToCheck.Indirizzo
@@ -467,18 +467,28 @@ Partial Public Class frmDebug
 
                         SaveStato = CompToCheck.StatoOnline
 
-                        If Was >= 0 And Was <= 15 Then
-                            CheckStatoComp(CompToCheck, If(Was > 15, Stato_Temp(Was - 16), Stato_Temp(Was)))
+                        If i_ValCt = 0 Then
+                            If Was >= 0 And Was <= 15 Then
+                                CheckStatoComp(CompToCheck, If(Was > 15, Stato_Temp(Was - 16), Stato_Temp(Was)))
+                            Else
+                                CheckStatoComp(CompToCheck, False)
+                            End If
+
+                            LastStato = CompToCheck.StatoOnline
+
+                            'Route via lo status e determina se c'è l'impostazione
+                            If StrLadder_4_Caselle(CompToCheck.Strumento) Then
+                                'Nel caso di Condizione Verticale, utilizza il Gate in Verticale
+                                ImpostaStato_4_Caselle(CompToCheck, r, c)
+                            End If
                         Else
-                            CheckStatoComp(CompToCheck, False)
-                        End If
-
-                        LastStato = CompToCheck.StatoOnline
-
-                        'Route via lo status e determina se c'è l'impostazione
-                        If StrLadder_4_Caselle(CompToCheck.Strumento) Then
-                            'Nel caso di Condizione Verticale, utilizza il Gate in Verticale
-                            ImpostaStato_4_Caselle(CompToCheck, r, c)
+                            Dim LastVal As Long = CompToCheck.ValueDataOnline(2)
+                            If Was >= 0 And Was <= 15 Then
+                                CompToCheck.ValueDataOnline(2) = If(Stato_Temp(Was), 1, 0)
+                            Else
+                                CompToCheck.ValueDataOnline(2) = 0
+                            End If
+                            If Not LastVal = CompToCheck.ValueDataOnline(2) Then Out_SS = True
                         End If
 
                         'Verifica se il Controllo storico non è variato
@@ -617,25 +627,32 @@ Partial Public Class frmDebug
                         Next
 
                         SaveStato = CompToCheck.StatoOnline
+                        Dim LastVal As Long = CompToCheck.ValueDataOnline(2)
 
                         ' LED numbers count from 1 except on ARM terminals. For example LED 03
                         ' maps to bit 2 on non-ARM terminals.
                         Was = CInt(OperandoFB.Substring(4, 2)) - If(Terminale.Microprocessore.Contains("ARM"), 0, 1)
-                        'Verifica se il numero della funzione è compreso fra 0 e 15
-                        If ((Was >= 0) And (Was <= 15)) Then
-                            CheckStatoComp(CompToCheck, Stato_Temp(Was))
-                        Else
-                            CheckStatoComp(CompToCheck, False)
-                        End If
+                        If i_ValCt = 0 Then
+                            'Verifica se il numero della funzione è compreso fra 0 e 15
+                            If ((Was >= 0) And (Was <= 15)) Then
+                                CheckStatoComp(CompToCheck, Stato_Temp(Was))
+                            Else
+                                CheckStatoComp(CompToCheck, False)
+                            End If
 
-                        'Route via lo status e determina se c'è l'impostazione
-                        If StrLadder_4_Caselle(CompToCheck.Strumento) Then
-                            'Nel caso di Condizione Verticale, utilizza il Gate in Verticale
-                            ImpostaStato_4_Caselle(CompToCheck, r, c)
+                            'Route via lo status e determina se c'è l'impostazione
+                            If StrLadder_4_Caselle(CompToCheck.Strumento) Then
+                                'Nel caso di Condizione Verticale, utilizza il Gate in Verticale
+                                ImpostaStato_4_Caselle(CompToCheck, r, c)
+                            End If
+                        ElseIf ((Was >= 0) And (Was <= 15)) Then
+                            CompToCheck.ValueDataOnline(2) = If(Stato_Temp(Was), 1, 0)
+                        Else
+                            CompToCheck.ValueDataOnline(2) = 0
                         End If
 
                         'Verifica se il Controllo storico non è variato
-                        If SaveStato = CompToCheck.StatoOnline Then
+                        If SaveStato = CompToCheck.StatoOnline AndAlso LastVal = CompToCheck.ValueDataOnline(2) Then
                         Else
                             'Modifica l'immagine.
                             CompToCheck.CompImage = Nothing
