@@ -243,7 +243,7 @@ Public Class frmEEprom
             OpenSerRemPort()
 
             ValByteTX = 0
-            ValByteTotali = RealEnd
+            ValByteTotali = (Convert.ToInt32(RealEnd / StepBW) - StartAddr) * StepBW
 
             ' For example, BYTE mode from 0 to 64 runs blocks 0 to 7: eight requests of 8 bytes
             ' each.
@@ -376,10 +376,10 @@ Public Class frmEEprom
                     If ValueFromFile.Length > 4 AndAlso (ValueFromFile.Substring(0, 4).ToUpper = "ADDR" Or ValueFromFile.Substring(0, 4).ToUpper = "BYTE" Or ValueFromFile.Substring(0, 4).ToUpper = "WORD") Then
                         If ValueFromFile.Substring(0, 4).ToUpper = "WORD" Then
                             ' The start threshold is converted from StartAddr into the unit of the
-                            ' line kind and the selected mode.
-                            AddrExamined = Convert.ToInt32(StartAddr * 4) \ If(rbBYTE.Checked, 2, 1)
+                            ' line kind.
+                            AddrExamined = Convert.ToInt32(StartAddr * 4)
                         Else
-                            AddrExamined = Convert.ToInt32(StartAddr * 4) * If(rbBYTE.Checked, 1, 2)
+                            AddrExamined = Convert.ToInt32(StartAddr * 4) * 2
                         End If
 
                         ' Once a line reaches the start threshold, every later line is appended in
@@ -404,7 +404,7 @@ Public Class frmEEprom
                             If AddrBase >= 4 * If(ValueFromFile.Substring(0, 4).ToUpper = "WORD", 1, 2) Then
                                 AddrBase = 0
 
-                                ValByteTX = (Convert.ToInt32(StartAddr * 4) - WordIniziale) * If(rbBYTE.Checked, 2, 1)
+                                ValByteTX = Convert.ToInt32(StartAddr * StepBW) - WordIniziale
 
 
                                 ' Unlike the read request, the count goes out as the single
@@ -448,6 +448,8 @@ Public Class frmEEprom
             MsgError = String.Empty
         Catch ex As ArgumentNullException
             MsgError = ResourcesLang(483)
+        Catch ex As ArgumentOutOfRangeException
+            MsgError = ex.Message
         Catch ex As ArgumentException
             MsgError = "NACK !"
         Catch ex As ApplicationException
@@ -475,6 +477,9 @@ Public Class frmEEprom
 
         cmbWordIniziale.Enabled = Stato
         cmbWordFinale.Enabled = Stato
+
+        rbBYTE.Enabled = Stato
+        rbWORD.Enabled = Stato
 
         lblAttendere.Visible = Not Stato
     End Sub
@@ -550,17 +555,21 @@ Public Class frmEEprom
     Private Sub frmEEprom_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Select Case CType(e.KeyCode, Keys)
             Case Keys.F1
-                btnEsci_Click(sender, e)
+                If btnEsci.Enabled Then btnEsci_Click(sender, e)
             Case Keys.F2
-                btnCambio_Click(sender, e)
+                If btnCambio.Enabled Then btnCambio_Click(sender, e)
             Case Keys.F3
-                rbBYTE.Checked = True
+                If rbBYTE.Enabled Then
+                    rbBYTE.Checked = True
 
-                BYTE_WORD_Click(rbBYTE, e)
+                    BYTE_WORD_Click(rbBYTE, e)
+                End If
             Case Keys.F4
-                rbWORD.Checked = True
+                If rbWORD.Enabled Then
+                    rbWORD.Checked = True
 
-                BYTE_WORD_Click(rbWORD, e)
+                    BYTE_WORD_Click(rbWORD, e)
+                End If
             Case Keys.F11
                 Try
                     Help.ShowHelp(Me, NomeFileHelp, HelpNavigator.Topic, "Info.htm")
