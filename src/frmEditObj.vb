@@ -363,7 +363,7 @@ Public Class frmEditObj
                 ' KeyPreview is set on the form, so these keys reach it before the focused
                 ' control.
                 tsbAnnulla_Click(sender, e)
-            Case Keys.Enter
+            Case Keys.F2
                 tsbApplica_Click(sender, e)
             Case Keys.F3   'Inserisci 
                 ' Each key only acts when its button is enabled, so keys and toolbar follow the
@@ -491,7 +491,10 @@ Public Class frmEditObj
             PicImmagini.Height = CInt(cmbAltezza.Text)
             IdTmp = TrovaTmpIdImg(ConvBmp)
         Else
-            IdTmp = CInt(MessaInScalaImmagini(-1, CInt(cmbLarghezza.Text), CInt(cmbAltezza.Text), Image.FromFile(DefaultFileName)))
+            Using ImgFile As Image = Image.FromFile(DefaultFileName)
+                IdTmp = CInt(MessaInScalaImmagini(-1, CInt(cmbLarghezza.Text), CInt(cmbAltezza.Text), ImgFile))
+                PicTmp.Image = Nothing
+            End Using
         End If
 
         If (frmVariabile.cmbTipoVar.Text = "OBJ") OrElse
@@ -554,18 +557,25 @@ Public Class frmEditObj
         ' At grid size the file's own size is used. These assignments are not guarded by
         ' FlgOnLoad, so a change of selection rescales every picture first.
         If cmbLarghezza.Text = Terminale.Griglia_X.ToString And cmbAltezza.Text = Terminale.Griglia_Y.ToString Then
-            Dim ImgEditor As Bitmap = CType(Image.FromFile(DefaultFileName), Bitmap)
-            cmbLarghezza.Text = ImgEditor.Width.ToString
-            cmbAltezza.Text = ImgEditor.Height.ToString
+            Using ImgEditor As Bitmap = CType(Image.FromFile(DefaultFileName), Bitmap)
+                cmbLarghezza.Text = ImgEditor.Width.ToString
+                cmbAltezza.Text = ImgEditor.Height.ToString
+            End Using
         End If
         If (frmVariabile.cmbTipoVar.Text = "OBJ") OrElse
             (frmVariabile.cmbTipoVar.Text = "ANI_OBJ") OrElse
             (frmVariabile.cmbTipoVar.Text = "MOVING_OBJ") OrElse
             (frmVariabile.cmbTipoVar.Text = "ROTATING_OBJ") OrElse
             (frmVariabile.cmbTipoVar.Text = "BIT_OBJ" And rbBit1.Checked) Then
-            ArrPicV(IdPic) = MessaInScalaImmagini(-1, CInt(cmbLarghezza.Text), CInt(cmbAltezza.Text), Image.FromFile(DefaultFileName))
+            Using ImgFile As Image = Image.FromFile(DefaultFileName)
+                ArrPicV(IdPic) = MessaInScalaImmagini(-1, CInt(cmbLarghezza.Text), CInt(cmbAltezza.Text), ImgFile)
+                PicTmp.Image = Nothing
+            End Using
         Else
-            ArrPicF(IdPic) = MessaInScalaImmagini(-1, CInt(cmbLarghezza.Text), CInt(cmbAltezza.Text), Image.FromFile(DefaultFileName))
+            Using ImgFile As Image = Image.FromFile(DefaultFileName)
+                ArrPicF(IdPic) = MessaInScalaImmagini(-1, CInt(cmbLarghezza.Text), CInt(cmbAltezza.Text), ImgFile)
+                PicTmp.Image = Nothing
+            End Using
         End If
         FlgLoadImg = True
         CaricaImmagini(IdPic)
@@ -703,11 +713,14 @@ Public Class frmEditObj
             MaxRange = ArrPicF.Count - 1
         End If
         ' On an empty list MaxRange is -1, and CaricaImmagini shows that as 0.
-        If Convert.ToInt64(txtIndImg.Text) > MaxRange Then
-            txtIndImg.Text = MaxRange.ToString
+        Dim Valore As Int64
+        If Not Int64.TryParse(txtIndImg.Text, Valore) OrElse Valore < 0 Then Valore = 0
+        If Valore > MaxRange Then Valore = MaxRange
+        If txtIndImg.Text <> Valore.ToString Then
+            txtIndImg.Text = Valore.ToString
             txtIndImg.SelectAll()
         End If
-        IdPic = CInt(txtIndImg.Text)
+        IdPic = CInt(Valore)
         FlgLoadImg = False
         CaricaImmagini(IdPic)
     End Sub
