@@ -297,18 +297,18 @@ Public Class frmEditorStringhe
     End Sub
 
     Private Sub tsbPrima_Click(ByVal sender As Object, ByVal e As EventArgs) Handles tsbPrima.Click
-        dgvStringhe(dgvStringhe.CurrentCellAddress.X, 0).Selected = True
+        dgvStringhe.CurrentCell = dgvStringhe(dgvStringhe.CurrentCellAddress.X, 0)
     End Sub
     Private Sub tsbPrecedente_Click(ByVal sender As Object, ByVal e As EventArgs) Handles tsbPrecedente.Click
         If dgvStringhe.CurrentCellAddress.Y <= 0 Then Exit Sub
-        dgvStringhe(dgvStringhe.CurrentCellAddress.X, dgvStringhe.CurrentCellAddress.Y - 1).Selected = True
+        dgvStringhe.CurrentCell = dgvStringhe(dgvStringhe.CurrentCellAddress.X, dgvStringhe.CurrentCellAddress.Y - 1)
     End Sub
     Private Sub tsbSuccessiva_Click(ByVal sender As Object, ByVal e As EventArgs) Handles tsbSuccessiva.Click
         If dgvStringhe.CurrentCellAddress.Y >= (dgvStringhe.RowCount - 1) Then Exit Sub
-        dgvStringhe(dgvStringhe.CurrentCellAddress.X, dgvStringhe.CurrentCellAddress.Y + 1).Selected = True
+        dgvStringhe.CurrentCell = dgvStringhe(dgvStringhe.CurrentCellAddress.X, dgvStringhe.CurrentCellAddress.Y + 1)
     End Sub
     Private Sub tsbUltima_Click(ByVal sender As Object, ByVal e As EventArgs) Handles tsbUltima.Click
-        dgvStringhe(dgvStringhe.CurrentCellAddress.X, dgvStringhe.RowCount - 1).Selected = True
+        dgvStringhe.CurrentCell = dgvStringhe(dgvStringhe.CurrentCellAddress.X, dgvStringhe.RowCount - 1)
     End Sub
 
     Private Sub tsbTaglia_Click(ByVal sender As Object, ByVal e As EventArgs) Handles tsbTaglia.Click
@@ -391,11 +391,13 @@ Public Class frmEditorStringhe
             ' All columns are set to MiddleCenter when loaded, so every text cell gets these
             ' handlers.
             If e.CellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter Then
+                RemoveHandler e.Control.KeyPress, AddressOf CheckCell
+                RemoveHandler e.Control.TextChanged, AddressOf TextChangedCell
                 AddHandler e.Control.KeyPress, AddressOf CheckCell
                 AddHandler e.Control.TextChanged, AddressOf TextChangedCell
             Else
                 RemoveHandler e.Control.KeyPress, AddressOf CheckCell
-                RemoveHandler e.Control.KeyPress, AddressOf CheckCell
+                RemoveHandler e.Control.TextChanged, AddressOf TextChangedCell
             End If
         Catch ex As Exception
         End Try
