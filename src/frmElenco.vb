@@ -11,6 +11,10 @@ Public Class frmElenco
     Private Sub lstElenco_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstElenco.DoubleClick
 
         ' The choice goes back through Sel_Elenco, Simb_Elenco and FlgOK, not DialogResult.
+        If lstElenco.SelectedItems.Count = 0 Then
+            Exit Sub
+        End If
+
         SceltaOperando()
 
         FlgOK = True
@@ -87,7 +91,7 @@ Public Class frmElenco
 
         Dim Pos As Integer
 
-        ' A double-click with no selection ends here, leaving Sel_Elenco and Simb_Elenco as they
+        ' With no selection it ends here, leaving Sel_Elenco and Simb_Elenco as they
         ' were.
         If lstElenco.SelectedItems.Count = 0 Then
             Exit Sub
