@@ -36,7 +36,7 @@ Public Class frmEsportaNet
 
             Dim ChoiceFile As Integer = 0
             SaveFileDialog3.Title = ResourcesLang(3)
-            SaveFileDialog3.InitialDirectory = My.Settings.FileEsporta
+            SaveFileDialog3.InitialDirectory = If(String.IsNullOrEmpty(My.Settings.FileEsporta), My.Settings.FileEsporta, Path.GetDirectoryName(My.Settings.FileEsporta))
             SaveFileDialog3.Filter = "Subroutine Ladder Kernel (*.sub)|*.sub"
             SaveFileDialog3.FilterIndex = 1
             SaveFileDialog3.RestoreDirectory = False
