@@ -75,7 +75,7 @@ Public Class frmFIFO
 
 
     Private Sub CheckDataWrEnable(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
-    txtIniDATA_0.LostFocus, txtIniDATA_S.LostFocus
+    txtIniDATA_0.LostFocus, txtIniDATA_1.LostFocus, txtIniDATA_S.LostFocus
 
         ' Comando da condizionare solo se modificato (Fatto un Enable per ora)
         Dim TmpText As ComponentFactory.Krypton.Toolkit.KryptonTextBox = DirectCast(sender, ComponentFactory.Krypton.Toolkit.KryptonTextBox)
@@ -207,9 +207,12 @@ Public Class frmFIFO
 
             ' Finally always clamps, even after an error. Min is checked before Max, so when Max
             ' is below Min (0 after an error, or a terminal that is not a PLC), Max wins.
-            If Convert.ToInt32(MyText.Text) < MinValueText Then MyText.Text = MinValueText.ToString
+            Dim Valore As Integer
+            If Not Integer.TryParse(MyText.Text, Valore) Then MyText.Text = MinValueText.ToString
 
-            If Convert.ToInt32(MyText.Text) > MaxValueText Then MyText.Text = MaxValueText.ToString
+            If Integer.TryParse(MyText.Text, Valore) AndAlso Valore < MinValueText Then MyText.Text = MinValueText.ToString
+
+            If Integer.TryParse(MyText.Text, Valore) AndAlso Valore > MaxValueText Then MyText.Text = MaxValueText.ToString
 
         End Try
 
