@@ -96,6 +96,7 @@ Partial Public Class frmFunzione
                         ' to the first item.
                         If Not (FunzioniLadder(IdFun).Operandi(k).Contains("TIMCNT")) Then TmpCombo(k).SelectedIndex = 0
 
+                        Dim TmpSel As Object = TmpCombo(k).SelectedItem
                         ' Extra area items are removed before they are re-added, so repeated
                         ' selections never add them twice.
                         If TmpCombo(k).Items.Contains("TIMER") Then TmpCombo(k).Items.Remove("TIMER")
@@ -109,6 +110,7 @@ Partial Public Class frmFunzione
 
                         ' NVDATA is offered only on ARM series microprocessors.
                         If Terminale.Microprocessore.Contains("ARM,SERIES") And FunzioniLadder(IdFun).Operandi(k).Contains("NVDATA") Then TmpCombo(k).Items.Add("NVDATA")
+                        If FunzioniLadder(IdFun).Operandi(k).Contains("TIMCNT") AndAlso TmpSel IsNot Nothing AndAlso TmpCombo(k).Items.Contains(TmpSel) Then TmpCombo(k).SelectedItem = TmpSel
 
                         ' The combo is shown only when the operand has a choice of area; otherwise
                         ' the fixed label is shown.
