@@ -89,6 +89,9 @@ Public Class frmGestioneNetwork
 
     Private Sub tsbElimina_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbElimina.Click
 
+        ' Only network nodes (level 2, under the networks folder) can be deleted.
+        If TreeNetwork.SelectedNode.Level <> 2 Then Exit Sub
+
         IdNet = TreeNetwork.SelectedNode.Index
         MDIMain.CancellaNetwork(TreeNetwork.SelectedNode.Index, False)
 
@@ -187,7 +190,7 @@ Public Class frmGestioneNetwork
     Private Sub tsbSpostaGiu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbSpostaGiu.Click
         ' The last network cannot move down. Without this check, index + 1 would go past the end
         ' of Network.
-        If TreeNetwork.SelectedNode.Index = (Network.Count - 1) Then Exit Sub
+        If TreeNetwork.SelectedNode.Level <> 2 OrElse TreeNetwork.SelectedNode.Index = (Network.Count - 1) Then Exit Sub
 
         SalvaUndo(12, True)
 
