@@ -1,6 +1,12 @@
 Option Compare Text
 
 Public Class frmGoTo
+    Private Caricato As Boolean = False
+
+    Private Sub frmGoTo_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
+        Caricato = False
+    End Sub
+
     Private Sub btnAnnulla_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnAnnulla.Click
         ' The caller reads an empty Risposta as a cancelled dialog.
         Risposta = String.Empty
@@ -19,8 +25,11 @@ Public Class frmGoTo
     End Sub
 
     Private Sub frmGoto_Activated(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Activated
-        ' Activated can fire more than once while the dialog is open, so the list is emptied
-        ' before each fill to avoid duplicate entries.
+        ' Activated can fire more than once while the dialog is open, so the dialog is filled
+        ' only on the first activation of each opening; the list is emptied before the fill to
+        ' avoid duplicate entries.
+        If Caricato Then Exit Sub
+        Caricato = True
         cmbVai.Items.Clear()
         txtNumRiga.Visible = ImgBackRichiesta = 9
         cmbVai.Visible = ImgBackRichiesta <> 9
