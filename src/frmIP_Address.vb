@@ -104,13 +104,15 @@ Public Class frmIP_Address
             ' that second pass leaves it as it is.
             If IsNumeric(intChar) Then
                 ' Keys cannot type a minus sign, but a pasted negative value becomes "00".
-                If Convert.ToInt64(intChar) < Min Then
+                If CDbl(intChar) < Min Then
                     ' Se il valore è inferiore allora lo imposto al Minimo
                     Z.Text = Min.ToString.PadLeft(2, "0"c)
                 End If
-                If Convert.ToInt64(intChar) > Max Then
+                If CDbl(intChar) > Max Then
                     Z.Text = Max.ToString ' Imposto il valore Massimo
                 End If
+            Else
+                Z.Text = "0"
             End If
         End Try
     End Sub
