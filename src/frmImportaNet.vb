@@ -25,12 +25,12 @@ Public Class frmImportaNet
     Private Sub btnSfoglia_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSfoglia.Click
         Dim openFileDialog1 As New OpenFileDialog()
         openFileDialog1.Title = ResourcesLang(1)
-        openFileDialog1.InitialDirectory = My.Settings.FileEsporta
+        openFileDialog1.InitialDirectory = If(File.Exists(My.Settings.FileEsporta), Path.GetDirectoryName(My.Settings.FileEsporta), My.Settings.FileEsporta)
         openFileDialog1.Filter = "Subroutine Ladder Kernel (*.sub)|*.sub"
         openFileDialog1.FilterIndex = 1
         openFileDialog1.RestoreDirectory = False
         If openFileDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
-            ' This stores the full file path, which is reused as the start folder and shown again
+            ' This stores the full file path, whose folder is reused as the start folder and shown again
             ' on the next Load.
             My.Settings.FileEsporta = openFileDialog1.FileName
             My.Settings.Save()
@@ -78,6 +78,7 @@ Public Class frmImportaNet
                     If riga.Length >= 6 AndAlso riga.Substring(0, 6) = "N_Name" AndAlso riIndiceNetAttivo >= 0 Then
                         CorreggiFunzioniLadderW(riIndiceNetAttivo)
                         CorreggiFunzioniLadderH(riIndiceNetAttivo)
+                        CorreggiContattiNet(riIndiceNetAttivo)
                     End If
                     If rbPrima.Checked And riga.Length >= 6 AndAlso riga.Substring(0, 6) = "N_Name" Then
                         riInizioNet += 1
@@ -85,6 +86,7 @@ Public Class frmImportaNet
                 Else
                     If riga.Length >= 8 AndAlso riga.Substring(0, 8) = "[Network" AndAlso riIndiceNetAttivo >= 0 Then
                         CorreggiFunzioniLadderH(riIndiceNetAttivo)
+                        CorreggiContattiNet(riIndiceNetAttivo)
                     End If
                     If rbPrima.Checked And riga.Length >= 8 AndAlso riga.Substring(0, 8) = "[Network" Then
                         riInizioNet += 1
@@ -110,8 +112,8 @@ Public Class frmImportaNet
             objReader.Close()
             MDIMain.AggiornaAlberoSelezione(True)
 
-            ' Only riIndiceNetAttivo, the last network written, gets the final corrections and the
-            ' contact pass.
+            ' riIndiceNetAttivo, the last network written, gets the final corrections and the
+            ' contact pass here; earlier networks got them at the next header.
             If riIndiceNetAttivo >= 0 Then
                 If riLadderFlash Then CorreggiFunzioniLadderW(riIndiceNetAttivo)
                 CorreggiFunzioniLadderH(riIndiceNetAttivo)
@@ -132,6 +134,17 @@ Public Class frmImportaNet
             MessageBox.Show(ex.Message, ResourcesLang(112), MessageBoxButtons.OK, MessageBoxIcon.Error)
             If objReader IsNot Nothing Then objReader.Close()
         End Try
+    End Sub
+
+    Private Sub CorreggiContattiNet(ByVal riIndice As Integer)
+        For riY As Integer = 0 To Network(riIndice).Dimensione_Y - 1
+            For riX As Integer = 0 To Network(riIndice).Dimensione_X - 1
+                Select Case Network(riIndice).Componenti(riY)(riX).Strumento
+                    Case Strumenti.ContNA, Strumenti.ContNC, Strumenti.Bobina, Strumenti.Highlight
+                        CorreggiContattiLadderFlash(riIndice, riY, riX)
+                End Select
+            Next
+        Next
     End Sub
 
     Private Sub CambioPosizione(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbPrima.CheckedChanged
