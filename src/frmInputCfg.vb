@@ -487,13 +487,14 @@ Public Class frmInputCfg
             Max = 0
             MessageBox.Show(ex.Message(), ResourcesLang(112), MessageBoxButtons.OK, MessageBoxIcon.Error)
         Finally
+            Dim Valore As Integer
             'Check above minimum
-            If Convert.ToInt32(TextBox.Text) < Min Then
+            If Not Integer.TryParse(TextBox.Text, Valore) OrElse Valore < Min Then
                 TextBox.Text = Min.ToString()
 
             End If
             'Check below maximum
-            If Convert.ToInt32(TextBox.Text) > Max Then
+            If Integer.TryParse(TextBox.Text, Valore) AndAlso Valore > Max Then
                 TextBox.Text = Max.ToString()
             End If
         End Try
