@@ -113,7 +113,11 @@ Public Class frmInputTesto
 
                 ' Width is measured on the language-0 text and stored once on the object, while
                 ' the touch-key path stores a width for each language.
-                CalcolaLarghezzaTesto(.Testo(0).Testo, cmbFont.SelectedIndex, cmbDimCarattere.Text.Substring(1, 1), 2)
+                If NumColors = 65536 AndAlso cmbFont.SelectedIndex > 0 Then
+                    CalcolaLarghezzaTesto(.Testo(0).Testo, FontFromNameToCode(cmbFont.Text), cmbDimCarattere.Text, 2)
+                Else
+                    CalcolaLarghezzaTesto(.Testo(0).Testo, cmbFont.SelectedIndex, cmbDimCarattere.Text.Substring(1, 1), 2)
+                End If
                 .Width = LarghezzaFont
             End With
 
@@ -151,6 +155,7 @@ Public Class frmInputTesto
                     TmpOgg.Testo(SelLang).FontText = cmbFont.SelectedIndex
                 End If
                 TmpOgg.Testo(SelLang).Dim_Lang = cmbDimCarattere.Text
+                TmpOgg.Testo(SelLang).Width = LarghezzaFont
 
             Else
                 'Creazione Testo da inserire all'interno di TastoTouch
@@ -187,7 +192,11 @@ Public Class frmInputTesto
                     TmpOgg.Testo(IdL).Dim_Lang = cmbDimCarattere.Text
 
                     'Calcolo lunghezza Stringa per Multilingua
-                    CalcolaLarghezzaTesto(TmpOgg.Testo(IdL).Testo, cmbFont.SelectedIndex, cmbDimCarattere.Text.Substring(1, 1), 2)
+                    If NumColors = 65536 AndAlso cmbFont.SelectedIndex > 0 Then
+                        CalcolaLarghezzaTesto(TmpOgg.Testo(IdL).Testo, FontFromNameToCode(cmbFont.Text), cmbDimCarattere.Text, 2)
+                    Else
+                        CalcolaLarghezzaTesto(TmpOgg.Testo(IdL).Testo, cmbFont.SelectedIndex, cmbDimCarattere.Text.Substring(1, 1), 2)
+                    End If
                     TmpOgg.Testo(IdL).Width = LarghezzaFont
 
                 Next IdL
