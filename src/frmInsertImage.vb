@@ -71,6 +71,8 @@ Public Class frmInsertImage
         g.InterpolationMode = Drawing2D.InterpolationMode.NearestNeighbor
         RecScal = New Rectangle(0, 0, Cls_Larg, cls_Alt)
         g.DrawImage(Img, RecScal, 0, 0, Img.Width, Img.Height, GraphicsUnit.Pixel)
+        g.Dispose()
+        Img.Dispose()
 
         ImageLibKer = newBMP
 
@@ -202,7 +204,7 @@ Public Class frmInsertImage
             ' On the same terminal, the clamped width is rounded down to a multiple of 16 and
             ' never goes below 16. Example: a maximum of 250 gives 240.
             If FlgEnableJPG AndAlso Terminale.Microprocessore.Contains("ARM,SERIES_700") Then
-                Ini_Larghezza = Ini_Larghezza \ 16 * 16
+                Ini_Larghezza = (Ini_Larghezza \ 16) * 16
                 If Ini_Larghezza = 0 Then Ini_Larghezza = 16
             End If
             If chkMantieniProporzioni.Checked Then
