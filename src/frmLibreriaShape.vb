@@ -42,7 +42,11 @@ Public Class frmLibreriaShape
         btnCaricaImmagineR.Visible = rbImgPersonalizzate.Checked
         ' A value of -1 marks custom mode, and the Load handler reads this to reopen the dialog
         ' with the custom radio checked.
-        If rbImgPersonalizzate.Checked Then ShapeSelezionata = -1
+        If rbImgPersonalizzate.Checked Then
+            ShapeSelezionata = -1
+        ElseIf ListBoxShape.SelectedIndex >= 0 Then
+            ShapeSelezionata = ListBoxShape.SelectedIndex
+        End If
     End Sub
     ''****************************************************************************************************
     ''' <summary>
@@ -56,7 +60,7 @@ Public Class frmLibreriaShape
         If nomeFile = String.Empty Then Exit Sub
 
         ShapeBmp_P = nomeFile
-        PicAnteprima_ON.Image = Image.FromFile(ShapeBmp_P)
+        PicAnteprima_ON.Image = CaricaImmagine(ShapeBmp_P, PicAnteprima_ON.Image)
     End Sub
     ''****************************************************************************************************
     ''' <summary>
@@ -69,7 +73,7 @@ Public Class frmLibreriaShape
         If nomeFile = String.Empty Then Exit Sub
 
         ShapeBmp_R = nomeFile
-        PicAnteprima_OFF.Image = Image.FromFile(ShapeBmp_R)
+        PicAnteprima_OFF.Image = CaricaImmagine(ShapeBmp_R, PicAnteprima_OFF.Image)
     End Sub
     ''****************************************************************************************************
     ''' <summary>
@@ -241,10 +245,19 @@ Public Class frmLibreriaShape
         ' Index 0 gives "001_on.bmp" and index 9 gives "010_on.bmp". PadLeft only pads, so numbers
         ' above 999 get four digits.
         ShapeBmp_R = WorkDirectory & "\Resources\LibreriaShape\" & CInt(ListBoxShape.SelectedIndex + 1).ToString.PadLeft(3, "0"c) & "_on.bmp"
-        Me.PicAnteprima_ON.Image = Image.FromFile(ShapeBmp_R)
+        Me.PicAnteprima_OFF.Image = CaricaImmagine(ShapeBmp_R, Me.PicAnteprima_OFF.Image)
 
         ' The "_off" file for the same number goes into ShapeBmp_P.
         ShapeBmp_P = WorkDirectory & "\Resources\LibreriaShape\" & CInt(ListBoxShape.SelectedIndex + 1).ToString.PadLeft(3, "0"c) & "_off.bmp"
-        Me.PicAnteprima_OFF.Image = Image.FromFile(ShapeBmp_P)
+        Me.PicAnteprima_ON.Image = CaricaImmagine(ShapeBmp_P, Me.PicAnteprima_ON.Image)
     End Sub
+
+    Private Function CaricaImmagine(percorso As String, precedente As Image) As Image
+        Dim nuova As Image
+        Using img As Image = Image.FromFile(percorso)
+            nuova = New Bitmap(img)
+        End Using
+        If precedente IsNot Nothing AndAlso precedente IsNot frmMacroPulsante.PicImmagineP.Image AndAlso precedente IsNot frmMacroPulsante.PicImmagineR.Image Then precedente.Dispose()
+        Return nuova
+    End Function
 End Class
