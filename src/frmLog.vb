@@ -242,6 +242,9 @@ Public Class frmLog
         If cmbLogColonna.SelectedIndex >= 0 AndAlso cmbLogColonna.SelectedIndex < SaveLogs(IdLog).Log_Titles.Count Then
             SaveLogs(IdLog).Log_Titles(cmbLogColonna.SelectedIndex) = txtTitolo.Text
         End If
+        If cmbLogColonna.Items.Count > 0 AndAlso SaveLogs(IdLog).Log_Titles.Count > cmbLogColonna.Items.Count Then
+            Array.Resize(SaveLogs(IdLog).Log_Titles, cmbLogColonna.Items.Count)
+        End If
     End Sub
     Private Sub LoadLog()
         ' visualizzazione  dei parametri del log corrente
@@ -322,10 +325,10 @@ Public Class frmLog
         If Not AreaIsValid Then
             lblInfoLog.Visible = AreaIsValid
         Else
-            ' The estimate label shows only when it is within the limit; a red one stays hidden.
+            ' The estimate label shows both within the limit and over it, in red.
             ' When Stop < Start the estimate is skipped, and the label keeps its previous text and
             ' colour.
-            lblInfoLog.Visible = lblInfoLog.BackColor <> Color.Red
+            lblInfoLog.Visible = True
         End If
 
         ' lblLogAttivo and lblLogNonAttivo share one position, and exactly one of them is visible.
@@ -462,12 +465,14 @@ Public Class frmLog
     Private Sub Controls_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
 
         Dim txt As KryptonTextBox = DirectCast(sender, KryptonTextBox)
+        Dim Valore As Integer
         Try
 
             MinValueText = 0
             ' Writing "0" raises TextChanged again. That nested pass finds a number in range and
             ' returns.
             If txt.Text = String.Empty Then txt.Text = "0"
+            If Not Integer.TryParse(txt.Text, Valore) Then txt.Text = "0"
             ' controlla il range delle dimensioni dei TEXTBOX
             If txt.Name = "txtValLogStart" OrElse txt.Name = "txtValLogStop" Then
                 ' Start and Stop are capped at NumDATA. Time and Dim are capped at 65535, the
@@ -534,7 +539,8 @@ Public Class frmLog
         txtTitolo.Text = String.Empty
 
         ' verifica che i dati siano sufficienti a dimensionare le colonne del titolo
-        If txtValLogStop.Text <> String.Empty AndAlso txtValLogStart.Text <> String.Empty AndAlso _
+        Dim Valore As Integer
+        If Integer.TryParse(txtValLogStop.Text, Valore) AndAlso Integer.TryParse(txtValLogStart.Text, Valore) AndAlso _
            CInt(txtValLogStop.Text) > CInt(txtValLogStart.Text) AndAlso (CInt(txtValLogStop.Text) - CInt(txtValLogStart.Text)) > 0 Then
 
             Dim Len As Integer
@@ -551,7 +557,7 @@ Public Class frmLog
             Next
 
             ' ridimensiona e rivisualizza il titolo
-            Array.Resize(SaveLogs(IdLog).Log_Titles, Len + 1)
+            If SaveLogs(IdLog).Log_Titles.Count < Len + 1 Then Array.Resize(SaveLogs(IdLog).Log_Titles, Len + 1)
             cmbLogColonna.SelectedIndex = 0
             txtTitolo.Text = SaveLogs(IdLog).Log_Titles(0)
 
