@@ -167,7 +167,7 @@ Public Class frmMQTT
         'aggiunge un nuovo slot
         EseguiAggiungiSlot(-1)
         ' New slots are always appended, so the last index is the new one.
-        SelectThisSlot(MQTT_List_JSON.Count - 1)
+        If MQTT_List_JSON.Count > 0 Then SelectThisSlot(MQTT_List_JSON.Count - 1)
     End Sub
 
     Private Sub btnAggiungiXSlots_Click(sender As Object, e As EventArgs) Handles btnAggiungiXSlots.Click
@@ -188,7 +188,7 @@ Public Class frmMQTT
             If EseguiAggiungiSlot(i) = False Then Exit For
         Next
 
-        SelectThisSlot(MQTT_List_JSON.Count - 1)
+        If MQTT_List_JSON.Count > 0 Then SelectThisSlot(MQTT_List_JSON.Count - 1)
 
     End Sub
 
@@ -198,6 +198,7 @@ Public Class frmMQTT
         ' is called directly instead.
         FlgOnLoad = True
         'seleziona quello appena creato
+        dgvSlotsMqtt.CurrentCell = dgvSlotsMqtt.Item(0, IdToSelect)
         dgvSlotsMqtt.Rows(IdToSelect).Selected = True
         dgvSlotsMqtt.Item(0, IdToSelect).Selected = True
         dgvSlotsMqtt.FirstDisplayedScrollingRowIndex = IdToSelect
@@ -655,6 +656,8 @@ Public Class frmMQTT
             MessageBox.Show(ex.Message, ResourcesLang(112), MessageBoxButtons.OK, MessageBoxIcon.Error)
         Finally
             'controlla massimo e minimo
+            Dim Valore As Long
+            If Not Long.TryParse(txtKey.Text, Valore) Then txtKey.Text = MinValueText.ToString
             If Convert.ToInt64(txtKey.Text) < MinValueText Then txtKey.Text = MinValueText.ToString
             If Convert.ToInt64(txtKey.Text) > MaxValueText Then txtKey.Text = MaxValueText.ToString
 
