@@ -15,6 +15,18 @@ Partial Public Class frmMacroPulsante
     ''' </summary>
     Private Sub frmMacroPulsante_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
 
+        ' Letter keys typed into a focused text field belong to that field, not to the shortcuts.
+        If (txtPaginaDATAP.Focused = True) OrElse
+            (txtPaginaDATAR.Focused = True) OrElse
+            (txtValoreBitP.Focused = True) OrElse
+            (txtValoreBitR.Focused = True) OrElse
+            (cmbMacroP.Focused = True) OrElse
+            (cmbMacroR.Focused = True) OrElse
+            (cmbPortaCOMP.Focused = True) OrElse
+            (cmbPortaCOMR.Focused = True) Then
+            Exit Sub
+        End If
+
         Select Case e.KeyCode
 
             Case Keys.L
