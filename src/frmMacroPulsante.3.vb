@@ -64,12 +64,12 @@ Partial Class frmMacroPulsante
         Else
             ' The undo snapshot is taken before SalvaPulsante changes anything.
             SalvaUndo(2, True)
+            ' FlgOK tells the caller whether the key was saved. Cancel and errors leave it False.
+            FlgOK = True
             SalvaPulsante()
             If NumColors = 65536 Then
                 nZoom = Save_nZoom
             End If
-            ' FlgOK tells the caller whether the key was saved. Cancel and errors leave it False.
-            FlgOK = True
             Me.Close()
         End If
 
