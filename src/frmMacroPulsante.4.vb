@@ -156,8 +156,10 @@ Partial Public Class frmMacroPulsante
         ' False, and True is returned only after a fit.
         Do
 
-            AltezzaImmagine = CType(Bitmap.FromFile(FileBmp), Bitmap).Height
-            LarghezzaImmagine = CType(Bitmap.FromFile(FileBmp), Bitmap).Width
+            Using TmpBmp As Bitmap = CType(Bitmap.FromFile(FileBmp), Bitmap)
+                AltezzaImmagine = TmpBmp.Height
+                LarghezzaImmagine = TmpBmp.Width
+            End Using
             ' These shared variables pass the values to frmInsertImage, and the chosen position is
             ' read back from them once the dialog closes.
             File_LibKer = FileBmp
@@ -357,7 +359,8 @@ Partial Public Class frmMacroPulsante
         Finally
             ' Setting Text here fires TextChanged again. On that pass the value equals the limit,
             ' so nothing changes and the recursion stops.
-            If KText.Text <> String.Empty AndAlso Convert.ToInt32(KText.Text) > MaxValueText Then
+            Dim TmpValore As Integer
+            If KText.Text <> String.Empty AndAlso (Not Integer.TryParse(KText.Text, TmpValore) OrElse TmpValore > MaxValueText) Then
                 KText.Text = MaxValueText.ToString
             End If
         End Try
@@ -374,7 +377,9 @@ Partial Public Class frmMacroPulsante
         ' call replaces the previous ImgKey, and nothing is assigned to PicTesto in this method.
         ImgKey = New Bitmap(PicTesto.Width, PicTesto.Height)
         Dim g As Graphics = Graphics.FromImage(ImgKey)
-        g.FillRectangle(New SolidBrush(Color), 0, 0, ImgKey.Width, ImgKey.Height)
+        Using TmpBrush As New SolidBrush(Color)
+            g.FillRectangle(TmpBrush, 0, 0, ImgKey.Width, ImgKey.Height)
+        End Using
         g.Dispose()
 
     End Sub
