@@ -121,9 +121,15 @@ Partial Public Class frmMacroPulsante
                             If NumColors = 65536 Then
                                 ' In 65536-colour mode, a back colour equal to lblForeColor's
                                 ' colour is treated as transparent, so no rectangle is filled.
-                                If nBackColor.ToArgb <> lblForeColor.BackColor.ToArgb Then gP.FillRectangle(New SolidBrush(nBackColor), CInt(.X * nZoom), CInt(.Y * nZoom), CInt(.Testo(SelLang).Width * nZoom), CInt(.Height * nZoom))
+                                If nBackColor.ToArgb <> lblForeColor.BackColor.ToArgb Then
+                                    Using br As New SolidBrush(nBackColor)
+                                        gP.FillRectangle(br, CInt(.X * nZoom), CInt(.Y * nZoom), CInt(.Testo(SelLang).Width * nZoom), CInt(.Height * nZoom))
+                                    End Using
+                                End If
                             Else
-                                gP.FillRectangle(New SolidBrush(nBackColor), CInt(.X * nZoom), CInt(.Y * nZoom), CInt(.Testo(SelLang).Width * nZoom), CInt(.Height * nZoom))
+                                Using br As New SolidBrush(nBackColor)
+                                    gP.FillRectangle(br, CInt(.X * nZoom), CInt(.Y * nZoom), CInt(.Testo(SelLang).Width * nZoom), CInt(.Height * nZoom))
+                                End Using
                             End If
 
                             'scrittura etichette
@@ -365,12 +371,18 @@ Partial Public Class frmMacroPulsante
             ' Slot 0 flags a change to picture P, and slot 1 flags a change to picture R.
             FlgChangeImg(0) = True
 
-            Mappa = MessaInScalaImmagini(Image.FromFile(NomeFile))
+            Using ImgFile As Image = Image.FromFile(NomeFile)
+                Mappa = MessaInScalaImmagini(ImgFile)
+                PicTmp.Image = Nothing
+            End Using
             PicImmagineP.Image = ProceduraDisegno(Mappa)
         Else
             FlgChangeImg(1) = True
 
-            Mappa = MessaInScalaImmagini(Image.FromFile(NomeFile))
+            Using ImgFile As Image = Image.FromFile(NomeFile)
+                Mappa = MessaInScalaImmagini(ImgFile)
+                PicTmp.Image = Nothing
+            End Using
 
             PicImmagineR.Image = ProceduraDisegno(Mappa)
 
