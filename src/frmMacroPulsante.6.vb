@@ -230,11 +230,11 @@ Partial Public Class frmMacroPulsante
                             ' grid 8 becomes 16.
                             .X = (.X \ Terminale.Griglia_X) * Terminale.Griglia_X + If(.X Mod Terminale.Griglia_X > 0, Terminale.Griglia_X, 0)
                             .Y = (.Y \ Terminale.Griglia_Y) * Terminale.Griglia_Y + If(.Y Mod Terminale.Griglia_Y > 0, Terminale.Griglia_Y, 0)
+                        End If
 
-                            If NumColors = 65536 Then
-                                .Testo(SelLang).X_Lang = .X
-                                .Testo(SelLang).Y_Lang = .Y
-                            End If
+                        If NumColors = 65536 Then
+                            .Testo(SelLang).X_Lang = .X
+                            .Testo(SelLang).Y_Lang = .Y
                         End If
                     End If
 
@@ -388,16 +388,20 @@ Partial Public Class frmMacroPulsante
         TastoTouchSelezionato.IdKey = ShapeSelezionata
         If ShapeBmp_P <> String.Empty Then
             FlgChangeImg(0) = True
-            Me.PicImmagineP.Width = Bitmap.FromFile(ShapeBmp_P).Width
-            Me.PicImmagineP.Height = Bitmap.FromFile(ShapeBmp_P).Height
-            percorsoimmagine = MessaInScalaImmagini(Bitmap.FromFile(ShapeBmp_P))
+            Using bmpP As Image = Bitmap.FromFile(ShapeBmp_P)
+                Me.PicImmagineP.Width = bmpP.Width
+                Me.PicImmagineP.Height = bmpP.Height
+                percorsoimmagine = MessaInScalaImmagini(bmpP)
+            End Using
             Me.PicImmagineP.Image = ProceduraDisegno(percorsoimmagine)
         End If
         If ShapeBmp_R <> String.Empty Then
             FlgChangeImg(1) = True
-            Me.PicImmagineR.Width = Bitmap.FromFile(ShapeBmp_R).Width
-            Me.PicImmagineR.Height = Bitmap.FromFile(ShapeBmp_R).Height
-            percorsoimmagine = MessaInScalaImmagini(Bitmap.FromFile(ShapeBmp_R))
+            Using bmpR As Image = Bitmap.FromFile(ShapeBmp_R)
+                Me.PicImmagineR.Width = bmpR.Width
+                Me.PicImmagineR.Height = bmpR.Height
+                percorsoimmagine = MessaInScalaImmagini(bmpR)
+            End Using
             Me.PicImmagineR.Image = ProceduraDisegno(percorsoimmagine)
         End If
         ' The editing area takes the size of the P image only.
