@@ -8,6 +8,7 @@ Partial Public Class frmMenuTendina
     Private SelTitolo As Integer
     Private SelObj As StrutturaOggetto
     Private SelRiga As Integer
+    Private FlgCambioTitolo As Boolean
 
     Friend WithEvents rbTastieraStandard As ComponentFactory.Krypton.Toolkit.KryptonRadioButton
     Friend WithEvents rbTastieraCirillico As ComponentFactory.Krypton.Toolkit.KryptonRadioButton
@@ -257,7 +258,8 @@ Partial Public Class frmMenuTendina
         If rbRiga.Checked = True Then
             ' SelRiga still points at the row being left, so it is saved before the row number is
             ' updated. Tags are 1-based and SelRiga is 0-based.
-            SalvaMacro(SelRiga, False)
+            ' During a title change the row being left was already saved under the old title.
+            If Not FlgCambioTitolo Then SalvaMacro(SelRiga, False)
             SelRiga = CType(rbRiga.Tag, Integer) - 1
             CaricaMacro(SelRiga)
         End If
@@ -326,7 +328,12 @@ Partial Public Class frmMenuTendina
         ' This must run before AggiornaNumeroSottomenu, which moves SelTitolo to the new title;
         ' otherwise the old entry would be saved into the new title's slots.
         SalvaMacro(SelRiga, True)
-        AggiornaNumeroSottomenu()
+        FlgCambioTitolo = True
+        Try
+            AggiornaNumeroSottomenu()
+        Finally
+            FlgCambioTitolo = False
+        End Try
         ' This loads the same row number under the new title. If that row is now disabled,
         ' AggiornaNumeroSottomenu has already moved the check to row 1.
         CaricaMacro(SelRiga)
