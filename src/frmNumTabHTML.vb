@@ -100,7 +100,7 @@ Public Class frmNumTabHTML
 
                 FileWriter.WriteLine("<meta http-equiv=""Content-Type"" content=""text/html; charset=iso-8859-1"">")
                 FileWriter.WriteLine("<meta name=""GENERATOR"" content=""Microsoft FrontPage 3.0"">")
-                FileWriter.WriteLine("<meta http-equiv=""refresh"" content=""" & HTML_Refresh(Id_TabHtml) & "; url=" & NomeFileHTML & ".html"">")
+                FileWriter.WriteLine("<meta http-equiv=""refresh"" content=""" & HTML_Refresh(Id_TabHtml) & "; url=" & NomeFileHTML & If(HTML_ENA_Pass(Id_TabHtml), HTML_Password(Id_TabHtml).Replace(" ", "_"), "") & ".html"">")
 
                 FileWriter.WriteLine("<link rel=""shortcut icon"" href=""images/favicon.ico"">")
 
@@ -206,7 +206,7 @@ Public Class frmNumTabHTML
                     FileWriter.WriteLine("    <td width=""33%"" align=""center""><div class=""numbers"" >" & ElencoTabelleHTML(Id_TabHtml).Item(IndTabella).Testo & "</div></td>")
 
                     If Not (ElencoTabelleHTML(Id_TabHtml).Item(IndTabella).Dimensione = "  1 BIT  " OrElse ElencoTabelleHTML(Id_TabHtml).Item(IndTabella).Dimensione = "1 BIT ON ") Then
-                        FileWriter.WriteLine("    <td width=""33%"" align=""center"" class=""numbers"" &gt;<!--#d" & TmpIndirizzo & "-->&nbsp;</td>")
+                        FileWriter.WriteLine("    <td width=""33%"" align=""center"" class=""numbers"" ><!--#d" & TmpIndirizzo & "-->&nbsp;</td>")
                         FileWriter.WriteLine("    <td width=""34%"" align=""center"" valign=""middle"">")
                         If ElencoTabelleHTML(Id_TabHtml).Item(IndTabella).ENA_Write Then
                             FileWriter.WriteLine("     <form name="""" action=""/data.cgi"">")
@@ -465,7 +465,7 @@ Public Class frmNumTabHTML
             FileWriter.WriteLine("    </table>")
             FileWriter.WriteLine("  <SCRIPT type=""text/javascript"">")
             FileWriter.WriteLine("  function AreaProtetta() {")
-            FileWriter.WriteLine("    location.href = """ & NomeFileHTML & """ + document.getElementById('segreto').value + "".html"";")
+            FileWriter.WriteLine("    location.href = """ & NomeFileHTML & """ + document.getElementById('segreto').value.replace(/ /g, '_') + "".html"";")
             FileWriter.WriteLine("  }")
             FileWriter.WriteLine("  </SCRIPT>")
             FileWriter.WriteLine("  </body>")
