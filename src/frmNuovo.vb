@@ -121,6 +121,12 @@ Public Class frmNuovo
 
 
         Try
+            If PictureBoxTerminale.Image IsNot Nothing Then
+                Dim vecchiaImmagine As Image = PictureBoxTerminale.Image
+                PictureBoxTerminale.Image = Nothing
+                vecchiaImmagine.Dispose()
+            End If
+
             'carica immagine del terminale
             If IO.File.Exists(WorkDirectory & "\Resources\Img_Term\" & cmbTerminali.Text & ".jpg") Then
                 PictureBoxTerminale.Image = Image.FromFile(WorkDirectory & "\Resources\Img_Term\" & cmbTerminali.Text & ".jpg")
