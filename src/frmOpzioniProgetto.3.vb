@@ -273,6 +273,7 @@ Partial Public Class frmOpzioniProgetto
         Finally
             ' This runs whether or not the reload succeeded. A missing or unreadable file still
             ' closes the dialog as cancelled, after the error message.
+            If Sr IsNot Nothing Then Sr.Close()
             FlgOK = False
             Me.Close()
         End Try
