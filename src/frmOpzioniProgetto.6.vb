@@ -100,6 +100,8 @@ Partial Public Class frmOpzioniProgetto
         Finally
             ' Clamping runs in Finally, so it also applies after an error. The value is then
             ' forced to at least the minimum and at most 0.
+            Dim Valore As Integer
+            If Not Integer.TryParse(ctlKry.Text, Valore) Then ctlKry.Text = MinValueText.ToString
             If Convert.ToInt32(ctlKry.Text) < MinValueText Then ctlKry.Text = MinValueText.ToString
             If Convert.ToInt32(ctlKry.Text) > MaxValueText Then ctlKry.Text = MaxValueText.ToString
         End Try
@@ -256,6 +258,7 @@ Partial Public Class frmOpzioniProgetto
                 ' number. Each later variable slides into that index and is removed in turn, so N
                 ' consecutive variables are deleted starting at the current one.
                 IdVarExt = CInt(dgvVariabiliEsterne(0, dgvVariabiliEsterne.CurrentCellAddress.Y).Value) - 1
+                If IdVarExt >= VariabiliEsterne.Count Then Exit For
                 VariabiliEsterne.RemoveAt(IdVarExt)
             Next
             AggiornaListaVariabili(True)
