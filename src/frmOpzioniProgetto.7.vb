@@ -213,7 +213,7 @@ Partial Public Class frmOpzioniProgetto
         Dim NumVarExt As Integer
 
         ' *** Indirizzo Origine ***
-        If dgvVariabiliEsterne.CurrentCellAddress.X = 1 Then
+        If dgvVariabiliEsterne.CurrentCellAddress.X = 2 Then
 
             ' An empty name is not accepted. The stored name is written back into column 2.
             NumVarExt = CInt(dgvVariabiliEsterne(0, dgvVariabiliEsterne.CurrentCellAddress.Y).Value) - 1
