@@ -90,7 +90,7 @@ Partial Public Class frmOpzioniProgetto
         For i = 0 To CInt(Risposta) - 1
             ' The batch stops at the first failed add, either at the 512 limit or on an empty
             ' name, and the last variable is still selected.
-            If Not EseguiAggiungiVariabileConfig(i) Then Exit Sub
+            If Not EseguiAggiungiVariabileConfig(i) Then Exit For
         Next
 
         SelectThisVarConfig(VariabiliConfig.Count - 1)
@@ -424,7 +424,7 @@ Partial Public Class frmOpzioniProgetto
         If Risposta = String.Empty Then Exit Sub
 
         For i = 0 To CInt(Risposta) - 1
-            If Not EseguiAggiungiNodo(i) Then Exit Sub
+            If Not EseguiAggiungiNodo(i) Then Exit For
         Next
 
         ' Seleziono l'utlimo nodo
