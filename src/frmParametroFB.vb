@@ -41,7 +41,7 @@ Public Class frmParametroFB
 
             ' The minus sign is added only in signed mode and when dudSegno_0 is at index 1. Its
             ' items are "+" (0) and "-" (1).
-            ParamSelect = If(rbConSegno_0.Checked And dudSegno_0.SelectedIndex = 1, "-", String.Empty) & txtCostante_0.Text
+            ParamSelect = If(rbConSegno_0.Checked And dudSegno_0.SelectedIndex = 1, "-", String.Empty) & If(rbDEC_0.Checked, txtCostante_0.Text, Convert.ToInt64(txtCostante_0.Text, 16).ToString)
         ElseIf TabDato_0.SelectedTab Is TabOperand_0 Then
             ' DATA operands are refused here because they have their own tab.
             If Not IdOperandi.ContainsKey(txtIndirizzo.Text) OrElse txtIndirizzo.Text = String.Empty OrElse txtIndirizzo.Text.ToUpper.Contains("DATA" & Separatore) Then
@@ -145,6 +145,8 @@ Public Class frmParametroFB
         txtNomeSimb.Text = String.Empty
         txtCommento.Text = String.Empty
         txtCostante_0.Text = String.Empty
+        ' Stored constants are decimal: open in DEC, so OK converts only what is typed in HEX.
+        rbDEC_0.Checked = True
 
         ' All pages are removed and only those valid for this parameter are added back. The page
         ' objects stay in their fields, so they can be re-added.
@@ -349,7 +351,7 @@ Public Class frmParametroFB
     Private Sub btnScriviSimb_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnScriviSimb_0.Click
         Dim Simbolico As String
 
-        Dim Indirizzo As String = "DATA" & Separatore & txtIndirizzo_0.Text
+        Dim Indirizzo As String = "DATA" & Separatore & txtIndirizzo_0.Text.PadLeft(2, "0"c)
 
         If Not IdOperandi.ContainsKey(Indirizzo.ToUpper) Or txtIndirizzo_0.Text = String.Empty Then
             MessageBox.Show(ResourcesLang(753), ResourcesLang(755), MessageBoxButtons.OK,
@@ -409,7 +411,7 @@ Public Class frmParametroFB
     End Sub
 
     Private Sub btnSalvaComm_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSalvaComm_0.Click
-        Dim Indirizzo As String = "DATA" & Separatore & txtIndirizzo_0.Text
+        Dim Indirizzo As String = "DATA" & Separatore & txtIndirizzo_0.Text.PadLeft(2, "0"c)
 
         If Not IdOperandi.ContainsKey(Indirizzo.ToUpper) Or txtIndirizzo_0.Text = String.Empty Then
             MessageBox.Show(ResourcesLang(753), ResourcesLang(755), MessageBoxButtons.OK,
@@ -540,7 +542,7 @@ Public Class frmParametroFB
             Exit Sub
         End If
 
-        Indirizzo = "DATA" & Separatore & txtIndirizzo_0.Text
+        Indirizzo = "DATA" & Separatore & txtIndirizzo_0.Text.PadLeft(2, "0"c)
 
         If Not IdOperandi.ContainsKey(Indirizzo.ToUpper) Or txtIndirizzo_0.Text = String.Empty Then
             txtNomeSimb_0.Text = String.Empty
