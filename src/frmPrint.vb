@@ -162,12 +162,12 @@ Public Class frmPrint
                 cmbDaAlr.Items.Add(n_ini.ToString)
                 cmbAAlr.Items.Add(n_ini.ToString)
             Next
-            ' Needs at least one page and one alarm: on an empty list, setting SelectedIndex to 0
-            ' or to -1 would throw.
+            ' Needs at least one page: on an empty list, setting SelectedIndex to 0 would throw.
+            ' The alarm combos are set only when at least one alarm exists.
             cmbDaPag.SelectedIndex = 0
-            cmbDaAlr.SelectedIndex = 0
+            If n_fin > 0 Then cmbDaAlr.SelectedIndex = 0
             cmbAPag.SelectedIndex = p_fin - 1
-            cmbAAlr.SelectedIndex = n_fin - 1
+            If n_fin > 0 Then cmbAAlr.SelectedIndex = n_fin - 1
 
             '   Aggiorno le lingue
             '   carico le lingue
