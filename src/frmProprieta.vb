@@ -97,7 +97,7 @@ Public Class frmProprieta
         FlgOK = False
         Me.Close()
     End Sub
-    Private Sub TextBox_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtSinistraG.TextChanged, txtAltoG.TextChanged, txtLarghezzaG.TextChanged, txtAltezzaG.TextChanged
+    Private Sub TextBox_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtSinistraG.TextChanged, txtAltoG.TextChanged, txtLarghezzaG.TextChanged, txtAltezzaG.TextChanged, txtSpessore.TextChanged
         If FlgOnLoad Then Exit Sub
 
         Dim k As StrutturaOggetto
@@ -118,6 +118,10 @@ Public Class frmProprieta
         Dim TestoModificator As String = txtSinistraG.Text.PadLeft(4, "0"c) & ";" & txtAltoG.Text.PadLeft(4, "0"c) & ";" & txtLarghezzaG.Text.PadLeft(4, "0"c) & ";" & txtAltezzaG.Text.PadLeft(4, "0"c) & ";" & txtSpessore.Text.PadLeft(4, "0"c)
 
         Risposta = TestoModificator
+        Dim ValoreCampo As Integer
+        For j As Integer = 0 To 4
+            If Not Integer.TryParse(Risposta.Substring(j * 5, 4), ValoreCampo) Then Exit Sub
+        Next
         For i As Integer = 0 To 4
 
             ' Each field is exactly four digits plus ";", so field i starts at i*5. MaxLength 4 on
@@ -248,7 +252,7 @@ Public Class frmProprieta
                 ' the object in TextBox_TextChanged. Setting Text here raises TextChanged again,
                 ' which ends because the new value is in range. Example: with max 800, a typed 950
                 ' becomes "800".
-                If Convert.ToInt64(VecchioTesto) > NewMaxValue Then
+                If CDbl(VecchioTesto) > NewMaxValue Then
                     objText.Text = NewMaxValue.ToString
                 End If
             End If
