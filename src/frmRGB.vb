@@ -123,13 +123,15 @@ Partial Public Class frmRGB
             ' and stops. Example: "999" becomes "255".
             If IsNumeric(Testo) Then
 
-                If Convert.ToInt64(Testo) < ValMin Then
+                If CDbl(Testo) < ValMin Then
                     CtrlTXT.Text = ValMin.ToString.PadLeft(2, "0")
                 End If
 
-                If Convert.ToInt64(Testo) > ValMax Then
+                If CDbl(Testo) > ValMax Then
                     CtrlTXT.Text = ValMax.ToString
                 End If
+            ElseIf Testo <> String.Empty Then
+                CtrlTXT.Text = "0"
             End If
         End Try
 
