@@ -169,7 +169,7 @@ Public Class frmRichiesta
 			If FlgConvert Then txtRisposta.Text = Hex(txtRisposta.Text)
 			' In HEX mode a negative minimum is shown as fixed text, because Hex of a negative
 			' number would print its two's complement.
-			lblRichiesta.Text += vbCrLf + ResourcesLang(773) + " " + If(MinValue < 0, If(Not FlgOK, "-7FFF", "-7FFFFFFF"), Hex(MinValue)).ToString + " " + ResourcesLang(468) + " " + Hex(MaxValue).ToUpper + " : "
+			lblRichiesta.Text += vbCrLf + ResourcesLang(773) + " " + If(MinValue < 0, If(Not FlgOK, "-8000", "-80000000"), Hex(MinValue)).ToString + " " + ResourcesLang(468) + " " + Hex(MaxValue).ToUpper + " : "
 		End If
 		' The clamp is run again so that converted text still respects the maximum.
 		txtRisposta_TextChanged(txtRisposta, Nothing)
@@ -255,7 +255,7 @@ Public Class frmRichiesta
 					MaxValueRichiesta = If(Not FlgOK, &HFFFFUL, &HFFFFFFFFUL)
 				End If
 				If rbHEX.Checked Then
-					ValAppo = Convert.ToInt64(txtRisposta.Text, 16)
+					If Not Long.TryParse(txtRisposta.Text, Globalization.NumberStyles.HexNumber, Globalization.CultureInfo.InvariantCulture, ValAppo) Then txtRisposta.Text = "0" : Exit Sub
 					StrAppo = ValAppo.ToString
 				End If
 			Case 11 ' DELETE
@@ -320,7 +320,8 @@ Public Class frmRichiesta
 		End Select
 		' In HEX mode StrAppo already holds the decimal value, so the clamp always compares in
 		' decimal and writes back in the base the user chose.
-		If Convert.ToInt64(StrAppo) > MaxValueRichiesta Then
+		If Not Long.TryParse(StrAppo, ValAppo) Then txtRisposta.Text = "0" : Exit Sub
+		If ValAppo > MaxValueRichiesta Then
 			' FORZA IL MASSIMO DI VALORE ACCETTATO 
 			txtRisposta.Text = MaxValueRichiesta.ToString
 			If ImgBackRichiesta = 4 Then
