@@ -348,7 +348,7 @@ Public Class frmScelta65536Colori
             dgvColori.CurrentCell = dgvColori(IdCol, IdRow)
             lblColorSelect.BackColor = dgvColori.SelectedCells(0).Style.BackColor
         End If
-        lblAnteprima.Text = ResourcesLang(563) + " : 0x" + ConvertiColore8Bit(lblColorSelect.BackColor, False)
+        lblAnteprima.Text = ResourcesLang(563) + " : 0x" + ConvertiColore16Bit(lblColorSelect.BackColor, False)
     End Sub
 
 End Class
