@@ -51,16 +51,16 @@ Public Class frmSceltaDoppioClick
         Select Case e.KeyCode
             Case Windows.Forms.Keys.S
                 ' Richiamo il tasto
-                btnSceltaVar_Click(sender, e)
+                If btnSceltaVar.Visible Then btnSceltaVar_Click(sender, e)
             Case Windows.Forms.Keys.V
                 ' Richiamo il tasto
-                btnModificaVariabile_Click(sender, e)
+                If btnModificaVariabile.Visible Then btnModificaVariabile_Click(sender, e)
             Case Windows.Forms.Keys.E
                 ' Richiamo il tasto
-                btnEstraiImmagine_Click(sender, e)
+                If btnEstraiImmagine.Visible Then btnEstraiImmagine_Click(sender, e)
             Case Windows.Forms.Keys.C
                 ' Richiamo il tasto
-                btnCaricaImmagine_Click(sender, e)
+                If btnCaricaImmagine.Visible Then btnCaricaImmagine_Click(sender, e)
             Case Windows.Forms.Keys.Escape
                 ' Chiudo il form
                 Me.Close()
