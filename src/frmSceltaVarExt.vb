@@ -30,7 +30,7 @@ Public Class frmSceltaVarExt
 
             AggiornaElencoVariabiliExt()
             ' The row is reselected only when a variable was added.
-            If Not (nVarExt = VariabiliEsterne.Count) Then lwVarExt.Items(SelectVarExt).Selected = True
+            If Not (nVarExt = VariabiliEsterne.Count) AndAlso SelectVarExt >= 0 Then lwVarExt.Items(SelectVarExt).Selected = True
 
             If FlgChangeMode Then ChangeMode()
         Catch ex As Exception
@@ -57,7 +57,7 @@ Public Class frmSceltaVarExt
             If SelectVarExt > VariabiliEsterne.Count - 1 Then SelectVarExt = VariabiliEsterne.Count - 1
 
             AggiornaElencoVariabiliExt()
-            lwVarExt.Items(SelectVarExt).Selected = True
+            If SelectVarExt >= 0 Then lwVarExt.Items(SelectVarExt).Selected = True
             If FlgChangeMode Then ChangeMode()
         Catch ex As Exception
             MessageBox.Show(ex.Message, ResourcesLang(112), MessageBoxButtons.OK, MessageBoxIcon.Error)
