@@ -387,8 +387,8 @@ Public Class frmSceltaVariabile
                 lblBackColor.BackColor = Ogg.BackColor
                 lblBoxColor.BackColor = Ogg.BoxColor
                 lblGraphColor.BackColor = Ogg.GraphColor
-                chkLampeggioVar.Checked = Ogg.LAMPEGGIO
-                chkColoreDinamico.Checked = Ogg.COL_DINAMICO
+                chkLampeggioVar.Checked = Ogg.LAMPEGGIO AndAlso (FiltroVar.Contains("OBJ") OrElse Not FlgSpecialVar)
+                chkColoreDinamico.Checked = Ogg.COL_DINAMICO AndAlso Not FlgSpecialVar
             Else
                 cmbFont.SelectedIndex = 0
                 If Not Terminale.DisplayColori Then
