@@ -195,7 +195,8 @@ Public Class frmSegment
             MessageBox.Show(ex.Message, ResourcesLang(112), MessageBoxButtons.OK, MessageBoxIcon.Stop)
         Finally
             ' Finally runs even when parsing failed, so any positive entry is then cut to 0.
-            If IsNumeric(testo.Text) Then
+            Dim valore As Long
+            If Long.TryParse(testo.Text, valore) Then
                 'Verifica che il dato digitato non sia maggiore del dato nel file.
 
                 If Convert.ToInt64(testo.Text) < 0 Then
