@@ -110,10 +110,10 @@ Public Class frmSimbolicoBIT
                 For Indc As Integer = 0 To 15
                     'Lista simbolici presenti
                     If Not dgvEditorSimbolico.Item(1, e.RowIndex).Value Is Nothing Then
-                        ' A match counts unless it is this same bit, recognised by the same word
-                        ' key and a bit cell whose text equals the index, so bit 5 must read "5".
+                        ' A match counts only in other words; this word was already checked above
+                        ' against the names currently in the grid.
                         ' Other words are checked against saved names, not unsaved grid edits.
-                        If dgvEditorSimbolico.Item(1, e.RowIndex).Value.ToString().ToUpper() = ElencoBIT_DATA(Page).Item(Indc).Simbolico.ToUpper() And (Sel_Elenco <> Page Or dgvEditorSimbolico.Item(0, e.RowIndex).Value.ToString().ToUpper <> Indc.ToString()) Then
+                        If Sel_Elenco <> Page And dgvEditorSimbolico.Item(1, e.RowIndex).Value.ToString().ToUpper() = ElencoBIT_DATA(Page).Item(Indc).Simbolico.ToUpper() And (Sel_Elenco <> Page Or dgvEditorSimbolico.Item(0, e.RowIndex).Value.ToString().ToUpper <> Indc.ToString()) Then
                             MessageBox.Show(ResourcesLang(756), ResourcesLang(48), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                             dgvEditorSimbolico.Item(1, e.RowIndex).Value = String.Empty
                             Exit Sub
