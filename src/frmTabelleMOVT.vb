@@ -204,6 +204,10 @@ Public Class frmTabelleMOVT
         Next
 
 
+        If Val(dgvValori.Item(1, e.RowIndex).Value.ToString) > 65535 Then
+            dgvValori.Item(1, e.RowIndex).Value = "0"
+            Exit Sub
+        End If
         ' Reimposto il Valore all'interno della varibile ProgTmp
         TmpTabelleMOVT(dgvTabelle.CurrentCellAddress.Y).Valore(e.RowIndex) = dgvValori.Item(1, e.RowIndex).Value.ToString
 
@@ -227,6 +231,7 @@ Public Class frmTabelleMOVT
             TmpTabelleMOVT(TmpTabelleMOVT.Count - 1).Nome = If(Tmp.Length > 12, Tmp.Substring(0, 12), Tmp)
             AggiornaElencoTabelleMOVT()
             ' Vado a selezionare il nuovo inserito
+            dgvTabelle.CurrentCell = dgvTabelle.Item(0, TmpTabelleMOVT.Count - 1)
             dgvTabelle.Item(0, TmpTabelleMOVT.Count - 1).Selected = True
             AggiornaElencoValoriTabellaSelezionata()
         End If
@@ -264,14 +269,15 @@ Public Class frmTabelleMOVT
         End If
         ' The row is saved first because the refresh clears the grid and its current cell.
         Index = dgvValori.CurrentCellAddress.Y
+        If Index < 0 Then Index = 0
         ' Raising the upper bound to the old Count adds one empty slot at the end.
         ReDim Preserve TmpTabelleMOVT(dgvTabelle.CurrentCellAddress.Y).Valore(TmpTabelleMOVT(dgvTabelle.CurrentCellAddress.Y).Valore.Count)
         ' Shifting runs from the end down to the slot after the current row so nothing is
         ' overwritten. For example, [a,b,c] with row 1 current becomes [a,0,b,c].
-        For i = TmpTabelleMOVT(dgvTabelle.CurrentCellAddress.Y).Valore.Count - 1 To dgvValori.CurrentCellAddress.Y + 1 Step -1
+        For i = TmpTabelleMOVT(dgvTabelle.CurrentCellAddress.Y).Valore.Count - 1 To Index + 1 Step -1
             TmpTabelleMOVT(dgvTabelle.CurrentCellAddress.Y).Valore(i) = TmpTabelleMOVT(dgvTabelle.CurrentCellAddress.Y).Valore(i - 1)
         Next
-        TmpTabelleMOVT(dgvTabelle.CurrentCellAddress.Y).Valore(dgvValori.CurrentCellAddress.Y) = "0"
+        TmpTabelleMOVT(dgvTabelle.CurrentCellAddress.Y).Valore(Index) = "0"
         AggiornaElencoValoriTabellaSelezionata()
         dgvValori.Item(1, Index).Selected = True
     End Sub
