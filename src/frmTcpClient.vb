@@ -132,9 +132,8 @@ Public Class frmTcpClient
     End Sub
 
     Private Sub AggiungiSlot(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAggiungiSlot.Click
-        Call EseguiAggiungiSlot(-1)
         ' Selects the last slot, which is the new one when the add succeeded.
-        Call SelectThisSlot(TCP_Client_Slots.Count - 1)
+        If EseguiAggiungiSlot(-1) Then Call SelectThisSlot(TCP_Client_Slots.Count - 1)
     End Sub
 
     Private Sub btnAggiungiXSlots_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAggiungiXSlots.Click
@@ -151,7 +150,7 @@ Public Class frmTcpClient
                 Exit For
             End If
         Next
-        Call SelectThisSlot(TCP_Client_Slots.Count - 1)
+        If TCP_Client_Slots.Count > 0 Then Call SelectThisSlot(TCP_Client_Slots.Count - 1)
     End Sub
 
     Private Sub SelectThisSlot(ByVal IdToSelect As Int32)
@@ -403,10 +402,10 @@ Public Class frmTcpClient
                             TCP_Client_Slots(IdSlotDest).Var_Id = "65535"
                         End If
                     Case 2
-                        If CInt(txtVarId.Text) + Incremento * c < 65536 Then
-                            TCP_Client_Slots(IdSlotDest).Sensor_Id = (CInt(txtSensorId.Text) + Incremento * c).ToString
+                        If CLng(txtSensorId.Text) + Incremento * c < 4294967296L Then
+                            TCP_Client_Slots(IdSlotDest).Sensor_Id = (CLng(txtSensorId.Text) + Incremento * c).ToString
                         Else
-                            TCP_Client_Slots(IdSlotDest).Sensor_Id = "65535"
+                            TCP_Client_Slots(IdSlotDest).Sensor_Id = "4294967295"
                         End If
                     Case 3
                         ' E Mode is pinned to 255.
@@ -564,6 +563,7 @@ Public Class frmTcpClient
 
     Private Sub Controls_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim TxtCtrl As ComponentFactory.Krypton.Toolkit.KryptonTextBox
+        Dim ValoreTesto As Long
         TxtCtrl = CType(sender, ComponentFactory.Krypton.Toolkit.KryptonTextBox)
         Try
             MinValueText = 0
@@ -596,6 +596,7 @@ Public Class frmTcpClient
             ' The clamp runs in Finally so it applies even when working out the limit failed, in
             ' which case MaxValueText is 0. Assigning Text here re-enters this handler once with
             ' the corrected value.
+            If Not Long.TryParse(TxtCtrl.Text, ValoreTesto) Then TxtCtrl.Text = MinValueText.ToString
             If Convert.ToInt64(TxtCtrl.Text) < MinValueText Then TxtCtrl.Text = MinValueText.ToString
             If Convert.ToInt64(TxtCtrl.Text) > MaxValueText Then TxtCtrl.Text = MaxValueText.ToString
             ' Mirrors the address into column 3 of the current row, but not while the grid is
