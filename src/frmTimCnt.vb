@@ -111,8 +111,8 @@ Public Class frmTimCnt
             For X = 0 To 1
                 ' MaxX - 1 and MaxY - 1 are the last valid indices; a column or row is added when
                 ' the block would run past them.
-                If PosStartX + X > MaxX - 1 Then MDIMain.CreaColonnaVuotaComponenti(MaxX, True)
-                If PosStartY + Y > MaxY - 1 Then MDIMain.CreaRigaVuotaComponenti(SelectView, MaxY, True)
+                If PosStartX + X > MaxX - 1 Then MDIMain.CreaColonnaVuotaComponenti(MaxX, True) : MaxX = If(SelectView = 2, Network(IdNet).Dimensione_X, FunctionBlock(IdFB).Dimensione_X)
+                If PosStartY + Y > MaxY - 1 Then MDIMain.CreaRigaVuotaComponenti(SelectView, MaxY, True) : MaxY = If(SelectView = 2, Network(IdNet).Dimensione_Y, FunctionBlock(IdFB).Dimensione_Y)
 
                 Dim SingoloComp As StrutturaComponente
 
@@ -247,6 +247,11 @@ Public Class frmTimCnt
 
     Private Sub rbConSegno_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles rbConSegno.CheckedChanged
         AggiornaTestoHelpConst()
+    End Sub
+
+    Private Sub dudSegno_SelectedItemChanged(ByVal sender As Object, ByVal e As EventArgs) Handles dudSegno.SelectedItemChanged
+        ' The signed maximum depends on the sign, so the constant is checked again.
+        Controls_TextChanged(txtCostante, Nothing)
     End Sub
 
     Private Sub AggiornaTestoHelpConst()
@@ -534,9 +539,9 @@ Public Class frmTimCnt
             Catch ex As Exception
                 MessageBox.Show(ex.Message, ResourcesLang(112), MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
-            StrTmp = If(FlgTimCnt, "TIM", "CNT") & Separatore & txtIndirizzo_0.Text
+            StrTmp = If(FlgTimCnt, "TIM", "CNT") & Separatore & txtIndirizzo_0.Text.PadLeft(2, "0"c)
         ElseIf KryptonTextMy.Name = "txtIndirizzo_1" Then
-            StrTmp = "DATA" & Separatore & KryptonTextMy.Text
+            StrTmp = "DATA" & Separatore & KryptonTextMy.Text.PadLeft(2, "0"c)
         Else
             StrTmp = KryptonTextMy.Text
         End If
@@ -706,9 +711,9 @@ Public Class frmTimCnt
         Dim ArraySimb() As ComponentFactory.Krypton.Toolkit.KryptonTextBox = {txtNomeSimb_0, txtNomeSimb_1, txtNomeSimb_2}
         Dim StrTmp As String
         If (ArrayInd(CInt(ButtonMy.Tag)).Name = "txtIndirizzo_0") Then
-            StrTmp = If(FlgTimCnt, "TIM", "CNT") & Separatore & txtIndirizzo_0.Text
+            StrTmp = If(FlgTimCnt, "TIM", "CNT") & Separatore & txtIndirizzo_0.Text.PadLeft(2, "0"c)
         ElseIf (ArrayInd(CInt(ButtonMy.Tag)).Name = "txtIndirizzo_1") Then
-            StrTmp = "DATA" & Separatore & txtIndirizzo_1.Text
+            StrTmp = "DATA" & Separatore & txtIndirizzo_1.Text.PadLeft(2, "0"c)
         Else
             StrTmp = ArrayInd(CInt(ButtonMy.Tag)).Text
         End If
@@ -765,9 +770,9 @@ Public Class frmTimCnt
 
         Dim StrTmp As String
         If (ArrayInd(CInt(ButtonMy.Tag)).Name = "txtIndirizzo_0") Then
-            StrTmp = If(FlgTimCnt, "TIM", "CNT") & Separatore & txtIndirizzo_0.Text
+            StrTmp = If(FlgTimCnt, "TIM", "CNT") & Separatore & txtIndirizzo_0.Text.PadLeft(2, "0"c)
         ElseIf (ArrayInd(CInt(ButtonMy.Tag)).Name = "txtIndirizzo_1") Then
-            StrTmp = "DATA" & Separatore & txtIndirizzo_1.Text
+            StrTmp = "DATA" & Separatore & txtIndirizzo_1.Text.PadLeft(2, "0"c)
         Else
             StrTmp = ArrayInd(CInt(ButtonMy.Tag)).Text
         End If
@@ -854,8 +859,9 @@ Public Class frmTimCnt
 
     Private Sub Controls_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim TextTemp As ComponentFactory.Krypton.Toolkit.KryptonTextBox = DirectCast(sender, ComponentFactory.Krypton.Toolkit.KryptonTextBox)
-        ' The constant is clamped to 65535 in every mode; the DATA address to NumDATA - 1.
-        Dim TmpMaxVal As Integer = If(TextTemp.Name = "txtIndirizzo_1", NumDATA - 1, 65535)
+        ' The constant is clamped to 32767 in signed mode (32768 with the "-" sign, for -32768) and
+        ' 65535 otherwise; the DATA address to NumDATA - 1.
+        Dim TmpMaxVal As Integer = If(TextTemp.Name = "txtIndirizzo_1", NumDATA - 1, If(rbConSegno.Checked, If(dudSegno.SelectedIndex = 1, 32768, 32767), 65535))
         Dim Num As Integer
 
         Dim NewText As String = TextTemp.Text
