@@ -32,7 +32,11 @@ Partial Public Class frmTrasmetti
 
         ' Only protocol 0 reads the version over the serial line; any other protocol never asks
         ' for an update here.
-        If My.Settings.ProtocolloTX <> 0 Then Return False
+        If My.Settings.ProtocolloTX <> 0 Then
+            frmWait.Close()
+            TimerTesti.Enabled = False
+            Return False
+        End If
 
         AskVersion()
         VersPc = FindVersion()
@@ -273,6 +277,7 @@ Partial Public Class frmTrasmetti
         '==================================================================================================
 
         FR2 = New IO.StreamReader(NomeFileSys, System.Text.Encoding.UTF8)
+        Try
 
 
         Do Until FR2.EndOfStream
@@ -282,7 +287,7 @@ Partial Public Class frmTrasmetti
             If Terminale.Microprocessore.Contains("ARM") Then
 
                 ' Lines are S-records: type at 0-1, byte count in hex at 2-3, then the address.
-                If FileLine.Length > 11 AndAlso FileLine.Substring(2, 11).Contains(sTempCPU) Then
+                If FileLine.Length > 12 AndAlso FileLine.Substring(2, 11).Contains(sTempCPU) Then
 
                     tLinetype = FileLine.Substring(0, 2)
                     ' StartChar skips type, count and 2, 3 or 4 address bytes. StartLine makes the
@@ -313,6 +318,7 @@ Partial Public Class frmTrasmetti
                             mem &= If(Convert.ToInt32(FileLine.Substring(StartChar + (2 * i), 2), 16) = 0, " "c, Convert.ToChar(Convert.ToInt32(FileLine.Substring(StartChar + (2 * i), 2), 16)))
                         Next i
                         FileLine = FR2.ReadLine
+                        If FileLine Is Nothing Then Exit For
                     Next iLine
 
                     indx1 = mem.IndexOf("Date")
@@ -406,7 +412,9 @@ Partial Public Class frmTrasmetti
             If memProg <> String.Empty And memVers <> String.Empty Then Exit Do
 
         Loop
-        FR2.Close()
+        Finally
+            FR2.Close()
+        End Try
 
         If memProg = String.Empty Or memVers = String.Empty Then Return String.Empty
 
