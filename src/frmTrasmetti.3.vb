@@ -123,7 +123,10 @@ Partial Public Class frmTrasmetti
 
     Private Sub frmTrasmetti_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Closing blocks until the transfer thread ends. Workers check FlgAnnulla only between
-        ' steps, so a close can wait for the current step.
+        ' steps, so a close can wait for the current step. Only a close while the transfer still
+        ' runs cancels it: FlgClose means the worker has ended, and callers read FlgAnnulla after
+        ' ShowDialog.
+        If ThreadTx IsNot Nothing AndAlso ThreadTx.IsAlive AndAlso Not FlgClose Then FlgAnnulla = True
         If ThreadTx IsNot Nothing Then ThreadTx.Join()
     End Sub
 
@@ -221,6 +224,7 @@ Partial Public Class frmTrasmetti
                 ComRS232.Write(sTmp)
                 If Not AttesaRisposta(LOAD_LEN \ 12, 3, sTmp, True, 322) Then
                     Termina()
+                    FileStr.Close()
                     Messaggio = ResourcesLang(317)
                     Titolo = ResourcesLang(112)
                     FlgOK = False
