@@ -456,7 +456,7 @@ Partial Public Class frmTrasmetti
             End If
 
             'VERIFICA FLAG ANNULLA
-            If FlgAnnulla Then Exit Sub
+            If FlgAnnulla OrElse (FlgTxPages AndAlso FlgClose AndAlso Not FlgOK) Then Exit Sub
 
             If FlgTxPLC Then
                 'UpDate dell'applicativo
@@ -562,14 +562,14 @@ Partial Public Class frmTrasmetti
         ComRS232.ReadTimeout = 2000
 
         If ComRS232.IsOpen Then
-            ' Char writes such as the two length chars go through this encoding. The data bytes
+            ' Char writes go through this encoding. The two length bytes and the data bytes
             ' below use Write(Byte(), Int32, Int32), which writes raw bytes.
             ComRS232.Encoding = System.Text.Encoding.Default
             ComRS232.DiscardInBuffer()
             ' The count goes out high part first. For example, 700 bytes gives 700 \ 256 = 2, then
             ' 700 Mod 256 = 188.
-            ComRS232.Write(Convert.ToChar(ElencoByte.Count \ 256))
-            ComRS232.Write(Convert.ToChar(ElencoByte.Count Mod 256))
+            ComRS232.Write(New Byte() {CByte(ElencoByte.Count \ 256)}, 0, 1)
+            ComRS232.Write(New Byte() {CByte(ElencoByte.Count Mod 256)}, 0, 1)
             Thread.Sleep(500)
         End If
 
