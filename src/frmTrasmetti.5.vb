@@ -24,6 +24,7 @@ Partial Public Class frmTrasmetti
         ElencoByte.Clear()
         'CREA UN ARRAY DI BYTE DAL FILE DA TX
         ElencoByte = CreaListaFromFile(NomeFileTx)
+        If FlgClose Then Return False
 
         ValByteTX = 0
         ' The total includes the LOAD_LEN padding. Example: min 0x1000 and a last record at 0x1F80
@@ -422,6 +423,7 @@ Partial Public Class frmTrasmetti
         Dim ch As String
         Dim i As Integer
         Dim Comando As String = "00"
+        Dim FlgMenuOk As Boolean = False
 
         ' Only settings 0, 2 and 3 choose a speed. Any other value, including 1, uses 19200.
         Select Case My.Settings.BaudRateOnLine
@@ -443,13 +445,16 @@ Partial Public Class frmTrasmetti
                 DatiCOM = ComRS232.PortName & " : " & ComRS232.BaudRate.ToString & " , " & ComRS232.Parity.ToString & " , " & ComRS232.DataBits.ToString & " , " & ComRS232.StopBits.ToString
                 CommandMenu = Convert.ToChar(STX) & "00" & "menu" & CalcolaCheck("00menu") & Convert.ToChar(ETX)
                 ch = Ker_Command(CommandMenu, True, "ok")
-                If ch.ToUpper.Contains("OK") Then Exit For
+                If ch.ToUpper.Contains("OK") Then
+                    FlgMenuOk = True
+                    Exit For
+                End If
             End If
         Next
 
         ComRS232.Close()
-        ' This always returns True, whether or not "ok" arrived within the three attempts.
-        Return True
+        ' This returns True only if "ok" arrived within the three attempts.
+        Return FlgMenuOk
 
     End Function
 
