@@ -424,7 +424,7 @@ Partial Public Class frmTrasmetti
                     If LinesFile(Index).ToUpper.Contains("466F6E7473") AndAlso
                         MessageBox.Show(ResourcesLang(1314), ResourcesLang(1315), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.No Then
                         Transmission_Error(String.Empty)
-                        Exit For
+                        Exit Sub
                     End If
 
                     ' Here the terminal answers MENU with ETX, not ACK, and up to 20 tries are
@@ -569,6 +569,7 @@ Partial Public Class frmTrasmetti
                                     Exit Sub
                                 End If
                                 FlgPageCan = False
+                                If Not FlgTxPLC Then Exit For
                         End Select
                     Else
                         Select Case LinesFile(Index).Substring(1, 1)
