@@ -569,7 +569,8 @@ Try_Again:
                         'Address=0000H
                         'DT=B106A113BE40F602394FF6023C4FF602404A3689A812683B (5 Dato)
                         'CS=B1
-                        'Non ci metto niente
+                        'I due byte vengono scritti come ogni riga dati
+                        GoTo Send_Again
 
                     Case 4
                         'top of a memory segment 
@@ -599,6 +600,11 @@ Try_Again:
                 End Select
 
             Case Else
+
+                RecType = Convert.ToByte(LineARM.Substring(7, 2), 16)
+                If RecType <> 0 Then
+                    Return True
+                End If
 
                 Contatore = 0
 Send_Again:
@@ -665,7 +671,7 @@ Send_Again:
                 RX_Valik = AttesaRS232Stringa(Convert.ToChar(STM_ACK), True, TimeOutTx)
                 If FlgAnnulla = True Then
                     Return False
-                ElseIf RX_Valik.Contains(Convert.ToChar(STM_NAK)) Then
+                ElseIf Not RX_Valik.Contains(Convert.ToChar(STM_ACK)) Then
                     If (Terminale.Microprocessore.Contains("ARM,SERIES_100")) And (Contatore <= 19) And (id > 5) Then
                         Contatore = Contatore + 1
                         GoTo Send_Again
@@ -709,7 +715,7 @@ Send_Again:
                 RX_Valik = AttesaRS232Stringa(Convert.ToChar(STM_ACK), True, TimeOutTx)
                 If FlgAnnulla = True Then
                     Return False
-                ElseIf RX_Valik.Contains(Convert.ToChar(STM_NAK)) Then
+                ElseIf Not RX_Valik.Contains(Convert.ToChar(STM_ACK)) Then
                     If (Terminale.Microprocessore.Contains("ARM,SERIES_100")) And (Contatore <= 19) And (id > 5) Then
                         Contatore = Contatore + 1
                         GoTo Send_Again
@@ -788,7 +794,7 @@ Send_Again:
         RX_Valik = AttesaRS232Stringa(Convert.ToChar(STM_ACK), True, TimeOutTx)
         If FlgAnnulla = True Then
             Return False
-        ElseIf RX_Valik.Contains(Convert.ToChar(STM_NAK)) Then
+        ElseIf Not RX_Valik.Contains(Convert.ToChar(STM_ACK)) Then
             If (Terminale.Microprocessore.Contains("ARM,SERIES_100")) And (Cnt_Loop1 <= 19) And (id > 5) Then
                 Cnt_Loop1 = Cnt_Loop1 + 1
                 GoTo Send_Again
@@ -834,7 +840,7 @@ Send_Again:
         RX_Valik = AttesaRS232Stringa(Convert.ToChar(STM_ACK), True, TimeOutTx)
         If FlgAnnulla = True Then
             Return False
-        ElseIf RX_Valik.Contains(Convert.ToChar(STM_NAK)) Then
+        ElseIf Not RX_Valik.Contains(Convert.ToChar(STM_ACK)) Then
             If (Terminale.Microprocessore.Contains("ARM,SERIES_100")) And (Cnt_Loop1 <= 19) And (id > 5) Then
                 Cnt_Loop1 = Cnt_Loop1 + 1
                 GoTo Send_Again
