@@ -242,9 +242,9 @@ Partial Public Class frmTrasmetti
                 If FlgPageCan Then 'rev.5.10.2 Accorpamento invio file System con pagine HTML
                     ' The checksum is computed over "00" plus the line, without STX and ETX.
                     sTmp = Convert.ToChar(2) & "00" & FileLine & CalcolaCheck("00" & FileLine) & Convert.ToChar(3)
-                    ' Only an ACK on tries 0 to 2 counts as success. After the loop, j is 3 if the
+                    ' An ACK on any of the four tries counts as success. After the loop, j is 3 if the
                     ' ACK came on the fourth try and 4 if none came, and the check below treats
-                    ' both as failure.
+                    ' only 4 as failure.
                     For j = 0 To 3
                         If Not (WriteRemoteCommand(LabelStato, 0, False, 3000)) Then
                             Return
@@ -263,7 +263,7 @@ Partial Public Class frmTrasmetti
                             Exit For
                         End If
                     Next j
-                    If j >= 3 Then
+                    If j > 3 Then
                         If FlgAnnulla Then
                             Throw New ApplicationException(ResourcesLang(316)) 'ANNULLATO
                         End If
@@ -360,7 +360,7 @@ Partial Public Class frmTrasmetti
                         Next j
                         ' The retry rule matches the pages loop, but a failure here is reported
                         ' with resource 405 instead of 413.
-                        If j >= 3 Then
+                        If j > 3 Then
                             If FlgAnnulla Then
                                 Throw New ApplicationException(ResourcesLang(316)) 'ANNULLATO
                             End If
