@@ -192,10 +192,10 @@ Public Class frmUdpClient
         Finally
             ' This runs even after an error. Each correction re-raises TextChanged, which
             ' recomputes the limits.
-            If Convert.ToInt64(KryptonTextBox.Text) < MinValueText Then
+            Dim ValoreText As Long
+            If Not Long.TryParse(KryptonTextBox.Text, ValoreText) OrElse ValoreText < MinValueText Then
                 KryptonTextBox.Text = MinValueText.ToString
-            End If
-            If Convert.ToInt64(KryptonTextBox.Text) > MaxValueText Then
+            ElseIf ValoreText > MaxValueText Then
                 KryptonTextBox.Text = MaxValueText.ToString
             End If
         End Try
