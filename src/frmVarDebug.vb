@@ -383,7 +383,7 @@ Public Class frmVarDebug
 
     Private Sub Controls_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim TxtBox As KryptonTextBox, OLD_Text As String = String.Empty
-        Dim ContMassimo As Long, ContMinimo As Long
+        Dim ContMassimo As Long, ContMinimo As Long, Valore As Long
 
         TxtBox = DirectCast(sender, KryptonTextBox)
         OLD_Text = TxtBox.Text
@@ -423,11 +423,11 @@ Public Class frmVarDebug
             ' After an error the limit is 0, so Finally forces any numeric text to "0".
             ContMassimo = 0 : MessageBox.Show(ex.Message, ResourcesLang(112), MessageBoxButtons.OK, MessageBoxIcon.Error)
         Finally
-            If IsNumeric(OLD_Text) Then
+            If Long.TryParse(OLD_Text, Valore) Then
                 ' Setting Text here raises TextChanged again. That second pass finds the value in
                 ' range and leaves it.
-                If Convert.ToInt64(OLD_Text) < ContMinimo Then TxtBox.Text = ContMinimo.ToString.PadLeft(2, "0"c)
-                If Convert.ToInt64(OLD_Text) > ContMassimo Then TxtBox.Text = ContMassimo.ToString
+                If Valore < ContMinimo Then TxtBox.Text = ContMinimo.ToString.PadLeft(2, "0"c)
+                If Valore > ContMassimo Then TxtBox.Text = ContMassimo.ToString
             End If
         End Try
     End Sub
