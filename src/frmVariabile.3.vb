@@ -82,8 +82,8 @@ Partial Public Class frmVariabile
                                 ' the sign in front, e.g. "1F" with minus selected becomes "-31";
                                 ' Minimo and Massimo are therefore always decimal text, which
                                 ' CaricaVariabile relies on.
-                                .Minimo = If(dudMinimo.SelectedIndex = 1, "-", String.Empty) & Convert.ToInt32(txtMinimo.Text, 16).ToString
-                                .Massimo = If(dudMassimo.SelectedIndex = 1, "-", String.Empty) & Convert.ToInt32(txtMassimo.Text, 16).ToString
+                                .Minimo = If(dudMinimo.SelectedIndex = 1, "-", String.Empty) & Convert.ToInt64(txtMinimo.Text, 16).ToString
+                                .Massimo = If(dudMassimo.SelectedIndex = 1, "-", String.Empty) & Convert.ToInt64(txtMassimo.Text, 16).ToString
                             End If
                         End If
 
@@ -97,8 +97,8 @@ Partial Public Class frmVariabile
                                 .Minimo = txtMinimo.Text
                                 .Massimo = txtMassimo.Text
                             Else
-                                .Minimo = Convert.ToInt32(txtMinimo.Text, 16).ToString
-                                .Massimo = Convert.ToInt32(txtMassimo.Text, 16).ToString
+                                .Minimo = Convert.ToInt64(txtMinimo.Text, 16).ToString
+                                .Massimo = Convert.ToInt64(txtMassimo.Text, 16).ToString
                             End If
                         End If
 
