@@ -132,7 +132,7 @@ Partial Public Class frmVariabile
         ' rbHEX is checked. Every other numeric box takes digits and editing keys only.
         If rbHEX.Checked And (txtFiltrato.Name = "txtMinimo" Or txtFiltrato.Name = "txtMassimo") Then
             If (e.KeyCode >= Keys.A AndAlso e.KeyCode <= Keys.F) OrElse
-                    ((e.KeyCode >= Keys.D0) AndAlso (e.KeyCode <= Keys.D9)) OrElse
+                    ((e.KeyCode >= Keys.D0) AndAlso (e.KeyCode <= Keys.D9) AndAlso Not e.Shift) OrElse
                     ((e.KeyCode >= Keys.NumPad0) AndAlso (e.KeyCode <= Keys.NumPad9)) OrElse
                     e.KeyCode = Keys.Back OrElse e.KeyCode = Keys.Delete OrElse
                     e.KeyCode = Keys.Home OrElse e.KeyCode = Keys.End OrElse
@@ -141,7 +141,7 @@ Partial Public Class frmVariabile
                 e.SuppressKeyPress = True
             End If
         Else
-            If ((e.KeyCode >= Keys.D0) AndAlso (e.KeyCode <= Keys.D9)) OrElse
+            If ((e.KeyCode >= Keys.D0) AndAlso (e.KeyCode <= Keys.D9) AndAlso Not e.Shift) OrElse
                     ((e.KeyCode >= Keys.NumPad0) AndAlso (e.KeyCode <= Keys.NumPad9)) OrElse
                     e.KeyCode = Keys.Back OrElse e.KeyCode = Keys.Delete OrElse
                     e.KeyCode = Keys.Home OrElse e.KeyCode = Keys.End OrElse
