@@ -207,8 +207,8 @@ Partial Public Class frmVariabile
             ' Kept upper case so the lookup in txtSimbolico_TextChanged finds it.
             IdSimbolico(IdOperandi(TestoIDOP)) = ElencoOperandi(IdOperandi(TestoIDOP)).Simbolico.ToUpper
             FlgChangeSimb = True
-            If IdOperandi.ContainsKey(cmbIndirizzoVar.Text + Separatore + txtIndirizzoVar.Text) Then _
-                txtSimbolico.Text = ElencoOperandi(IdOperandi(cmbIndirizzoVar.Text + Separatore + txtIndirizzoVar.Text)).Simbolico
+            If IdOperandi.ContainsKey(cmbIndirizzoVar.Text + Separatore + txtIndirizzoVar.Text.PadLeft(2, "0"c)) Then _
+                txtSimbolico.Text = ElencoOperandi(IdOperandi(cmbIndirizzoVar.Text + Separatore + txtIndirizzoVar.Text.PadLeft(2, "0"c))).Simbolico
             MessageBox.Show(ResourcesLang(353), "OK", MessageBoxButtons.OK, MessageBoxIcon.Information) 'messaggio utente
         End If
     End Sub
