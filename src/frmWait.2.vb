@@ -148,7 +148,7 @@ Partial Public Class frmWait
                                 Tmp = Nothing
                             End If
                         Case 2, 3 'Controllo COM2
-                            If Terminale.Seriali.Contains("COM_2") = True Then
+                            If Terminale.Seriali.Contains("COM_2") = True And nStep = 2 Then
                                 If Addr1 >= 48 Then
                                     Tmp &= Tmp1
                                 End If
@@ -1048,7 +1048,7 @@ Partial Public Class frmWait
                                     ' after the last entry, where the touch count is read
                                     ' directly. Two keys and one F-key move it by 30 + 2 * 14 =
                                     ' 58.
-                                    idTmp += 30 + (((nPulsanti + nPulsanti1) - 1) * 14)
+                                    idTmp += 30 + (((nPulsanti + nPulsanti1) - iMacro) * 14)
 
                                     nPulsTouch = Convert.ToInt32(Tmp.Substring(idTmp, 2), 16) 'Numero Touch Screen
 
@@ -1071,9 +1071,9 @@ Partial Public Class frmWait
 
                                         PaginaGraph(n_Pag).Oggetto.Add(New StrutturaOggetto)
                                         For nLng = 1 To nLingue
-                                            PaginaGraph(n_Pag).Oggetto(nT).KeyTouch.Add(New StrutturaPulsanteTouch)
+                                            PaginaGraph(n_Pag).Oggetto(nT + nFTouch - 1).KeyTouch.Add(New StrutturaPulsanteTouch)
                                         Next
-                                        With PaginaGraph(n_Pag).Oggetto(nT + nFTouch)
+                                        With PaginaGraph(n_Pag).Oggetto(nT + nFTouch - 1)
                                             .IdObj = Convert.ToInt32(Tmp.Substring(idTmp + 0, 2), 16) 'Numero Oggetto
                                             'IDKEY = 128 --> KeyPad
                                             TmpConta = Convert.ToInt32(Tmp.Substring(idTmp + 2, 2), 16) 'Tipo Cursore
@@ -1084,9 +1084,9 @@ Partial Public Class frmWait
                                             ' to 4.
                                             If TmpConta > 128 Then
                                                 TmpConta -= 128
-                                                PaginaGraph(n_Pag).Oggetto(nT).KeyTouch(0).IdKey = 1
+                                                PaginaGraph(n_Pag).Oggetto(nT + nFTouch - 1).KeyTouch(0).IdKey = 1
                                             Else
-                                                PaginaGraph(n_Pag).Oggetto(nT).KeyTouch(0).IdKey = 0
+                                                PaginaGraph(n_Pag).Oggetto(nT + nFTouch - 1).KeyTouch(0).IdKey = 0
                                             End If
                                             Select Case CostanteKernelDaValore(TmpConta, "graphic")
                                                 Case "ROUNDKEY"
@@ -1117,7 +1117,7 @@ Partial Public Class frmWait
                                             .Modo = "DRAW"
                                         End With
 
-                                        With PaginaGraph(n_Pag).Oggetto(nT).KeyTouch(0)
+                                        With PaginaGraph(n_Pag).Oggetto(nT + nFTouch - 1).KeyTouch(0)
                                             ' The record carries two action sets, index 0 at
                                             ' offsets 20 to 33 and index 1 at offsets 34 to 47.
                                             ' Each set is macro, COM, PLC, a 2-byte page and a
@@ -1126,12 +1126,12 @@ Partial Public Class frmWait
                                             .PaginaDATA(0) = Convert.ToInt32(Tmp.Substring(idTmp + 26, 4), 16).ToString
                                             '2A 04 0C 01 0B 08 00 00 00 00 00 00 00 00 00 00 00 00 00 00 02 80 00 01 00 
                                             .ValoreBit(0) = Convert.ToInt32(Tmp.Substring(idTmp + 30, 4), 16).ToString
-                                            .PortaCOM(0) = "COM_" & (Convert.ToInt32(Tmp.Substring(idTmp + 22, 2)) - 1) ' FF 
+                                            .PortaCOM(0) = "COM_" & (Convert.ToInt32(Tmp.Substring(idTmp + 22, 2), 16) - 1) ' FF 
                                             .IndPLC(0) = Convert.ToInt32(Tmp.Substring(idTmp + 24, 2), 16).ToString ' FF 
                                             .Macro(1) = CostanteKernelDaValore(Tmp.Substring(idTmp + 34, 2), "Macro") '0E 
                                             .PaginaDATA(1) = Convert.ToInt32(Tmp.Substring(idTmp + 40, 4), 16).ToString
                                             .ValoreBit(1) = Convert.ToInt32(Tmp.Substring(idTmp + 44, 4), 16).ToString
-                                            .PortaCOM(1) = "COM_" & (Convert.ToInt32(Tmp.Substring(idTmp + 36, 2)) - 1) ' FF 
+                                            .PortaCOM(1) = "COM_" & (Convert.ToInt32(Tmp.Substring(idTmp + 36, 2), 16) - 1) ' FF 
                                             .IndPLC(1) = Convert.ToInt32(Tmp.Substring(idTmp + 38, 2), 16).ToString ' FF 
 
                                         End With
@@ -1140,8 +1140,8 @@ Partial Public Class frmWait
                                         ' texts, one group per language. Each group is a 1-byte
                                         ' count and text objects encoded like the page texts. Any
                                         ' other touch record is skipped as 48 hex chars.
-                                        If PaginaGraph(n_Pag).Oggetto(nT).IdVar = 0 Then
-                                            PaginaGraph(n_Pag).Oggetto(nT + nFTouch).Testo(0).Testo = String.Empty
+                                        If PaginaGraph(n_Pag).Oggetto(nT + nFTouch - 1).IdVar = 0 Then
+                                            PaginaGraph(n_Pag).Oggetto(nT + nFTouch - 1).Testo(0).Testo = String.Empty
 
                                             'Riposiziona il puntatore
                                             idTmp += 40
@@ -1158,13 +1158,14 @@ Partial Public Class frmWait
 
                                             For n_Lng As Integer = 1 To nLingue
                                                 nTesti = Convert.ToInt32(Tmp.Substring(idTmp, 2), 16)
-                                                If nTesti = 0 Then PaginaGraph(n_Pag).Oggetto(nT).KeyTouch(0).TextTouch.Clear()
+                                                If nTesti = 0 Then PaginaGraph(n_Pag).Oggetto(nT + nFTouch - 1).KeyTouch(0).TextTouch.Clear()
 
                                                 For xTxt As Integer = 0 To nTesti - 1
-                                                    PaginaGraph(n_Pag).Oggetto(nT).KeyTouch(0).TextTouch.Add(New StrutturaTestoKeyTouch)
-                                                    With PaginaGraph(n_Pag).Oggetto(nT).KeyTouch(0)
+                                                    PaginaGraph(n_Pag).Oggetto(nT + nFTouch - 1).KeyTouch(0).TextTouch.Add(New StrutturaTestoKeyTouch)
+                                                    With PaginaGraph(n_Pag).Oggetto(nT + nFTouch - 1).KeyTouch(0)
                                                         .TextTouch(xTxt).X = Convert.ToInt32(Tmp.Substring(idTmp + 2, 2), 16)
                                                         .TextTouch(xTxt).Y = Convert.ToInt32(Tmp.Substring(idTmp + 4, 2), 16)
+                                                        .TextTouch(xTxt).DimCarattere = CostanteKernelDaValore(Tmp.Substring(idTmp + 6, 2), "DimArea")
                                                         If .TextTouch(xTxt).DimCarattere = "NORM" Then .TextTouch(xTxt).DimCarattere = "D11"
                                                         .TextTouch(xTxt).Modo = CostanteKernelDaValore(Tmp.Substring(idTmp + 8, 2), "Mode")
                                                         Dim TmpTesto As String = String.Empty
@@ -1227,6 +1228,13 @@ Partial Public Class frmWait
                                             VarDim = (DimArea And VARS_TACHI_2)
                                             IndVarInt = (DimArea And &HF)
 
+                                            While ElencoVariabili.Count <= TmpMappa
+                                                ElencoVariabili.Add(New StrutturaVariabile)
+                                                ElencoVariabili(ElencoVariabili.Count - 1).Nome = "VAR_" & (ElencoVariabili.Count - 1).ToString.PadLeft(3, "0")
+                                                For Langs As Integer = 0 To Lingue.Count - 1
+                                                    ElencoVariabili(ElencoVariabili.Count - 1).LingueStr.Add(New StrutturaVarStr)
+                                                Next
+                                            End While
                                             With ElencoVariabili(TmpMappa)
                                                 .IdVar = VarAddress
                                                 ' Object forms keep the whole DecDig byte as their
@@ -1444,6 +1452,7 @@ Partial Public Class frmWait
                                                         If ConSegno > 0 Then TestoVar &= "+"
                                                         TestoVar &= StrDup(CInt(ElencoVariabili(TmpMappa).CifreIntere), "V")
                                                         If CInt(ElencoVariabili(TmpMappa).CifreDecimali) > 0 Then TestoVar = TestoVar & "." & StrDup(CInt(ElencoVariabili(TmpMappa).CifreDecimali), "V")
+                                                        .Testo(n_Lng - 1).Testo = TestoVar
                                                     End With
                                                 Next
                                             End If
@@ -1458,7 +1467,7 @@ Partial Public Class frmWait
                                 Dim AddAllarmi(nAllarmi) As Integer
 
                                 For n_Alrm As Integer = 0 To nAllarmi - 1
-                                    AddAllarmi(n_Alrm) = Convert.ToInt32(Tmp.Substring(All_List * 2 + ((n_Alrm - 0) * 8) + 1, 8), 16) - DeltaDec ' da 0 a xx
+                                    AddAllarmi(n_Alrm) = Convert.ToInt32(Tmp.Substring(All_List * 2 + ((n_Alrm - 0) * 8) + 0, 8), 16) - DeltaDec ' da 0 a xx
                                     AllarmeGraph(n_Alrm).NomeAllarme = "Alr " & n_Alrm.ToString
 
                                     '###----------------------------------------###
@@ -1469,7 +1478,7 @@ Partial Public Class frmWait
                                     nTesti = Convert.ToInt32(Tmp.Substring(idTmp, 2), 16) 'Numero Oggetti di Testo
 
                                     For n_Lng As Integer = 0 To nLingue - 1
-                                        If n_Lng > 1 Then idTmp += 2 'Sele la seconda volta
+                                        If n_Lng > 0 Then idTmp += 2 'Sele la seconda volta
                                         For n_Txt As Integer = 0 To nTesti - 1
                                             AllarmeGraph(n_Alrm).Oggetto.Add(New StrutturaOggetto)
                                             Dim TmpTesto As String = String.Empty
@@ -1501,7 +1510,7 @@ Partial Public Class frmWait
 
                                     idTmp += 2 'Lunghezza Tasti
 
-                                    nFunz = Convert.ToInt32(Tmp.Substring(idTmp, 4))
+                                    nFunz = Convert.ToInt32(Tmp.Substring(idTmp, 4), 16)
                                     For n_Txt As Integer = 0 To nFunz - 1
                                         AllarmeGraph(n_Alrm).Oggetto.Add(New StrutturaOggetto)
                                         With AllarmeGraph(n_Alrm).Oggetto(n_Txt + SaveFunz)
@@ -1584,7 +1593,7 @@ Partial Public Class frmWait
                                         ' image only when its IdVar is 1.
                                         Select Case PaginaGraph(n_Pag).Oggetto(n).Tipo - 12
                                             Case 0
-                                                With AllarmeGraph(n_Pag).Oggetto(n)
+                                                With PaginaGraph(n_Pag).Oggetto(n)
                                                     idTmp = 0
                                                     idCellaVar += 1 ' Identificativo delle immagini che compongono le pagine
                                                     AddPointer = 6 : NByte = 2
