@@ -183,7 +183,7 @@ Partial Public Class frmWait
         Next
         Riga = MappaBin
 
-        LungRiga = Riga.Length
+        LungRiga = Len(Riga)
 
         Return Riga
 
@@ -247,8 +247,8 @@ Partial Public Class frmWait
     Public Function TrovaIndirizzoStringa(ByVal MyStr As String) As Double
 
         Dim Lung As Integer
-        If MyStr.Substring(1, 2) = "1" Then
-            Lung = 5
+        If MyStr.Substring(1, 1) = "1" Then
+            Lung = 4
         Else
             Lung = 6
         End If
@@ -274,8 +274,8 @@ Partial Public Class frmWait
         ' the address digits and the two checksum digits. For "S208010000" + "0A0B0C0D" + checksum
         ' with k=6, that gives 16 - 6 - 2 = 8 characters.
         Lung = Convert.ToInt32(MyStr.Substring(2, 2), VARS_INT) * 2
-        If MyStr.Substring(1, 2) = "1" Then
-            k = 5
+        If MyStr.Substring(1, 1) = "1" Then
+            k = 4
         Else
             k = 6
         End If
@@ -291,6 +291,7 @@ Partial Public Class frmWait
         ' Flags are reset to defaults first, so only the bits set in this value turn features on.
         Terminale.MultiPort = False
         Terminale.MultiPlc = False
+        Terminale.Pipeline = False
         Terminale.Beeper = False
         Terminale.BeepAlarm = False
         Terminale.BeepEEprom = False
