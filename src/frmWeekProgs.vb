@@ -221,6 +221,7 @@ Public Class frmWeekProgs
 
         Try
 
+            SaveWeekProg()
             'chiede conferma per la trasmissione
             If MessageBox.Show(ResourcesLang(1181), ResourcesLang(1179), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
 
