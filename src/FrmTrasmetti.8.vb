@@ -97,7 +97,7 @@ Partial Public Class frmTrasmetti
 
 
             If Variabili_Costanti.FlgAnnulla = True Then Return False
-            If RetStr.Contains(Convert.ToChar(STM_NAK)) Then
+            If Not RetStr.Contains(Convert.ToChar(STM_ACK)) Then
                 If Variabili_Costanti.Terminale.Microprocessore.Contains("ARM,SERIES_100") And Retry <= 19 And id > 5 Then
                     Retry += 1
                     GoTo Continua
@@ -136,7 +136,7 @@ Partial Public Class frmTrasmetti
 
             RetStr = AttesaRS232Stringa(Convert.ToChar(STM_ACK), True, TimeOutTx)
             If Variabili_Costanti.FlgAnnulla = True Then Return False
-            If RetStr.Contains(Convert.ToChar(STM_NAK)) Then
+            If Not RetStr.Contains(Convert.ToChar(STM_ACK)) Then
 
                 If Variabili_Costanti.Terminale.Microprocessore.Contains("ARM,SERIES_100") And Retry <= 19 And id > 5 Then
 
@@ -211,7 +211,7 @@ Continua:
 
             RetStr = AttesaRS232Stringa(Convert.ToChar(STM_ACK), True, TimeOutTx)
             If Variabili_Costanti.FlgAnnulla = True Then Return False
-            If RetStr.Contains(Convert.ToChar(STM_NAK)) Then
+            If Not RetStr.Contains(Convert.ToChar(STM_ACK)) Then
 
                 If Variabili_Costanti.Terminale.Microprocessore.Contains("ARM,SERIES_100") And Retry <= 19 And id > 5 Then
 
@@ -249,7 +249,7 @@ Continua:
 
             RetStr = AttesaRS232Stringa(Convert.ToChar(STM_ACK), True, TimeOutTx)
             If Variabili_Costanti.FlgAnnulla = True Then Return False
-            If RetStr.Contains(Convert.ToChar(STM_NAK)) Then
+            If Not RetStr.Contains(Convert.ToChar(STM_ACK)) Then
 
                 If Variabili_Costanti.Terminale.Microprocessore.Contains("ARM,SERIES_100") And Retry <= 19 And id > 5 Then
 
