@@ -51,7 +51,8 @@ Partial Public Class MDIMain
                     ListGraphItem.Add(CurrentLabel)
                 Next
 
-                ' The bitmap stays on as the panel background, so only the Graphics is disposed.
+                ' The bitmap stays on as the panel background, so only the Graphics is disposed;
+                ' the previous background bitmap is released once replaced.
                 Dim bm As New Bitmap(DisplayPagine.Width, DisplayPagine.Height)
                 Dim gx As Graphics = Graphics.FromImage(bm)
 
@@ -63,7 +64,9 @@ Partial Public Class MDIMain
                 Next
 
                 DisplayPagine.BackColor = My.Settings.BackAllarmi
+                Dim OldImage As Image = DisplayPagine.BackgroundImage
                 DisplayPagine.BackgroundImage = bm
+                If OldImage IsNot Nothing Then OldImage.Dispose()
 
                 gx.Dispose()
 
