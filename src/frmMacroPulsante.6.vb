@@ -317,9 +317,9 @@ Partial Public Class frmMacroPulsante
             Exit Sub 'Gestione visibilita dei controlli 
         End If
 
-        ' Only a Delta of exactly -120 scrolls down, and any other value scrolls up. Each step is
+        ' Any negative Delta scrolls down, and any other value scrolls up. Each step is
         ' Terminale.Zoom, clamped to the scrollbar's range.
-        If e.Delta = -120 Then
+        If e.Delta < 0 Then
             If VScrollBarKey.Value < (VScrollBarKey.Maximum - Zoom) Then
                 VScrollBarKey.Value += Zoom
             Else
