@@ -138,7 +138,7 @@ Partial Public Class frmOpzioniProgetto
         ' stops at the first refusal, when the list is full or the name is left empty.
         For i As Integer = 0 To (CInt(Risposta) - 1)
             If Not EseguiAggiungiVariabileEsterna(i, -1) Then
-                Exit Sub
+                Exit For
             End If
         Next
         SelectThisVarExt(VariabiliEsterne.Count - 1)
@@ -150,6 +150,7 @@ Partial Public Class frmOpzioniProgetto
         ' FlgOnLoad stays True while the selection is changed in code and the variable's data is
         ' reloaded.
         FlgOnLoad = True
+        dgvVariabiliEsterne.CurrentCell = dgvVariabiliEsterne(0, IdToSelect)
         dgvVariabiliEsterne.Rows(IdToSelect).Selected = True
         dgvVariabiliEsterne(0, IdToSelect).Selected = True
         dgvVariabiliEsterne.FirstDisplayedScrollingRowIndex = IdToSelect

@@ -104,6 +104,7 @@ Partial Public Class frmOpzioniProgetto
         ' Selecting rows here raises SelectionChanged; with FlgOnLoad set, that handler neither
         ' saves nor reloads, so the load is done explicitly below.
         FlgOnLoad = True
+        dgvVarConfCAN.CurrentCell = dgvVarConfCAN.Item(0, IdToSelect)
         dgvVarConfCAN.Rows(IdToSelect).Selected = True
         dgvVarConfCAN.Item(0, IdToSelect).Selected = True
         dgvVarConfCAN.FirstDisplayedScrollingRowIndex = IdToSelect
@@ -440,6 +441,7 @@ Partial Public Class frmOpzioniProgetto
         ' Same FlgOnLoad pattern as SelectThisVarConfig, so SelectionChanged does not save or
         ' reload.
         FlgOnLoad = True
+        dgvNodi.CurrentCell = dgvNodi.Item(0, NodiCAN.Count - 1)
         dgvNodi.Rows(NodiCAN.Count - 1).Selected = True
         dgvNodi.Item(0, NodiCAN.Count - 1).Selected = True
         dgvNodi.FirstDisplayedScrollingRowIndex = NodiCAN.Count - 1
