@@ -191,7 +191,8 @@ Public Class frmSPWConfig
             LngValMassimo = 0
             MessageBox.Show(EX.Message, ResourcesLang(112), MessageBoxButtons.OK, MessageBoxIcon.Error)
         Finally
-            If IsNumeric(StrApoggio) Then
+            Dim Valore As Long
+            If Long.TryParse(StrApoggio, Valore) Then
                 If Convert.ToInt64(StrApoggio) < LngValMinimo Then
                     Ctrl.Text = LngValMinimo.ToString.PadLeft(2, "0"c)
                 End If

@@ -190,7 +190,8 @@ Public Class frmWiFiConfig
         Finally
             ' The check uses NuovoValore, captured before the empty-to-"0" step. Values that are
             ' not numeric, such as pasted text, are not clamped here.
-            If IsNumeric(NuovoValore) Then
+            Dim Valore As Long
+            If Long.TryParse(NuovoValore, Valore) Then
                 If Convert.ToInt64(NuovoValore) < ValMin Then MyText.Text = ValMin.ToString
                 If Convert.ToInt64(NuovoValore) > ValMax Then MyText.Text = ValMax.ToString
             End If
