@@ -157,7 +157,7 @@ Partial Public Class frmVariabile
     ''' </summary>
     Private Sub Controls_TextChanged(ByVal sender As Object, ByVal e As EventArgs)
         Dim maxvalue As Long
-        Dim minvalue As Long
+        Dim minvalue As Long, Valore As Long
         Dim txt As KryptonTextBox = CType(sender, KryptonTextBox)
         Dim testo As String = txt.Text
         ' While FlgLoad is set, loaded values are shown as they are, with no padding to "0" and no
@@ -265,11 +265,11 @@ Partial Public Class frmVariabile
         Finally
             ' Finally runs even after an exception. The low check and the high check are
             ' independent, and both test testo, not the text that may already have been replaced.
-            If IsNumeric(testo) Then
-                If Convert.ToInt64(testo) < minvalue Then
+            If Long.TryParse(testo, Valore) Then
+                If Valore < minvalue Then
                     txt.Text = minvalue.ToString()
                 End If
-                If Convert.ToInt64(testo) > maxvalue Then
+                If Valore > maxvalue Then
                     ' Setting Text re-raises TextChanged, but the new text is already within
                     ' range, so the nested call leaves it as it is. In hex mode the limit is then
                     ' written in base 16, e.g. 32767 becomes "7FFF".
