@@ -24,43 +24,43 @@ Partial Public Class frmWait
                     Case 16384 : Str = "STOP"
                     Case 8192
                         ' Only on this model do bits 128 to 8192 name different keys.
-                        If Variabili_Costanti.Terminale.Nome = "Model=GTK_240" Then
+                        If Variabili_Costanti.Terminale.Nome = "GTK_240" Then
                             Str = "START"
                         Else
                             Str = "FRD"
                         End If
                     Case 4096
-                        If Variabili_Costanti.Terminale.Nome = "Model=GTK_240" Then
+                        If Variabili_Costanti.Terminale.Nome = "GTK_240" Then
                             Str = "MODE"
                         Else
                             Str = "FLU"
                         End If
                     Case 2048
-                        If Variabili_Costanti.Terminale.Nome = "Model=GTK_240" Then
+                        If Variabili_Costanti.Terminale.Nome = "GTK_240" Then
                             Str = "MAN"
                         Else
                             Str = "."
                         End If
                     Case 1024
-                        If Variabili_Costanti.Terminale.Nome = "Model=GTK_240" Then
+                        If Variabili_Costanti.Terminale.Nome = "GTK_240" Then
                             Str = "SETUP"
                         Else
                             Str = "+-"
                         End If
                     Case 512
-                        If Variabili_Costanti.Terminale.Nome = "Model=GTK_240" Then
+                        If Variabili_Costanti.Terminale.Nome = "GTK_240" Then
                             Str = "SAVE"
                         Else
                             Str = "K"
                         End If
                     Case 256
-                        If Variabili_Costanti.Terminale.Nome = "Model=GTK_240" Then
+                        If Variabili_Costanti.Terminale.Nome = "GTK_240" Then
                             Str = "EDIT"
                         Else
                             Str = "PRG"
                         End If
                     Case 128
-                        If Variabili_Costanti.Terminale.Nome = "Model=GTK_240" Then
+                        If Variabili_Costanti.Terminale.Nome = "GTK_240" Then
                             Str = "SHIFT"
                         Else
                             Str = "INF"
