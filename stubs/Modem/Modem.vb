@@ -2,8 +2,8 @@ Option Compare Binary
 ' Stand-in for a modem (Hayes commands, Telit script commands) on the pty that start.sh links as COM<n>: the program's
 ' bytes come in on stdin, the modem's go out on stdout. ATD<number> calls the terminal stand-in (TCP 127.0.0.1:<port>,
 ' the only argument) and relays bytes both ways until the +++ escape / ATH / the terminal hanging up.
-' Result codes of the basic commands are lowercase ("ok", "connect": SerRem.vb waits for them with a case-sensitive
-' Contains), those of the '#' script commands uppercase ("OK", ">>>": SerRem.vb WaitModemStartReg/AttesaRispostaModem).
+' Result codes of the basic commands are lowercase ("ok", "connect": SerRem.vb waits for them in either case), those
+' of the '#' script commands uppercase ("OK", ">>>": SerRem.vb WaitModemStartReg/AttesaRispostaModem).
 Imports System.Collections.Concurrent
 Imports System.IO
 Imports System.Net.Sockets

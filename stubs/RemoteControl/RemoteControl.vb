@@ -3,7 +3,7 @@
 
 Module RemoteControl
     Sub Main(Args As String())
-        ' The caller passes the file name unquoted, so a path with spaces arrives in pieces.
+        ' The caller quotes the file name; joining the pieces also takes a path with spaces passed unquoted.
         Dim Nome As String = String.Join(" ", Args)
         If Not File.Exists(Nome) Then
             MessageBox.Show("Project file not found: " & Nome, "RemoteControl")
