@@ -15,6 +15,8 @@ Public Class Ladder
     Private Shared Indirizzo As String
     ''' <summary>Answer of frmRichiesta/frmGoTo; Conferma: YesNo boxes get Yes; Azione: what the user does in a dialog of its own.</summary>
     Private Shared Risposta As String, Conferma As Boolean, Azione As Action(Of Form)
+    ''' <summary>The contact dialog picks rising edge.</summary>
+    Private Shared Salita As Boolean
     Private Shared FileSub As String = Path.Combine(Path.GetTempPath(), "lp_ladder_" & Guid.NewGuid().ToString("N") & ".sub")
 
     Private Shared Function Tutti(C As Control) As IEnumerable(Of Control)
@@ -40,6 +42,7 @@ Public Class Ladder
                 Dim I = DirectCast(F, LogicPaint.FrmInsertComp)
                 I.TabIndirizzo.SelectedTab = I.TabPageOther
                 I.txtIndirizzo.Text = Indirizzo
+                If Salita Then I.rbSalita.Checked = True
                 I.btnOK.PerformClick()
             Case TypeOf F Is LogicPaint.frmTimCnt
                 Dim T = DirectCast(F, LogicPaint.frmTimCnt)
@@ -343,6 +346,8 @@ Public Class Ladder
         Assert.Equal("7x9|0,1:1/2/0/INP_00/", R("inserita"))
         Assert.Equal("6x9|0,0:1/2/0/INP_00/", R("cancellata"))
         Assert.Equal("6x12|6x11|0,0:1/2/0/INP_01/", R("righe"))
+        ' a timer placed on the last column adds just one column
+        Assert.Equal("7x11", R("timer"))
     End Sub
 
     Public Shared Sub ScenarioColonneRighe()
@@ -361,6 +366,8 @@ Public Class Ladder
                                Dim Dopo = Dim_()
                                M.tsmDelRowLadder.PerformClick()
                                Programma.Ris("righe", Dopo & "|" & Dim_() & "|" & Celle(IdNet))
+                               Metti(M.tsbTimer, 2, Network(IdNet).Dimensione_X - 1)
+                               Programma.Ris("timer", Dim_())
                            End Sub)
     End Sub
 
@@ -401,7 +408,7 @@ Public Class Ladder
     End Sub
 
     ''' <summary>Job 31: the network manager inserts a network before Net.0, renames it, moves it down, appends one and
-    ''' deletes the selected one.</summary>
+    ''' deletes the selected one; Delete on the root and Move down on the networks folder change nothing.</summary>
     <Fact>
     Public Sub GestoreDelleReti()
         Dim R = Programma.Esegui(AddressOf ScenarioGestore)
@@ -414,6 +421,10 @@ Public Class Ladder
         Azione = Sub(F)
                      Dim G = DirectCast(F, LogicPaint.frmGestioneNetwork)
                      Dim Nodo = Function(i As Integer) G.TreeNetwork.Nodes(0).Nodes(0).Nodes(i)
+                     G.TreeNetwork.SelectedNode = G.TreeNetwork.Nodes(0)
+                     G.tsbElimina.PerformClick()
+                     G.TreeNetwork.SelectedNode = G.TreeNetwork.Nodes(0).Nodes(0)
+                     G.tsbSpostaGiu.PerformClick()
                      G.TreeNetwork.SelectedNode = Nodo(0)
                      G.tsbInserisci.PerformClick()
                      G.tsbRinomina.PerformClick()
@@ -562,12 +573,13 @@ Public Class Ladder
     ' ---- rules the jobs rest on ----
 
     ''' <summary>Compiler patterns: contacts in series give AND, a branch closed by a vertical bar gives OR, a closed
-    ''' contact LD_NOT.</summary>
+    ''' contact LD_NOT, a rising-edge contact after it RISE and AND_LD.</summary>
     <Fact>
     Public Sub CompilatoreSerieParalleloNegato()
         Dim R = Programma.Esegui(AddressOf ScenarioSchemi)
         Assert.Equal("LD INP_00;AND INP_01;OR INP_02;OUT OUT_00", R("schema"))
         Assert.Equal("LD_NOT INP_00;OUT OUT_00", R("negato"))
+        Assert.Equal("LD_NOT INP_00;RISE INP_01;AND_LD;OUT OUT_00", R("fronte"))
     End Sub
 
     Public Shared Sub ScenarioSchemi()
@@ -590,6 +602,11 @@ Public Class Ladder
                                M.tsbCursore.PerformClick()
                                LogicPaint.CompilaLadder.CompilazioneLadder(False)
                                Programma.Ris("negato", Istruzioni().Split(";"c).TakeWhile(Function(i) i <> "END").Aggregate(Function(a, b) a & ";" & b))
+                               Metti(M.tsbElimina, 0, 1)
+                               Salita = True : Metti(M.tsbContAperto, 0, 1, "INP.01") : Salita = False
+                               M.tsbCursore.PerformClick()
+                               LogicPaint.CompilaLadder.CompilazioneLadder(False)
+                               Programma.Ris("fronte", Istruzioni().Split(";"c).TakeWhile(Function(i) i <> "END").Aggregate(Function(a, b) a & ";" & b))
                            End Sub)
     End Sub
 End Class
