@@ -157,11 +157,12 @@ Public Class Collegamento
     End Sub
 
     ''' <summary>Debug online over TCP: the panel shows a register written to the stand-in, and a value written from the
-    ''' panel's write cell lands in the stand-in's register.</summary>
+    ''' panel's write cell lands in the stand-in's register; INT_0 shows 8000h and FFFFFFFEh signed, the sign before the zeros.</summary>
     <Fact>
     Public Sub DebugOnline()
         Dim R = ConTerminale(AddressOf ScenarioDebug)
         Assert.Equal("4660", R("letto"))
+        Assert.Equal("-32768|-0000000002", R("interi"))
         Assert.Equal("0141", R("registro"))
     End Sub
 
@@ -177,14 +178,22 @@ Public Class Collegamento
         Programma.Lavoro = Sub()
                                Dim M = LogicPaint.My.MyProject.Forms.MDIMain
                                Dim Riga As Integer = 0, Addr As Integer = 1000
-                               M.btnAggiungiDebug.PerformClick()
+                               M.btnAggiungiDebug.PerformClick() : M.btnAggiungiDebug.PerformClick() : M.btnAggiungiDebug.PerformClick()
                                ElencoDebug(Riga).Indirizzo = "DATA" & Separatore & Addr
+                               ElencoDebug(1).Indirizzo = "DATA" & Separatore & (Addr + 1) : ElencoDebug(1).Tipo = "INT_0"
+                               ElencoDebug(2).Indirizzo = "DATA" & Separatore & (Addr + 2) : ElencoDebug(2).Tipo = "INT_0" : ElencoDebug(2).Dimensione = "LONG_WIDE"
                                LogicPaint.Funzioni_Programma.AggiornaElencoDebug(M.dgvDebugger, Riga)
-                               Chiedi("00D" & Addr.ToString("X4") & "1234" & EOT)
+                               Chiedi("00D" & Addr.ToString("X4") & "1234" & "8000" & "FFFFFFFE" & EOT)
                                M.rbRemoto.Checked = True
                                M.rbDebugON.PerformClick()
                                ' The read loop stores the raw hex before converting it, so the value is taken once.
                                Programma.Ris("letto", If(Attendi(Function() ValueDATA(Riga) = "4660"), "4660", ValueDATA(Riga)))
+                               Dim Interi As String = ""
+                               Attendi(Function()
+                                           Interi = ValueDATA(1) & "|" & ValueDATA(2)
+                                           Return Interi Like "[+-]*|[+-]*"
+                                       End Function)
+                               Programma.Ris("interi", Interi)
                                M.dgvDebugger.GetType().GetMethod("OnCellClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(M.dgvDebugger, {New DataGridViewCellEventArgs(6, Riga)})
                                Attendi(Function() ValueDATA(Riga) = "321")
                                M.rbDebugOFF.PerformClick()
@@ -192,23 +201,28 @@ Public Class Collegamento
                            End Sub
     End Sub
 
-    ''' <summary>Read the EEPROM into a .txt, erase it on the stand-in, write the .txt back: the words come back.</summary>
+    ''' <summary>Read the EEPROM (bytes 0-32) into a .txt, erase it on the stand-in, write bytes 0-16 of the .txt back: the
+    ''' words come back; then write bytes 16-32 back: words 8-15 come back at their own address, words 0-7 stay.</summary>
     <Fact>
     Public Sub EEpromLeggiScrivi()
         Dim R = ConTerminale(AddressOf ScenarioEEprom)
         Assert.Equal("11112222333344445555666677778888", R("prima"))
         Assert.Equal("FFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFF", R("cancellata"))
         Assert.Equal(R("prima"), R("dopo"))
+        Assert.Equal(R("prima") & "|9999AAAABBBBCCCCDDDDEEEE00010002", R("dopo_16"))
     End Sub
 
     Public Shared Sub ScenarioEEprom()
         Progetto("KS_667", False)
         Dim Nome As String = Path.Combine(Path.GetTempPath(), "eeprom_" & Guid.NewGuid().ToString("N") & ".txt")
         File(Nome)
+        ' Read bytes 0-32, write bytes 0-16, write bytes 16-32.
+        Dim Intervalli As New Queue(Of String)({"0 32", "0 16", "16 32"})
         Programma.Gestori.Add(Function(F)
                                   Dim E = TryCast(F, LogicPaint.frmEEprom)
                                   If E Is Nothing Then Return False
-                                  E.cmbWordIniziale.Text = "0" : E.cmbWordFinale.Text = "16"
+                                  Dim Intervallo As String() = Intervalli.Dequeue().Split(" "c)
+                                  E.cmbWordIniziale.Text = Intervallo(0) : E.cmbWordFinale.Text = Intervallo(1)
                                   Dim Visti As Integer = Programma.Visti.Count
                                   E.btnStart.PerformClick()
                                   Attendi(Function() Programma.Visti.Skip(Visti).Any(Function(V) V.Contains(ResourcesLang(353))), 30)
@@ -217,12 +231,15 @@ Public Class Collegamento
                               End Function)
         Programma.Lavoro = Sub()
                                Chiedi("00E0000" & "1111222233334444" & EOT) : Chiedi("00E0004" & "5555666677778888" & EOT)
+                               Chiedi("00E0008" & "9999AAAABBBBCCCCDDDDEEEE00010002" & EOT)
                                Programma.Ris("prima", Chiedi("00e000004") & Chiedi("00e000404"))
                                LogicPaint.My.MyProject.Forms.MDIMain.tsmLeggiEEprom.PerformClick()
-                               Chiedi("00E0000" & StrDup(16, "F") & EOT) : Chiedi("00E0004" & StrDup(16, "F") & EOT)
+                               Chiedi("00E0000" & StrDup(16, "F") & EOT) : Chiedi("00E0004" & StrDup(16, "F") & EOT) : Chiedi("00E0008" & StrDup(32, "F") & EOT)
                                Programma.Ris("cancellata", Chiedi("00e000004") & Chiedi("00e000404"))
                                LogicPaint.My.MyProject.Forms.MDIMain.tsmScriviEEprom.PerformClick()
                                Programma.Ris("dopo", Chiedi("00e000004") & Chiedi("00e000404"))
+                               LogicPaint.My.MyProject.Forms.MDIMain.tsmScriviEEprom.PerformClick()
+                               Programma.Ris("dopo_16", Chiedi("00e000004") & Chiedi("00e000404") & "|" & Chiedi("00e000804") & Chiedi("00e000C04"))
                            End Sub
     End Sub
 
