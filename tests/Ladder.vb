@@ -441,11 +441,12 @@ Public Class Ladder
                            End Sub)
     End Sub
 
-    ''' <summary>Job 36: a new MOVT table (one value) given two more values, the second set to 123, is kept when the dialog is confirmed.</summary>
+    ''' <summary>Job 36: a new MOVT table (one value) given two more values, the second set to 123, is kept when the dialog is confirmed;
+    ''' a value entered right after adding a second table lands in the second table.</summary>
     <Fact>
     Public Sub TabelleMOVT()
         Dim R = Programma.Esegui(AddressOf ScenarioMOVT)
-        Assert.Equal("INGRESSO:0,123,0", R("tabelle"))
+        Assert.Equal("INGRESSO:0,123,0;INGRESSO:7", R("tabelle"))
     End Sub
 
     Public Shared Sub ScenarioMOVT()
@@ -455,6 +456,8 @@ Public Class Ladder
                      T.btnAddValue.PerformClick()
                      T.btnAddValue.PerformClick()
                      T.dgvValori(1, 1).Value = "123"
+                     T.btnAddTable.PerformClick()
+                     T.dgvValori(1, 0).Value = "7"
                      T.btnOK.PerformClick()
                  End Sub
         Prepara("GTS_240", Sub()
