@@ -121,11 +121,13 @@ Public Class Progetto
                            End Sub
     End Sub
 
-    ''' <summary>Undo takes back the last drawn object and Redo puts it back.</summary>
+    ''' <summary>Undo takes back the last drawn object and Redo puts it back; after a paste of a page with nothing
+    ''' copied (refused), Undo still takes back both rectangles.</summary>
     <Fact>
     Public Sub AnnullaERipeti()
         Dim R = Programma.Esegui(AddressOf ScenarioAnnulla)
         Assert.Equal("6,6|6|6,6", R("oggetti"))
+        Assert.Equal("", R("incolla vuoto"))
     End Sub
 
     Public Shared Sub ScenarioAnnulla()
@@ -138,6 +140,10 @@ Public Class Progetto
                                Dim Annullato As String = Oggetti(0)
                                M.tsmRipeti.PerformClick()
                                Programma.Ris("oggetti", Prima & "|" & Annullato & "|" & Oggetti(0))
+                               RispondiMessaggio(ResourcesLang(650), DialogResult.OK)
+                               M.tsmIncollaPagina.PerformClick()
+                               M.tsmAnnulla.PerformClick() : M.tsmAnnulla.PerformClick() : M.tsmAnnulla.PerformClick()
+                               Programma.Ris("incolla vuoto", Oggetti(0))
                            End Sub
     End Sub
 
