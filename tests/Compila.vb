@@ -149,11 +149,14 @@ Public Class Compila
     End Sub
 
     ''' <summary>A colour terminal below 65536 colours (CAN_320, 256): the colour table opens from the menu and gives each
-    ''' colour its 8-bit code, the code the compile writes for that colour's pixels (a red 4x1 image in pages.s20).</summary>
+    ''' colour its 8-bit code, the code the compile writes for that colour's pixels (a red 4x1 image in pages.s20). The
+    ''' image, the page's last object, gets the address of its compiled picture as its pointer.</summary>
     <Fact>
     Public Sub TabellaColoriACodici8Bit()
         Dim R = Programma.Esegui(AddressOf ScenarioColori)
         Assert.Equal("B4|True", R("tabella") & "|" & R("compilata"))
+        Assert.NotEqual("00000000", R("puntatore").Split("|"c)(0))
+        Assert.Equal(R("puntatore").Split("|"c)(1), R("puntatore").Split("|"c)(0))
         Assert.Equal("frmSceltaIniziale | frmNuovo | frmOpzioniProgetto |  | frmCompila", R("visti"))   ' no error box on the way
     End Sub
 
@@ -175,6 +178,8 @@ Public Class Compila
                                MDIMain.tsmCompila.PerformClick()
                                Dim Righe = File.ReadAllLines(Path.Combine(SysDlcDirectory, "CAN_320", "pages.s20")).Where(Function(L) L.StartsWith("S2"))
                                Programma.Ris("compilata", String.Concat(Righe.Select(Function(L) L.Substring(10, L.Length - 12))).Contains("00040001B4B4B4B4"))
+                               Dim Img = PaginaGraph(0).Oggetto.Last()
+                               Programma.Ris("puntatore", Img.ptrObjPagina & "|" & ImgCompilate(Img.IdVar).ORG.PadLeft(8, "0"c))
                            End Sub
     End Sub
 
