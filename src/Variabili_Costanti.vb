@@ -339,7 +339,7 @@ Public Module Variabili_Costanti
     Public SavetxtSpessore As String = "0"
     Public FlgInFondo As Boolean = False
 
-    ' Graphic tools, numbered as the Tag of the tool menu items (MDIMain.7.Designer.vb).
+    ' Graphic tools, numbered as the Tag of the tool menu items (MDIMain.ToolStrumenti.Designer.vb).
     Public Const FRECCIA As Integer = 1
     Public Const SELEZIONA As Integer = 0
     Public Const GOMMA As Integer = 5
@@ -523,7 +523,7 @@ Public Module Variabili_Costanti
     Public Enum ModiVisua
         Diagram = 0
     End Enum
-    ' The PLC views (2 and 3) where ColorLabel draws in fixed 6x8 cells, as Funzioni_Programma.20.vb:393 tests them.
+    ' The PLC views (2 and 3) where ColorLabel draws in fixed 6x8 cells, as Funzioni_Programma.Font.vb:393 tests them.
     Public Enum TipoPag
         Allarme = 2
         Funzione = 3
@@ -614,7 +614,7 @@ Public Module Variabili_Costanti
     Public FlgChangeMode As Boolean = False
     Public Const MAX_COLLAPSED_ROWS As Integer = 2000
     Public Const MAX_COLLAPSED_COLUMNS As Integer = 100
-    ' Ladder tools, numbered as the Tag of the ladder tool buttons (MDIMain.6.Designer.vb).
+    ' Ladder tools, numbered as the Tag of the ladder tool buttons (MDIMain.LadderNetwork.Designer.vb).
     Public Enum Ladder
         None = 0
         Delete = 11
@@ -641,7 +641,7 @@ Public Module Variabili_Costanti
         NESSUNO = 0
     End Enum
     ' ResourcesLang ids of the ladder tool names, as AggiornaLingua sets the ladder tool menu
-    ' (Funzioni_Programma.17.vb); SBR (12) has no text of its own and shows the function text.
+    ' (Funzioni_Programma.AggiornaLingua.vb); SBR (12) has no text of its own and shows the function text.
     Public NomiStrumentiLadder() As Integer = {114, 131, 132, 133, 134, 137, 138, 139, 140, 141, 142, 23, 138, 1000}
     ' Strumento numbers, and BitMap numbers of the four cells of a function box.
     Public Enum TipoComponente
@@ -701,7 +701,7 @@ Public Module Variabili_Costanti
 #End Region
 
 #Region "Compilazione"
-    ' PLC cycle time in tenths of ms for each entry of cmbTCiclo (1.0 ... 30.0 ms, frmOpzioniProgetto.4.designer.vb).
+    ' PLC cycle time in tenths of ms for each entry of cmbTCiclo (1.0 ... 30.0 ms, frmOpzioniProgetto.GroupBoxImpostazioni.Designer.vb).
     Public ReadOnly CycleTime() As Integer = {10, 11, 12, 13, 14, 15, 16, 17, 18, 19, 20, 25, 30, 35, 40, 45, 50, 55, 60, 65, 70, 75, 80, 85, 90, 95, 100, 110, 120, 130, 140, 150, 160, 170, 180, 190, 200, 210, 220, 230, 240, 250, 260, 270, 280, 290, 300}
     Public MsgCompila As String = String.Empty
     Public TitCompila As String = String.Empty
@@ -736,7 +736,7 @@ Public Module Variabili_Costanti
     Public IdUndo As Integer = 0
     Public ActualID As Integer = 0
     Public MaxIdOp As Integer = 0
-    ' Operation codes of SalvaUndo (Funzioni_Programma.25.vb): 1 ladder cells, 2 current item,
+    ' Operation codes of SalvaUndo (Funzioni_Programma.SalvaUndo.vb): 1 ladder cells, 2 current item,
     ' 5 item count, 9 Ethernet connections, 11 language name, 12 (Case Else) whole project.
     Public Enum UndoInfo
         Ladder = 2

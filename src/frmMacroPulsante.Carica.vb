@@ -1,6 +1,6 @@
 Option Compare Text
 
-' Loading of the key into the dialog: the inverse of SalvaPulsante (frmMacroPulsante.3.vb).
+' Loading of the key into the dialog: the inverse of SalvaPulsante (frmMacroPulsante.SalvaPulsante.vb).
 Partial Public Class frmMacroPulsante
 
     ''' <summary>Fills the combos and sets every control that SalvaPulsante reads from the key being

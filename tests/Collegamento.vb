@@ -261,7 +261,7 @@ Public Class Collegamento
                                Programma.Ris("inviato", Pagine())
                                M.tsmCompilaInviaApp.PerformClick()
                                PaginaText.RemoveAt(1)
-                               ' The program hides and disables tsmRicevi for every terminal (Funzioni_Programma.15.vb:350): its handler runs.
+                               ' The program hides and disables tsmRicevi for every terminal (Funzioni_Programma.ImpostaInterfacciaDLC.vb:350): its handler runs.
                                M.GetType().GetMethod("Ricevi", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(M, {M, EventArgs.Empty})
                                Programma.Ris("ricevuto", Pagine())
                            End Sub

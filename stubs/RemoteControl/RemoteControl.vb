@@ -1,4 +1,4 @@
-' Stand-in for RemoteControl.exe, the host program that LogicPaint's Remote control item (src/MDIMain.24.vb) runs with the
+' Stand-in for RemoteControl.exe, the host program that LogicPaint's Remote control item (src/MDIMain.MenuProgrammazione.vb) runs with the
 ' project file and waits for: it opens that project, shows which project and terminal it controls, and ends when closed.
 
 Module RemoteControl
