@@ -5,7 +5,7 @@ Imports System.Windows.Forms
 Imports LogicPaint.Variabili_Costanti
 Imports LogicPaint.SerRem
 
-''' <summary>Boot loader update over serial (issue 7) against the stand-in terminal, whose pty is COM1 in the program's
+''' <summary>Boot loader update over serial against the stand-in terminal, whose pty is COM1 in the program's
 ''' working folder: the ARM ROM boot loader (KS_667) and the legacy loader (GTS_240); the legacy operating system update.</summary>
 Public Class Boot
     Private Shared ReadOnly Cartella As String = Path.GetDirectoryName(Assembly.GetExecutingAssembly().Location)

@@ -8,7 +8,7 @@ Imports LogicPaint.SerRem
 ' The link tests share the program's working folder (the stand-in's COM1 link) and time-outs: no test runs beside them.
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
-''' <summary>The terminal link jobs (issue 7) against the stand-in terminal (stubs/Terminal), started for each test on a free
+''' <summary>The terminal link jobs against the stand-in terminal (stubs/Terminal), started for each test on a free
 ''' port with its pty linked as COM1 in the program's working folder; the project's terminal address is 127.0.0.1:port.</summary>
 Public Class Collegamento
     Private Shared ReadOnly EOT As String = ChrW(4)

@@ -136,7 +136,7 @@ Public Class Ladder
 
     ' ---- jobs ----
 
-    ''' <summary>Job 29: contact, bars, coil and timer go to the clicked cells and the grid shows their drawn cell.</summary>
+    ''' <summary>Contact, bars, coil and timer go to the clicked cells and the grid shows their drawn cell.</summary>
     <Fact>
     Public Sub ReteDisegnataDoveIlCursore()
         Dim R = Programma.Esegui(AddressOf ScenarioDisegno)
@@ -153,7 +153,7 @@ Public Class Ladder
                            End Sub)
     End Sub
 
-    ''' <summary>Job 29: the delete tool on any cell of a timer empties its four cells; on a bar it empties that cell.</summary>
+    ''' <summary>The delete tool on any cell of a timer empties its four cells; on a bar it empties that cell.</summary>
     <Fact>
     Public Sub CancellaLiberaLeCelle()
         Dim R = Programma.Esegui(AddressOf ScenarioCancella)
@@ -169,7 +169,7 @@ Public Class Ladder
                            End Sub)
     End Sub
 
-    ''' <summary>Job 29: with the cursor tool a plain click selects just the clicked cell, after a timer's 2x2 block as
+    ''' <summary>With the cursor tool a plain click selects just the clicked cell, after a timer's 2x2 block as
     ''' after one cell; a drag selects the rectangle.</summary>
     <Fact>
     Public Sub ClicDelCursoreSelezionaUnaCella()
@@ -192,7 +192,7 @@ Public Class Ladder
                            End Sub)
     End Sub
 
-    ''' <summary>Job 33: the check passes on the network, then names the row and column of a coil with no contact.</summary>
+    ''' <summary>The check passes on the network, then names the row and column of a coil with no contact.</summary>
     <Fact>
     Public Sub ControlloReteENomeDelGuasto()
         Dim R = Programma.Esegui(AddressOf ScenarioControllo)
@@ -212,7 +212,7 @@ Public Class Ladder
                            End Sub)
     End Sub
 
-    ''' <summary>Job 33: the instruction list shows what the network compiles to.</summary>
+    ''' <summary>The instruction list shows what the network compiles to.</summary>
     <Fact>
     Public Sub ListaIstruzioniDellaRete()
         Dim R = Programma.Esegui(AddressOf ScenarioLista)
@@ -230,8 +230,8 @@ Public Class Ladder
                           End Sub)
     End Sub
 
-    ''' <summary>Job 34: a network exported to a .sub file and imported again comes back with the same cells, at the end
-    ''' and then before Net.0, where the networks after it are renamed to their new places (issue 14.5).</summary>
+    ''' <summary>A network exported to a .sub file and imported again comes back with the same cells, at the end
+    ''' and then before Net.0, where the networks after it are renamed to their new places.</summary>
     <Fact>
     Public Sub EsportaImportaStesseCelle()
         Dim R = Programma.Esegui(AddressOf ScenarioEsportaImporta)
@@ -254,7 +254,7 @@ Public Class Ladder
                            End Sub)
     End Sub
 
-    ''' <summary>Job 35 and 29: a function block gets an input and an output variable and its own ladder; a network calls
+    ''' <summary>A function block gets an input and an output variable and its own ladder; a network calls
     ''' it with INP_03/OUT_03 and compiles.</summary>
     <Fact>
     Public Sub BloccoFunzioneCreatoEUsato()
@@ -294,7 +294,7 @@ Public Class Ladder
                            End Sub)
     End Sub
 
-    ''' <summary>Jobs 30 and 32: a row inserted at the cursor moves the components down; masking toggles a contact.</summary>
+    ''' <summary>A row inserted at the cursor moves the components down; masking toggles a contact.</summary>
     <Fact>
     Public Sub RigaInseritaEMascheratura()
         Dim R = Programma.Esegui(AddressOf ScenarioRigheMaschera)
@@ -316,7 +316,7 @@ Public Class Ladder
                            End Sub)
     End Sub
 
-    ''' <summary>Job 10: a new project programmed by instruction list loads an IL file picked with New instruction list.</summary>
+    ''' <summary>A new project programmed by instruction list loads an IL file picked with New instruction list.</summary>
     <Fact>
     Public Sub ListaIstruzioniInveceDelLadder()
         Dim R = Programma.Esegui(AddressOf ScenarioNuovaLista)
@@ -338,7 +338,7 @@ Public Class Ladder
                            End Sub)
     End Sub
 
-    ''' <summary>Job 30: a column inserted at the cursor moves the contact right and deleting it brings it back; 3 rows
+    ''' <summary>A column inserted at the cursor moves the contact right and deleting it brings it back; 3 rows
     ''' added at the end and one deleted at the cursor.</summary>
     <Fact>
     Public Sub ColonneERigheDellaRete()
@@ -371,7 +371,7 @@ Public Class Ladder
                            End Sub)
     End Sub
 
-    ''' <summary>Job 30: network settings give title and comment to the heading, a line comment is kept for its row,
+    ''' <summary>Network settings give title and comment to the heading, a line comment is kept for its row,
     ''' go-to row moves the cursor, the grid choice is saved.</summary>
     <Fact>
     Public Sub ImpostazioniCommentiVaiARiga()
@@ -381,7 +381,7 @@ Public Class Ladder
         Assert.Equal("5", R("riga"))
         Assert.Equal("1", R("griglia"))
         Assert.Equal("True|False", R("commenti"))
-        ' hiding and showing the line comments shows no message (issue 14.4)
+        ' hiding and showing the line comments shows no message
         Assert.EndsWith("frmImpostazioniNetwork | frmGoTo", R("visti"))
     End Sub
 
@@ -407,7 +407,7 @@ Public Class Ladder
                            End Sub)
     End Sub
 
-    ''' <summary>Job 31: the network manager inserts a network before Net.0, renames it, moves it down, appends one and
+    ''' <summary>The network manager inserts a network before Net.0, renames it, moves it down, appends one and
     ''' deletes the selected one; Delete on the root and Move down on the networks folder change nothing.</summary>
     <Fact>
     Public Sub GestoreDelleReti()
@@ -441,7 +441,7 @@ Public Class Ladder
                            End Sub)
     End Sub
 
-    ''' <summary>Job 36: a new MOVT table (one value) given two more values, the second set to 123, is kept when the dialog is confirmed;
+    ''' <summary>A new MOVT table (one value) given two more values, the second set to 123, is kept when the dialog is confirmed;
     ''' a value entered right after adding a second table lands in the second table.</summary>
     <Fact>
     Public Sub TabelleMOVT()
@@ -466,7 +466,7 @@ Public Class Ladder
                            End Sub)
     End Sub
 
-    ''' <summary>Job 35: with the outputs filter on, the grid lists only the output, and deleting it removes the output.</summary>
+    ''' <summary>With the outputs filter on, the grid lists only the output, and deleting it removes the output.</summary>
     <Fact>
     Public Sub VariabiliBloccoFiltroECancella()
         Dim R = Programma.Esegui(AddressOf ScenarioVarFB)
@@ -488,7 +488,7 @@ Public Class Ladder
                            End Sub)
     End Sub
 
-    ''' <summary>Job 29: with the ladder grid focused, key A puts a contact and key U a coil at the cursor.</summary>
+    ''' <summary>With the ladder grid focused, key A puts a contact and key U a coil at the cursor.</summary>
     <Fact>
     Public Sub TastiDelLadder()
         Dim R = Programma.Esegui(AddressOf ScenarioTasti)
@@ -510,7 +510,7 @@ Public Class Ladder
                            End Sub)
     End Sub
 
-    ''' <summary>Open (issue 14.1): a saved ladder project (networks with cells, a branch, a timer, settings and a row comment; two
+    ''' <summary>Open: a saved ladder project (networks with cells, a branch, a timer, settings and a row comment; two
     ''' function blocks with title, variables and cells) opens with the same networks and blocks and compiles to the same plc.plc
     ''' (the open redraws the END/SBR blocks of Net.1 as blocks with no output: only Net.0's cells are compared).</summary>
     <Fact>
@@ -558,7 +558,7 @@ Public Class Ladder
                            End Sub)
     End Sub
 
-    ''' <summary>Job 29 (issue 14.6): a second timer placed by a click leaves only its own four cells selected.</summary>
+    ''' <summary>A second timer placed by a click leaves only its own four cells selected.</summary>
     <Fact>
     Public Sub BloccoPostoSelezionaLeSueCelle()
         Dim R = Programma.Esegui(AddressOf ScenarioSelezioneBlocco)

@@ -5,7 +5,7 @@ Imports System.Text
 Imports System.Windows.Forms
 Imports LogicPaint.Variabili_Costanti
 
-''' <summary>Modem jobs (menu Gestione modem, issue 9) against the modem stand-in on COM&lt;n&gt; in the program's folder,
+''' <summary>Modem jobs (menu Gestione modem) against the modem stand-in on COM&lt;n&gt; in the program's folder,
 ''' which calls the terminal stand-in on 127.0.0.1 when the program dials.</summary>
 Public Class GestioneModem
 

@@ -323,7 +323,7 @@ Public Class Pagine
                            End Sub
     End Sub
 
-    ''' <summary>Job 17: the page settings window (View menu) hides and shows again in the pages view; in the alarms view,
+    ''' <summary>The page settings window (View menu) hides and shows again in the pages view; in the alarms view,
     ''' whose second panel the program keeps collapsed, it stays hidden when shown again.</summary>
     <Fact>
     Public Sub FinestraImpostazioniPagine()

@@ -3,7 +3,7 @@ Imports System.Windows.Forms
 Imports LogicPaint.Variabili_Costanti
 
 ''' <summary>Project files, undo/redo, copy/paste, find and the project's texts, driven as a user does
-''' through the main window's menu items (issue 4).</summary>
+''' through the main window's menu items.</summary>
 Public Class Progetto
 
     Private Shared ReadOnly Property M As LogicPaint.MDIMain

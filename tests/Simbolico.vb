@@ -2,7 +2,7 @@ Imports System.Reflection
 Imports System.Windows.Forms
 Imports LogicPaint.Variabili_Costanti
 
-''' <summary>The symbolic editor (issue 5): symbolic names given to PLC operands and followed by variables and ladder
+''' <summary>The symbolic editor: symbolic names given to PLC operands and followed by variables and ladder
 ''' contacts, csv export and import of the symbol table, the symbol lock; run in a new project for a terminal with PLC.</summary>
 Public Class Simbolico
     Private Shared ReadOnly Property M As LogicPaint.MDIMain
