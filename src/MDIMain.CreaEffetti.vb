@@ -116,7 +116,7 @@ Partial Public Class MDIMain
                         g.FillPie(New SolidBrush(PenBack.Color), pX + 2, pY + 2, Width - 4, Width - 4, 135, 270)
                         g.FillRectangle(New SolidBrush(PenBack.Color), CSng((pX + 2) + ((Width - 4) / 2) - ((Width - 4) / 2) * 0.707), CSng((pY + 2) + ((Width - 4) / 2)), CSng((Width - 4) * 0.707), CSng(((Width - 4) / 2) * 0.707))
                         'Disegno le tacche intorno al potenziometro
-                        Dim Qub As Double = Width / 2
+                        Dim RaggioPotenziometro As Double = Width / 2
                         Dim Angle As Double
                         Dim rx As Double
                         Dim ry As Double
@@ -127,9 +127,9 @@ Partial Public Class MDIMain
                             ' gap in the pie.
                             IncrAngle = ((360 - 90) / (NumTacche - 1)) * i
                             Angle = -45 + IncrAngle
-                            rx = Qub * Math.Sin(Angle * Math.PI / 180)
-                            ry = Qub * Math.Cos(Angle * Math.PI / 180)
-                            g.DrawLine(PenFore, CSng(pX + (Qub - ry)), CSng(pY + (Qub - rx)), CSng(pX + Qub), CSng(pY + Qub))
+                            rx = RaggioPotenziometro * Math.Sin(Angle * Math.PI / 180)
+                            ry = RaggioPotenziometro * Math.Cos(Angle * Math.PI / 180)
+                            g.DrawLine(PenFore, CSng(pX + (RaggioPotenziometro - ry)), CSng(pY + (RaggioPotenziometro - rx)), CSng(pX + RaggioPotenziometro), CSng(pY + RaggioPotenziometro))
                         Next
                         ' Covers the inner three quarters of the tick lines, so only the outer
                         ' eighth of the radius shows as marks.

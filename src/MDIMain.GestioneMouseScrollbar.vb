@@ -9,7 +9,7 @@ Partial Public Class MDIMain
 
     Private Sub Led_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         Dim Led As PictureBox = sender
-        For Each MorsaIrDef As ParamKey In Terminale.Key
+        For Each Key As ParamKey In Terminale.Key
             Dim Pulsanti As List(Of StrutturaPulsante)
 
             If Terminale.Display.ToUpper = "TEXT" Then
@@ -20,7 +20,7 @@ Partial Public Class MDIMain
 
             ' Led.Tag indexes the page key list, and only the first key whose name matches gets
             ' the hover label.
-            If CInt(Led.Tag) < Pulsanti.Count AndAlso MorsaIrDef.Nome = Pulsanti(CInt(Led.Tag)).Nome Then
+            If CInt(Led.Tag) < Pulsanti.Count AndAlso Key.Nome = Pulsanti(CInt(Led.Tag)).Nome Then
                 Cursor.Current = Cursors.Hand
                 lblMoveKey.Image = ImageListIcone16x16.Images(6) 'Icona della DefKey
                 lblMoveKey.BackColor = Color.LemonChiffon
@@ -42,7 +42,7 @@ Partial Public Class MDIMain
                                 lblMoveKey.Text = (ElencoOperandi(IdOperandi(Indirizzo)).Indirizzo)
                             End If
                         Else
-                            lblMoveKey.Text = (MorsaIrDef.Nome) & " " & (MorsaIrDef.Operando)
+                            lblMoveKey.Text = (Key.Nome) & " " & (Key.Operando)
                         End If
                         Exit For
                     End If
@@ -50,15 +50,15 @@ Partial Public Class MDIMain
                 Next
                 ' The label goes under the LED when it fits inside the page panel, otherwise above
                 ' it. It goes to the left of the LED unless that would cross the left edge.
-                If (CInt(MorsaIrDef.Y_Led * nZoom + (picLed0.Height * nZoom))) + lblMoveKey.Height < (Me.picPagine.Height) Then
-                    lblMoveKey.Top = (CInt(MorsaIrDef.Y_Led * nZoom + (picLed0.Height)))
+                If (CInt(Key.Y_Led * nZoom + (picLed0.Height * nZoom))) + lblMoveKey.Height < (Me.picPagine.Height) Then
+                    lblMoveKey.Top = (CInt(Key.Y_Led * nZoom + (picLed0.Height)))
                 Else
-                    lblMoveKey.Top = (CInt(MorsaIrDef.Y_Led * nZoom) - (lblMoveKey.Height))
+                    lblMoveKey.Top = (CInt(Key.Y_Led * nZoom) - (lblMoveKey.Height))
                 End If
-                If ((CInt(MorsaIrDef.X_Led * nZoom)) - (lblMoveKey.Width) < 0) Then
-                    lblMoveKey.Left = (CInt(MorsaIrDef.X_Led * nZoom))
+                If ((CInt(Key.X_Led * nZoom)) - (lblMoveKey.Width) < 0) Then
+                    lblMoveKey.Left = (CInt(Key.X_Led * nZoom))
                 Else
-                    lblMoveKey.Left = ((CInt(MorsaIrDef.X_Led * nZoom)) - (lblMoveKey.Width))
+                    lblMoveKey.Left = ((CInt(Key.X_Led * nZoom)) - (lblMoveKey.Width))
                 End If
                 lblMoveKey.Visible = True
                 lblMoveKey.BringToFront()

@@ -139,17 +139,17 @@ Partial Public Class MDIMain
     ''' </summary>
     Private Sub UpdateCollapsedSizing(ByVal FlgOffice2010Blue As Boolean, ByVal FlgOffice2010Silver As Boolean, _
                                       ByVal FlgOffice2010Black As Boolean, _
-                                      ByVal FlgpSarkleOrange As Boolean, _
-                                      ByVal FlgpSarklePurple As Boolean, ByVal FlgpSarkleBlue As Boolean, _
+                                      ByVal FlgSparkleOrange As Boolean, _
+                                      ByVal FlgSparklePurple As Boolean, ByVal FlgSparkleBlue As Boolean, _
                                       ByVal FlgProfessionalSystem As Boolean, ByVal FlgCustom As Boolean, _
                                       ByVal IdTema As Integer)
 
         tsmTemaOffice2010Blue.Checked = FlgOffice2010Blue
         tsmTemaOffice2010Silver.Checked = FlgOffice2010Silver
         tsmTemaOffice2010Black.Checked = FlgOffice2010Black
-        tsmTemaSparkleOrange.Checked = FlgpSarkleOrange
-        tsmTemaSparklePurple.Checked = FlgpSarklePurple
-        tsmTemaSparkleBlue.Checked = FlgpSarkleBlue
+        tsmTemaSparkleOrange.Checked = FlgSparkleOrange
+        tsmTemaSparklePurple.Checked = FlgSparklePurple
+        tsmTemaSparkleBlue.Checked = FlgSparkleBlue
         tsmTemaProfessionalSystem.Checked = FlgProfessionalSystem
         tsmTemaProfessionalOffice2003.Checked = FlgCustom
 

@@ -86,15 +86,15 @@ Partial Public Class frmVariabile
                             Dim NumCar As Integer = CalcolaLunghezzaVariabile(SelectVar)
                             ' This holds the largest width measured so far. Zero after the search
                             ' means nothing was measured.
-                            Dim TipoTerm As Integer = 0
+                            Dim LarghezzaMax As Integer = 0
                             Dim TestoMax As String = String.Empty
-                            ' TerminaleSel stays 11 unless a string or ASCII branch sets it to 2.
+                            ' TipoFont stays 11 unless a string or ASCII branch sets it to 2.
                             ' It is passed to the height and width calls at Stringa_2_Bytes.
-                            Dim TerminaleSel As Integer = 11
+                            Dim TipoFont As Integer = 11
                             Dim ValoreTst As String = String.Empty
 
                             If Ogg.FontText > 0 AndAlso (ElencoVariabili(SelectVar).TipoVar = "STR" OrElse ElencoVariabili(SelectVar).TipoVar = "BIT_STR") Then
-                                TerminaleSel = 2
+                                TipoFont = 2
 
                                 ' calcolo altezza della font
                                 If NumColors = 65536 AndAlso Ogg.FontText > 0 Then
@@ -107,9 +107,9 @@ Partial Public Class frmVariabile
                                     ' ricerco il testo più lungo delle varie lingue
                                     For CodLingua As Integer = 0 To Lingue.Count - 1
                                         If ElencoVariabili(SelectVar).TipoVar = "BIT_STR" Then
-                                            For StatoGioco = 0 To 1
+                                            For Stato = 0 To 1
                                                 Dim TestoStato As String = String.Empty
-                                                If StatoGioco = 0 Then
+                                                If Stato = 0 Then
                                                     TestoStato = ElencoVariabili(SelectVar).LingueStr(CodLingua).ElencoStringheV(ElencoVariabili(SelectVar).Bit_Index)
                                                 Else
                                                     TestoStato = ElencoVariabili(SelectVar).LingueStr(CodLingua).ElencoStringheF(ElencoVariabili(SelectVar).Bit_Index)
@@ -128,8 +128,8 @@ Partial Public Class frmVariabile
                                                 ' Calcolo la lunghezza del Testo
                                                 CalcolaLarghezzaTesto(ValoreTst, Ogg.FontText, CInt(Ogg.Grandezza.Substring(1, 1)), 2)
                                                 ' memorizzo il testo più lungo tra tutte le lingue
-                                                If LarghezzaFont > TipoTerm Then
-                                                    TipoTerm = LarghezzaFont
+                                                If LarghezzaFont > LarghezzaMax Then
+                                                    LarghezzaMax = LarghezzaFont
                                                     TestoMax = ValoreTst
                                                 End If
                                             Next
@@ -146,17 +146,17 @@ Partial Public Class frmVariabile
                                                 ' Calcolo la lunghezza del Testo
                                                 CalcolaLarghezzaTesto(ValoreTst, Ogg.FontText, CInt(Ogg.Grandezza.Substring(1, 1)), 2)
                                                 ' memorizzo il testo più lungo tra tutte le lingue
-                                                If LarghezzaFont > TipoTerm Then
-                                                    TipoTerm = LarghezzaFont
+                                                If LarghezzaFont > LarghezzaMax Then
+                                                    LarghezzaMax = LarghezzaFont
                                                     TestoMax = ValoreTst
                                                 End If
                                             Next
                                         End If
                                     Next
                                     ' If no language gave a width, the numeric sizing below is
-                                    ' used with TerminaleSel 2.
-                                    If TipoTerm > 0 Then
-                                        LarghezzaFont = TipoTerm
+                                    ' used with TipoFont 2.
+                                    If LarghezzaMax > 0 Then
+                                        LarghezzaFont = LarghezzaMax
                                     Else
                                         GoTo Stringa_2_Bytes
                                     End If
@@ -168,7 +168,7 @@ Partial Public Class frmVariabile
                                 GoTo LarghezzaOk
                             ElseIf Ogg.FontText > 0 AndAlso ElencoVariabili(SelectVar).TipoVar = "ASCII" Then
 
-                                TerminaleSel = 2
+                                TipoFont = 2
 
                                 ' calcolo altezza della font
                                 If NumColors = 65536 AndAlso Ogg.FontText > 0 Then
@@ -179,8 +179,8 @@ Partial Public Class frmVariabile
                                     CalcolaLarghezzaTesto(String.Empty, Ogg.FontText, CInt(Ogg.Grandezza.Substring(1, 1)), 2)
                                     ' prendo la lettera con larghezza maggiore
                                     For IndexChar As Integer = 0 To W_Char.Count - 1
-                                        If W_Char(IndexChar) > TipoTerm Then
-                                            TipoTerm = W_Char(IndexChar)
+                                        If W_Char(IndexChar) > LarghezzaMax Then
+                                            LarghezzaMax = W_Char(IndexChar)
                                             TestoMax = Chr(IndexChar)
                                         End If
                                     Next
@@ -193,8 +193,8 @@ Partial Public Class frmVariabile
                                     ' prendo la lettera con larghezza maggiore
                                     ' prendo le larghezze delle lettere correlate al tipo di font
                                     For IndexChar As Integer = 0 To Width_Char(Ogg.FontText).Count - 1
-                                        If Width_Char(Ogg.FontText)(IndexChar) > TipoTerm Then
-                                            TipoTerm = Width_Char(Ogg.FontText)(IndexChar)
+                                        If Width_Char(Ogg.FontText)(IndexChar) > LarghezzaMax Then
+                                            LarghezzaMax = Width_Char(Ogg.FontText)(IndexChar)
                                             TestoMax = Chr(IndexChar)
                                         End If
                                     Next
@@ -213,21 +213,21 @@ Partial Public Class frmVariabile
 Stringa_2_Bytes:
                             If NumColors = 65536 AndAlso Ogg.FontText > 0 Then
                                 ' Schermo a 16 Milioni di colori
-                                Ogg.Height = CalcolaAltezzaTesto(Ogg.FontText, Ogg.Grandezza, TerminaleSel)
+                                Ogg.Height = CalcolaAltezzaTesto(Ogg.FontText, Ogg.Grandezza, TipoFont)
                                 AltezzaFont = Ogg.Height
                                 If (Ogg.FontText = 1 OrElse Ogg.FontText = 2) AndAlso Ogg.Grandezza.StartsWith("D") Then
-                                    CalcolaLarghezzaTesto(StrDup(NumCar, "0"), Ogg.FontText, 32, TerminaleSel)
+                                    CalcolaLarghezzaTesto(StrDup(NumCar, "0"), Ogg.FontText, 32, TipoFont)
                                 Else
-                                    CalcolaLarghezzaTesto(StrDup(NumCar, "0"), Ogg.FontText, CInt(Ogg.Grandezza.Substring(1, 1)), TerminaleSel)
+                                    CalcolaLarghezzaTesto(StrDup(NumCar, "0"), Ogg.FontText, CInt(Ogg.Grandezza.Substring(1, 1)), TipoFont)
                                 End If
                             Else
                                 ' Schermo a 256 colori
                                 ' Calcolo l'altezza del testo usando tra tutte la lettera minuscola che ha altezza maggiore
-                                Ogg.Height = (CalcolaAltezzaTesto(If(Terminale.DisplayColori = True, Ogg.FontText, 0), Ogg.Grandezza, TerminaleSel) * CInt(Ogg.Grandezza.Substring(2, 1))) \ 2
+                                Ogg.Height = (CalcolaAltezzaTesto(If(Terminale.DisplayColori = True, Ogg.FontText, 0), Ogg.Grandezza, TipoFont) * CInt(Ogg.Grandezza.Substring(2, 1))) \ 2
                                 AltezzaFont = Ogg.Height
                                 ' When DisplayColori is False, font 0 is measured instead of the
                                 ' object's font, using NumCar copies of "V".
-                                CalcolaLarghezzaTesto(StrDup(NumCar, "V"), If(Terminale.DisplayColori = True, Ogg.FontText, 0), CInt(Ogg.Grandezza.Substring(1, 1)), TerminaleSel)
+                                CalcolaLarghezzaTesto(StrDup(NumCar, "V"), If(Terminale.DisplayColori = True, Ogg.FontText, 0), CInt(Ogg.Grandezza.Substring(1, 1)), TipoFont)
                             End If
 
 LarghezzaOk:
