@@ -77,7 +77,7 @@ Public Class frmInsertComp
                 Try
                     ' Object types 3 and 4 open output topics; others open edge or bit-test
                     ' topics. Topic names depend on interpreted mode.
-                    Select Case CInt(ObjElenco)
+                    Select Case ObjElenco
                         Case 3, 4
                             If TabIndirizzo.SelectedTab Is TabPageBIT Then
                                 Help.ShowHelp(Me, NomeFileHelp, HelpNavigator.Topic, If(Terminale.LadderInterpretato, "BOUTBOUTN.htm", "BOUTBOUT_NOT.htm"))
@@ -850,7 +850,7 @@ Public Class frmInsertComp
 
 
             If VERSIONE_PROGRAMMA = 0 Then
-                Select Case CInt(ObjElenco)
+                Select Case ObjElenco
 
                     Case 3, 4
                         OpOK = {"OUT", "FLAG", "RTF", "SYS", "FRZ", "LED", "BLINK"}
@@ -859,7 +859,7 @@ Public Class frmInsertComp
                         OpOK = {"INP", "OUT", "TIM", "CNT", "FLAG", "RTF", "SYS", "FRZ", "KEY", "LED", "BLINK"}
                 End Select
             Else
-                Select Case CInt(ObjElenco)
+                Select Case ObjElenco
 
                     Case 3, 4
                         OpOK = {"OUT", "FLAG", "SYS"}
@@ -1105,7 +1105,7 @@ Public Class frmInsertComp
         ' This local list shadows the field and always holds the full set, whatever
         ' VERSIONE_PROGRAMMA is.
         Dim OpOK() As String
-        Select Case CInt(ObjElenco)
+        Select Case ObjElenco
 
             Case 3, 4
                 OpOK = {"OUT", "FLAG", "RTF", "SYS", "FRZ", "LED", "BLINK"}

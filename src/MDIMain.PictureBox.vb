@@ -294,8 +294,8 @@ Partial Class MDIMain
 
                                 End Select
 
-                                lblRow.Text = "Dim X: " & CInt(SelObj.Width).ToString.PadLeft(3)
-                                lblCol.Text = "Dim Y: " & CInt(SelObj.Height).ToString.PadLeft(3)
+                                lblRow.Text = "Dim X: " & SelObj.Width.ToString.PadLeft(3)
+                                lblCol.Text = "Dim Y: " & SelObj.Height.ToString.PadLeft(3)
                                 Drawing = True
                             Else
                                 ImpostaCursore(SelObj, picTmp, e.X, e.Y)

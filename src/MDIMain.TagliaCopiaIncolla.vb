@@ -76,7 +76,7 @@ Partial Public Class MDIMain
                             End If
 
                             RigaTroncata = CInt(Riga * Terminale.NumCols)
-                            RigaTroncataLetta = PaginaText(IdPag).Testo(SelLang).Substring(CInt(RigaTroncata), CInt(Terminale.NumCols))
+                            RigaTroncataLetta = PaginaText(IdPag).Testo(SelLang).Substring(RigaTroncata, CInt(Terminale.NumCols))
 
                             ' The cut span is replaced by the same number of spaces, so each row
                             ' stays NumCols long. For example, with Col = 3 and a 5-character
@@ -112,7 +112,7 @@ Partial Public Class MDIMain
                             End If
 
                             RigaTroncata = CInt(Riga * Terminale.NumCols)
-                            RigaTroncataLetta = AllarmeText(IdAlr).Testo(SelLang).Substring(CInt(RigaTroncata), CInt(Terminale.NumCols))
+                            RigaTroncataLetta = AllarmeText(IdAlr).Testo(SelLang).Substring(RigaTroncata, CInt(Terminale.NumCols))
 
                             RigaTroncataLetta = RigaTroncataLetta.Substring(0, CursoreDisplay.Col) & _
                                                 StrDup(TagliaCopiaIncollaText.Testo(Riga - CursoreDisplay.Row).Length, " "c) & _

@@ -16,14 +16,14 @@ Public Class frmConfigProtocolli
          ' Reached before the focused button because the form has KeyPreview set; F7, F8 and F9
          ' reuse the button handlers so keys and clicks behave alike.
          Select Case e.KeyCode
-            Case Windows.Forms.Keys.F7 : btnConfigTcpClient_Click(DirectCast(sender, Object), DirectCast(e, System.EventArgs))
-            Case Windows.Forms.Keys.F8 : btnConfigMqtt_Click(DirectCast(sender, Object), DirectCast(e, System.EventArgs))
-            Case Windows.Forms.Keys.F9 : btnConfigUdpClient_Click(DirectCast(sender, Object), DirectCast(e, System.EventArgs))
+            Case Windows.Forms.Keys.F7 : btnConfigTcpClient_Click(sender, e)
+            Case Windows.Forms.Keys.F8 : btnConfigMqtt_Click(sender, e)
+            Case Windows.Forms.Keys.F9 : btnConfigUdpClient_Click(sender, e)
             ' A failure opening the help topic is shown to the user instead of escaping the key
             ' handler.
             Case Windows.Forms.Keys.F11
                 Try
-                    Windows.Forms.Help.ShowHelp(DirectCast(Me, Windows.Forms.Control), NomeFileHelp, Windows.Forms.HelpNavigator.Topic, "ShowEthernetPortConfiguration.htm")
+                    Windows.Forms.Help.ShowHelp(Me, NomeFileHelp, Windows.Forms.HelpNavigator.Topic, "ShowEthernetPortConfiguration.htm")
                 Catch ex As Exception
                     Windows.Forms.MessageBox.Show(ex.Message, ResourcesLang(112), Windows.Forms.MessageBoxButtons.OK, Windows.Forms.MessageBoxIcon.Error)
                 End Try

@@ -553,7 +553,7 @@ Public Class frmEEprom
     End Sub
 
     Private Sub frmEEprom_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
-        Select Case CType(e.KeyCode, Keys)
+        Select Case e.KeyCode
             Case Keys.F1
                 If btnEsci.Enabled Then btnEsci_Click(sender, e)
             Case Keys.F2

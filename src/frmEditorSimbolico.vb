@@ -41,7 +41,7 @@ Public Class frmEditorSimbolico
             '
             SalvaUndo(3, False)
             '
-            MessageBox.Show(DirectCast(ResourcesLang(353), String), ResourcesLang(48), MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
+            MessageBox.Show(ResourcesLang(353), ResourcesLang(48), MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
             ' Set only when every step above has succeeded.
             FlgOK = True
         Catch ex As Exception
@@ -513,7 +513,7 @@ Public Class frmEditorSimbolico
                 My.Settings.Save()
                 SalvaEditorSimbolico(";")
                 FileWriter.Close()
-                MessageBox.Show(DirectCast(ResourcesLang(353), String), ResourcesLang(1414), MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
+                MessageBox.Show(ResourcesLang(353), ResourcesLang(1414), MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
             End If
         Catch ex As Exception
             MessageBox.Show(ex.Message, ResourcesLang(112), MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -682,7 +682,7 @@ Public Class frmEditorSimbolico
                         End Select
                     End If
                 Loop
-                MessageBox.Show(DirectCast(ResourcesLang(353), String), ResourcesLang(1413), MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
+                MessageBox.Show(ResourcesLang(353), ResourcesLang(1413), MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
             End If
         Catch ex As Exception
             MessageBox.Show(ex.Message, ResourcesLang(112), MessageBoxButtons.OK, MessageBoxIcon.Error)

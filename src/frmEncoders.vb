@@ -108,7 +108,7 @@ Public Class frmEncoders
         For IdChEnco As Integer = 0 To 3
 
             arrKchk(IdChEnco).Text = ResourcesLang(1068) & " " & IdChEnco.ToString
-            CType(arrKchkEnco(IdChEnco), KryptonButton).Text = ResourcesLang(1069) & " " & IdChEnco.ToString
+            arrKchkEnco(IdChEnco).Text = ResourcesLang(1069) & " " & IdChEnco.ToString
         Next
 
         lblAddress.Text = ResourcesLang(272) & " [LONG] :"
