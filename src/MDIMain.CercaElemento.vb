@@ -24,7 +24,7 @@ Partial Public Class MDIMain
 
         ' A search text shorter than 2 characters returns at once: nothing is counted and no
         ' message is shown.
-        If txtTrova.Text.Length < 2 Then
+        If txtTrova.Text.Length < MIN_LEN_TROVA Then
             Exit Sub
         End If
 

@@ -284,7 +284,7 @@ Partial Public Class MDIMain
     Public Sub btnTrova_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnTrova.Click
 
         ' The search text needs at least two non-blank characters.
-        If Trim(txtTrova.Text).Length < 2 Then
+        If Trim(txtTrova.Text).Length < MIN_LEN_TROVA Then
             MessageBox.Show(ResourcesLang(465) & vbCrLf & ResourcesLang(1438), ResourcesLang(19), MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If
@@ -299,7 +299,7 @@ Partial Public Class MDIMain
     End Sub
     Public Sub btnPrecedente_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnPrecedente.Click
 
-        If Trim(txtTrova.Text).Length < 2 Then
+        If Trim(txtTrova.Text).Length < MIN_LEN_TROVA Then
             MessageBox.Show(ResourcesLang(465) & vbCrLf & ResourcesLang(1438), ResourcesLang(19), MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If
@@ -314,7 +314,7 @@ Partial Public Class MDIMain
 
     Public Sub btnSuccessivo_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnSuccessivo.Click
 
-        If Trim(txtTrova.Text).Length < 2 Then
+        If Trim(txtTrova.Text).Length < MIN_LEN_TROVA Then
             MessageBox.Show(ResourcesLang(465) & vbCrLf & ResourcesLang(1438), ResourcesLang(19), MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If
@@ -328,7 +328,7 @@ Partial Public Class MDIMain
     End Sub
     Public Sub btnSostituisci_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnSostituisci.Click
 
-        If Trim(txtTrova.Text).Length < 2 Then
+        If Trim(txtTrova.Text).Length < MIN_LEN_TROVA Then
             MessageBox.Show(ResourcesLang(465) & vbCrLf & ResourcesLang(1438), ResourcesLang(19), MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If
@@ -346,7 +346,7 @@ Partial Public Class MDIMain
     End Sub
     Public Sub btnSostTutto_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnSostTutto.Click
         Dim i As Integer
-        If Trim(txtTrova.Text).Length < 2 Then
+        If Trim(txtTrova.Text).Length < MIN_LEN_TROVA Then
             MessageBox.Show(ResourcesLang(465) & vbCrLf & ResourcesLang(1438), ResourcesLang(19), MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If

@@ -1330,7 +1330,7 @@ Partial Public Class frmWait
                                                     ' These forms store the last 1-byte field in Num_Ref
                                                     ' and set NumElementi to 0; every other form does
                                                     ' the opposite.
-                                                    Case VARS_GRAPH, VARS_GRAPH_XY, VARS_GRAPH_GAUSS, 128, VARS_VISTO
+                                                    Case VARS_GRAPH, VARS_GRAPH_XY, VARS_GRAPH_GAUSS, VARS_HISTO, VARS_VISTO
                                                         .Num_Ref = Convert.ToInt32(Tmp.Substring(idTmp, NByte), 16).ToString
                                                         .NumElementi = "0"
                                                     Case Else
@@ -1339,7 +1339,7 @@ Partial Public Class frmWait
                                                 End Select
 
                                                 Select Case myForm
-                                                    Case 104, 120
+                                                    Case VARS_BIT_STR, VARS_BIT_OBJ
                                                         .Ref_0 = "0"
                                                         .Ref_1 = "0"
                                                         .Bit_Index = (ValIndice - 1).ToString
@@ -1350,7 +1350,7 @@ Partial Public Class frmWait
                                                         ' rounds half to even, so the low byte can shift the
                                                         ' result. &H0300 gives 3, but &H0380 gives 4.
                                                         .Bit_Index = CInt(ValIndice / 256).ToString
-                                                    Case 128, 136
+                                                    Case VARS_HISTO, VARS_VISTO
                                                         .Ref_0 = "0"
                                                         .Ref_1 = "0"
                                                         .Bit_Index = CInt(ValIndice / 256).ToString
@@ -1435,7 +1435,7 @@ Partial Public Class frmWait
                                                     ' the width digit of DimCarattere and by DimX1.
                                                     If CInt(ElencoVariabili(TmpMappa).CifreDecimali) > 0 Then TmpConta = TmpConta + 1 + CInt(ElencoVariabili(TmpMappa).CifreDecimali)
                                                     Select Case myForm
-                                                        Case VARS_GRAPH, VARS_GRAPH_XY, VARS_GRAPH_GAUSS, 128, VARS_VISTO
+                                                        Case VARS_GRAPH, VARS_GRAPH_XY, VARS_GRAPH_GAUSS, VARS_HISTO, VARS_VISTO
                                                             ' Graph forms take their size in cells from
                                                             ' Bit_Index and IndStrumento.
                                                             .Width = CInt(ElencoVariabili(TmpMappa).Bit_Index) * DimX1
