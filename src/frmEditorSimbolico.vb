@@ -606,8 +606,9 @@ Public Class frmEditorSimbolico
                                     Exit Sub
                                 End Try
                                 'Controllo se sto importando un simbolico già presente
+                                ' An empty value clears the symbol and never counts as a duplicate.
                                 For i As Integer = 0 To TmpElencoOperandi.Count - 1
-                                    If valore.ToUpper = TmpElencoOperandi(i).Simbolico.ToUpper _
+                                    If valore <> String.Empty And valore.ToUpper = TmpElencoOperandi(i).Simbolico.ToUpper _
                                     And Not chiave.ToUpper = TmpElencoOperandi(i).Indirizzo.ToUpper Then
                                         MessageBox.Show(ResourcesLang(756) & vbNewLine & chiave.ToUpper & " : " & valore & vbNewLine & TmpElencoOperandi(i).Indirizzo.ToUpper & " : " & TmpElencoOperandi(i).Simbolico, ResourcesLang(48), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                                         ' A duplicate symbol skips only this line, and the import

@@ -155,13 +155,16 @@ Public Class Simbolico
     End Sub
 
     ''' <summary>Bad lines in an imported csv: a line with no separator and an unknown address each stop the import with
-    ''' an error naming the line; the lines before stay, those after are not read.</summary>
+    ''' an error naming the line; the lines before stay, those after are not read. A line with an empty value clears the
+    ''' symbol, with no warning of a duplicate.</summary>
     <Fact>
     Public Sub ImportaRigheErrate()
         Dim R = Programma.Esegui(AddressOf ScenarioRigheErrate)
         Assert.Contains(">RIGA SENZA SEPARATORE<", R("senza separatore"))
         Assert.Equal("MOTORE|", R("senza separatore righe"))
         Assert.Contains("PIPPO : POMPA", R("indirizzo ignoto"))
+        Assert.Equal("|", R("valore vuoto righe"))
+        Assert.DoesNotContain("Simbolico non valido", R("valore vuoto"))
     End Sub
 
     Public Shared Sub ScenarioRigheErrate()
@@ -179,6 +182,7 @@ Public Class Simbolico
                                              End Sub
                                Importa({"DATA_05;MOTORE", "RIGA SENZA SEPARATORE", "DATA_06;POMPA"}, "senza separatore")
                                Importa({"PIPPO;POMPA"}, "indirizzo ignoto")
+                               Importa({"DATA_05;MOTORE", "DATA_05;"}, "valore vuoto")
                            End Sub)
     End Sub
 
