@@ -146,9 +146,10 @@ Partial Public Class MDIMain
                     For KK = 0 To Lingue.Count - 1
                         ' The start offset is Riga * NumCols + Colonna, so with 20 columns, row 1
                         ' and column 5 the blanking starts at offset 25, and a length of 4
-                        ' overwrites offsets 25 to 28 with spaces.
+                        ' overwrites offsets 25 to 28 with spaces. Each language keeps the rest of
+                        ' its own text.
                         StrCan = PaginaText(IdPag).Testo(KK).Substring(0, (VarPag.Riga * Terminale.NumCols) + VarPag.Colonna) & StrDup(LenText, " ")
-                        PaginaText(IdPag).Testo(KK) = StrCan & PaginaText(IdPag).Testo(SelLang).Substring(StrCan.Length)
+                        PaginaText(IdPag).Testo(KK) = StrCan & PaginaText(IdPag).Testo(KK).Substring(StrCan.Length)
                     Next
                     CaricaPagina()
                     If FlgSaveUndo Then SalvaUndo(2, False)

@@ -68,7 +68,7 @@ Public Class Ladder
                 Dim I = DirectCast(F, LogicPaint.frmImpostazioniNetwork)
                 I.txtTitolo.Text = "Avvio" : I.txtCommento.Text = "Motore"
                 I.btnOK.PerformClick()
-            Case TypeOf F Is LogicPaint.frmGestioneNetwork OrElse TypeOf F Is LogicPaint.frmTabelleMOVT : Azione(F)
+            Case TypeOf F Is LogicPaint.frmGestioneNetwork OrElse TypeOf F Is LogicPaint.frmTabelleMOVT OrElse TypeOf F Is LogicPaint.frmFunzione : Azione(F)
             Case Conferma AndAlso F.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance) IsNot Nothing
                 F.DialogResult = DialogResult.Yes
             Case TypeOf F Is LogicPaint.frmEsportaNet : DirectCast(F, LogicPaint.frmEsportaNet).btnOK.PerformClick()
@@ -570,6 +570,38 @@ Public Class Ladder
                                Metti(M.tsbTimer, 4, 4)
                                Metti(M.tsbTimer, 0, 0)
                                Programma.Ris("selezione", M.dgvNetwork.SelectedCells.Count & "|" & CursoreLadder.Row & "," & CursoreLadder.Col & " " & CursoreLadder.DimRow & "x" & CursoreLadder.DimCol)
+                           End Sub)
+    End Sub
+
+    ''' <summary>A function placed with its dialog (CMP DATA_01, DATA_02, between a contact and a coil) takes the 2x2 cells
+    ''' numbered as timers and function-block calls are (1 top left, 2 top right, 3 bottom left, 4 bottom right): the top right
+    ''' cell is drawn with the function's output, and the function compiles between the contact and the coil.</summary>
+    <Fact>
+    Public Sub FunzionePostaNelleQuattroCelle()
+        Dim R = Programma.Esegui(AddressOf ScenarioFunzione)
+        Assert.Equal("0,0:1/2/0/INP_00/ 0,1:6/43/1/CMP/DATA_02 0,2:6/45/2/CMP/DATA_02 0,3:3/16/0/OUT_00/ " &
+                     "1,1:6/42/3/CMP/DATA_02 1,2:6/46/4/CMP/DATA_02", R("celle"))
+        Assert.Equal("True", R("compila"))
+        Assert.Equal("LD INP_00;CMP DATA_01,DATA_02;OUT OUT_00", R("istruzioni"))
+    End Sub
+
+    Public Shared Sub ScenarioFunzione()
+        Azione = Sub(F)
+                     Dim D = DirectCast(F, LogicPaint.frmFunzione)
+                     D.lstElenco.SelectedIndex = FunzioniLadder(IdFunzioni("CMP")).GruppoIstruzioni
+                     D.lstFunzioni.SelectedIndex = Enumerable.Range(0, D.lstFunzioni.Items.Count).First(Function(i) D.lstFunzioni.Items(i).ToString.StartsWith("CMP "))
+                     D.TabDato_0.SelectedTab = D.TabDATA_0 : D.cmbData_0.Text = "DATA" : D.txtIndirizzo_0.Text = "1"
+                     D.TabDato_1.SelectedTab = D.TabDATA_1 : D.cmbData_1.Text = "DATA" : D.txtIndirizzo_1.Text = "2"
+                     D.btnOK.PerformClick()
+                 End Sub
+        Prepara("GTS_240", Sub()
+                               Metti(M.tsbContAperto, 0, 0, "INP.00")
+                               Metti(M.tsbFunzione, 0, 1)
+                               Metti(M.tsbUscita, 0, 3, "OUT.00")
+                               M.tsbCursore.PerformClick()
+                               Programma.Ris("celle", Celle(IdNet))
+                               Programma.Ris("compila", LogicPaint.CompilaLadder.CompilazioneLadder(False))
+                               Programma.Ris("istruzioni", Istruzioni().Split(";"c).TakeWhile(Function(i) i <> "END").Aggregate(Function(a, b) a & ";" & b))
                            End Sub)
     End Sub
 

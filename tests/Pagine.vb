@@ -165,6 +165,56 @@ Public Class Pagine
                            End Sub
     End Sub
 
+    ''' <summary>In a project with two languages, deleting a variable from a text page (click on it, Delete, Yes) blanks
+    ''' its cells in every language and leaves the rest of each language's text its own.</summary>
+    <Fact>
+    Public Sub VariabileCancellataDallaPaginaInDueLingue()
+        Dim R = Programma.Esegui(AddressOf ScenarioVariabileDueLingue)
+        Assert.Equal("1 0", R("variabili"))
+        Dim Prima = CInt(R("colonne")) + 4
+        ' Runs of the page text, "letter count": its own letter up to the variable, the blanked cells, its own letter after.
+        Assert.Matches("^I" & Prima & " _\d+ I\d+$", R("italiano"))
+        Assert.Equal(R("italiano").Replace("I", "E"), R("inglese"))
+    End Sub
+
+    Public Shared Sub ScenarioVariabileDueLingue()
+        Programma.NuovoProgetto("VTM_804")
+        Programma.Gestori.Add(Function(F)
+                                  If Not TypeOf F Is LogicPaint.frmRichiesta Then Return False
+                                  DirectCast(F, LogicPaint.frmRichiesta).txtRisposta.Text = "English"
+                                  DirectCast(F, LogicPaint.frmRichiesta).btnOK.PerformClick()
+                                  Return True
+                              End Function)
+        Programma.Gestori.Add(AddressOf Rispondi)
+        Programma.Lavoro = Sub()
+                               Dim M = LogicPaint.My.MyProject.Forms.MDIMain
+                               Testo = "VAR_A" : M.btnAggiungiVar.PerformClick()
+                               M.tsmAggiungiLingua.PerformClick()
+                               ' Each language's page text is its own letter (the second language, English, is the one selected).
+                               Dim Lunghezza = PaginaText(IdPag).Testo(0).Length
+                               PaginaText(IdPag).Testo(0) = New String("I"c, Lunghezza)
+                               PaginaText(IdPag).Testo(1) = New String("E"c, Lunghezza)
+                               ' A click on a cell of the display moves the cursor there; keys reach the page while its input box has the focus.
+                               Dim Cella = Sub(Riga As Integer, Colonna As Integer)
+                                               Mouse(M.DisplayPagine, "OnMouseDown", CInt((Colonna * 16 + 2) * nZoom), CInt((Riga * 27 + 2) * nZoom))
+                                               Dim Limite As Date = Now.AddSeconds(5)
+                                               Do Until M.txtFocus.Focused OrElse Now > Limite
+                                                   M.Activate() : M.txtFocus.Focus() : Application.DoEvents()
+                                               Loop
+                                           End Sub
+                               ' Row 1, column 4: Enter places the variable chosen in the list there.
+                               Cella(1, 4) : Programma.Premi(M, Keys.Enter)
+                               Dim Messe = PaginaText(IdPag).Variabili.Count
+                               ' A click on the variable selects it; Delete asks, Yes deletes it.
+                               Cella(1, 4) : Programma.Premi(M, Keys.Delete)
+                               Programma.Ris("variabili", Messe & " " & PaginaText(IdPag).Variabili.Count)
+                               Programma.Ris("colonne", Terminale.NumCols)
+                               Dim Tratti = Function(S As String) String.Join(" ", System.Text.RegularExpressions.Regex.Matches(S, "(.)\1*").Cast(Of System.Text.RegularExpressions.Match).Select(Function(X) X.Value(0).ToString.Replace(" ", "_") & X.Length))
+                               Programma.Ris("italiano", Tratti(PaginaText(IdPag).Testo(0)))
+                               Programma.Ris("inglese", Tratti(PaginaText(IdPag).Testo(1)))
+                           End Sub
+    End Sub
+
     ''' <summary>At zoom 50 % (the first zoom entry) the canvas is half the display and an object drawn there
     ''' keeps its page coordinates.</summary>
     <Fact>
