@@ -559,9 +559,11 @@ Public Module Variabili_Costanti
     Public FlgChangeSimb As Boolean = False
     Public ElencoINP As String = String.Empty
     Public ElencoOUT As String = String.Empty
+    ''' <summary>Form codes (FormWide And &amp;HF8) of the page variables whose texts go in the string area (ArrayStrS20):
+    ''' VARS_BYTE_WIDE is the tachometer's (TACHI), VARS_STR the string variable's.</summary>
     Public Enum VariabileTipo
-        VARS_BYTE_WIDE = 0
-        VARS_STR = 1
+        VARS_BYTE_WIDE = 216
+        VARS_STR = 96
     End Enum
     Public Enum BIT_VAR
         VB_Enabled = 0
