@@ -7,8 +7,8 @@ Imports LogicPaint.Funzioni_Grafiche
 ''' <summary>Compiling a project (pages.s20 through the toolchain stand-in in Sys_Dlc), the size check and the HTML pages.</summary>
 Public Class Compila
     ''' <summary>Compile on a new project with two pages writes pages.s20 (in WorkDirectory for a terminal without PLC, in
-    ''' Sys_Dlc\model for a PLC, assembled and merged by go.bat) and reports success; on a graphic terminal page 0 holds
-    ''' a new WORD variable placed with the variable tool.</summary>
+    ''' Sys_Dlc\model for a PLC, assembled and merged by go.bat) and reports success; page 0 holds a new WORD variable,
+    ''' placed with the variable tool on a graphic terminal and with Enter on a text one.</summary>
     <Theory>
     <InlineData("VTM_804", "pages.s20")>
     <InlineData("GTS_240", "Sys_Dlc/GTS_240/pages.s20 Sys_Dlc/GTS_240/plc.s20")>
@@ -17,7 +17,7 @@ Public Class Compila
         Environment.SetEnvironmentVariable("LP_TERM", Modello)
         Environment.SetEnvironmentVariable("LP_FILES", Files)
         Dim R = Programma.Esegui(AddressOf ScenarioCompila)
-        Assert.Equal(If(Modello = "VTM_804", "-", "1") & "|2|True||frmCompila", R("esito"))
+        Assert.Equal("1|2|True||frmCompila", R("esito"))
         ' Each file is new and holds data records at the terminal's page (pages.s20) or program (plc/user.s20) address
         For Each F As String In Files.Split(" "c)
             Assert.Equal("True", R(F))
@@ -31,10 +31,18 @@ Public Class Compila
         Programma.Lavoro = Sub()
                                Dim Files As String() = Environment.GetEnvironmentVariable("LP_FILES").Split(" "c)
                                For Each F As String In Files : File.Delete(Path.Combine(WorkDirectory, F)) : Next
-                               If Terminale.Display <> "TEXT" Then MDIMain.btnAggiungiVar.PerformClick() : MDIMain.tsmToolVariabile.PerformClick() : Pagine.Trascina(50, 25, 50, 25)
+                               MDIMain.btnAggiungiVar.PerformClick()
+                               If Terminale.Display <> "TEXT" Then
+                                   MDIMain.tsmToolVariabile.PerformClick() : Pagine.Trascina(50, 25, 50, 25)
+                               Else
+                                   ' A click on row 1, column 4 of the display, then Enter places the variable there.
+                                   Pagine.Mouse(MDIMain.DisplayPagine, "OnMouseDown", CInt(66 * nZoom), CInt(29 * nZoom))
+                                   Do Until MDIMain.txtFocus.Focused : MDIMain.Activate() : MDIMain.txtFocus.Focus() : Application.DoEvents() : Loop
+                                   Programma.Premi(MDIMain, Keys.Enter)
+                               End If
                                MDIMain.tsmAggiungi.PerformClick()
                                MDIMain.tsmCompila.PerformClick()
-                               Programma.Ris("esito", If(Terminale.Display = "TEXT", "-", PaginaGraph(0).Oggetto.Count) & "|" & PaginaCount() & "|" & FlgOK & "|" & MsgCompila & "|" & Programma.Visti.Last)
+                               Programma.Ris("esito", If(Terminale.Display = "TEXT", PaginaText(0).Variabili.Count, PaginaGraph(0).Oggetto.Count) & "|" & PaginaCount() & "|" & FlgOK & "|" & MsgCompila & "|" & Programma.Visti.Last)
                                For Each F As String In Files
                                    Dim Indirizzo As String = If(F.Contains("pages"), Terminale.Page_Addr, Terminale.Memoria(0))
                                    Programma.Ris(F, File.Exists(Path.Combine(WorkDirectory, F)) AndAlso
