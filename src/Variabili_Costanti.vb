@@ -410,18 +410,19 @@ Public Module Variabili_Costanti
         PulsanteRett = 17
         MemoTouch = 20
     End Enum
+    ' Object types as frmCompila sizes a graphic page: 2 texts, 4 and 5 (circles) 9-byte and 3, 6 to 10 10-byte drawings, 12 images, 17 touch keys.
     Public Enum eOggetti
-        TPOINT = 1
-        TLINE = 3
-        TCIRCLE = 4
+        TPOINT = 4
+        TLINE = 5
+        TCIRCLE = 3
         TRECT = 6
         TBUTTON = 8
         TLEDOR = 9
         TLEDAND = 10
-        TNUM = 11
+        TNUM = 12
         TIMAGE = 2
-        TGRAFICA = 16
-        TTOUCH = 17
+        TGRAFICA = 17
+        TTOUCH = 7
     End Enum
     Public Enum Oggetti
         histoH = 14

@@ -65,11 +65,11 @@ Partial Public Class frmCompila
                 If PaginaS20(k).Oggetto(oo).Tipo = eOggetti.TNUM Then varCont += 1
             Next
 
-            PaginaS20(k).PtrVars = Hex(Convert.ToInt32(PaginaS20(k).PtrObj, 16) + 1 + (6 * varCont)).PadLeft(8, "0") ' 1 FLAG + n*6BYTE VAR TYPE
+            PaginaS20(k).PtrVars = Hex(Convert.ToInt32(PaginaS20(k).PtrObj, 16) + 1 + (If(Terminale.DisplayColori, 8, 6) * varCont)).PadLeft(8, "0") ' 1 FLAG + n*6BYTE VAR TYPE, 8 on colour displays
 
             ' Risolvo puntatori alle chiavi delle variabili di pagina
             Dim nVar As Integer = PaginaS20(k).VarPagina.Count
-            PaginaS20(k).PtrKeyP = Hex(Convert.ToInt32(PaginaS20(k).PtrVars, 16) + 1 + (6 * nVar)).PadLeft(8, "0") ' 1 FLAG + n*6BYTE VAR TYPE
+            PaginaS20(k).PtrKeyP = Hex(Convert.ToInt32(PaginaS20(k).PtrVars, 16) + 1 + (If(Terminale.DisplayColori, 8, 6) * nVar)).PadLeft(8, "0") ' 1 FLAG + n*6BYTE VAR TYPE, 8 on colour displays
 
             ' Risolvo puntatore delle variabili touch radio e select
             Dim nbytesEventi As Integer = 0
@@ -121,9 +121,9 @@ Partial Public Class frmCompila
 
                     PaginaS20(k).PtrKeysGraph(ii) = Hex(PtrTemp).PadLeft(8, "0")
                     If PaginaS20(k).Oggetto(i3).IdVar = 0 Then ' Grafica importata
-                        ' An imported graphic's image pointer is placed 24 bytes past its start,
-                        ' and its language pointers follow a table of 4 bytes per language.
-                        PaginaS20(k).Oggetto(i3).KeyTouch(0).ImagePointer(0) = Hex(PtrTemp + 24).PadLeft(8, "0")
+                        ' An imported graphic's image pointer is placed 24 bytes past its start (28 on
+                        ' colour displays), and its language pointers follow a table of 4 bytes per language.
+                        PaginaS20(k).Oggetto(i3).KeyTouch(0).ImagePointer(0) = Hex(PtrTemp + If(Terminale.DisplayColori, 28, 24)).PadLeft(8, "0")
                         For j As Integer = 0 To PaginaS20(k).Oggetto(i3).KeyTouch(0).PtrKeyText.Count - 1
                             If j > 0 Then
                                 PtrTemp += 1
@@ -153,7 +153,7 @@ Partial Public Class frmCompila
                         ' ImgCompilate must hold an ORG for every id in Immagini before this runs.
                         PaginaS20(k).Oggetto(i3).KeyTouch(0).ImagePointer(0) = ImgCompilate(idImg).ORG.PadLeft(8, "0")
 
-                        PtrTemp += 24 ' 24 byte NOME IMG + 16 byte righe e colonne
+                        PtrTemp += If(Terminale.DisplayColori, 28, 24) ' 24 byte NOME IMG + 16 byte righe e colonne, 28 on colour displays
                         ' Colour displays carry a second image, read from Immagini(1).
                         If Terminale.DisplayColori Then
                             idImg = PaginaS20(k).Oggetto(i3).KeyTouch(0).Immagini(1)

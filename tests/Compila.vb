@@ -8,16 +8,20 @@ Imports LogicPaint.Funzioni_Grafiche
 Public Class Compila
     ''' <summary>Compile on a new project with two pages writes pages.s20 (in WorkDirectory for a terminal without PLC, in
     ''' Sys_Dlc\model for a PLC, assembled and merged by go.bat) and reports success; page 0 holds a new WORD variable,
-    ''' placed with the variable tool on a graphic terminal and with Enter on a text one.</summary>
+    ''' placed with Enter on a text terminal and with the variable tool on a graphic one, where it also holds a graph
+    ''' placed with the graph tool (on a new GRAPH variable), a line and a touch key.</summary>
     <Theory>
     <InlineData("VTM_804", "pages.s20")>
     <InlineData("GTS_240", "Sys_Dlc/GTS_240/pages.s20 Sys_Dlc/GTS_240/plc.s20")>
     <InlineData("KS_667", "Sys_Dlc/KS_667/pages.s20 Sys_Dlc/KS_667/user.s20")>
+    <InlineData("CAN_320", "Sys_Dlc/CAN_320/pages.s20 Sys_Dlc/CAN_320/user.s20")>
     Public Sub CompilaNuovoProgettoConDuePagine(Modello As String, Files As String)
         Environment.SetEnvironmentVariable("LP_TERM", Modello)
         Environment.SetEnvironmentVariable("LP_FILES", Files)
         Dim R = Programma.Esegui(AddressOf ScenarioCompila)
-        Assert.Equal("1|2|True||frmCompila", R("esito"))
+        Assert.Equal(If(Modello = "VTM_804", "1", "4") & "|2|True||frmCompila", R("esito"))
+        ' Page 0's header points at its table of the two page variables and at its touch key count, the key at its texts
+        If Modello <> "VTM_804" Then Assert.Equal("02 01 True", R("pagina"))
         ' Each file is new and holds data records at the terminal's page (pages.s20) or program (plc/user.s20) address
         For Each F As String In Files.Split(" "c)
             Assert.Equal("True", R(F))
@@ -27,13 +31,14 @@ Public Class Compila
     Public Shared Sub ScenarioCompila()
         Programma.NuovoProgetto(Environment.GetEnvironmentVariable("LP_TERM"))
         Programma.Gestori.Add(Function(F) TypeOf F Is LogicPaint.frmCompila)
-        Programma.Gestori.Add(AddressOf Pagine.Rispondi)
+        Programma.Gestori.Add(AddressOf Strumenti.Rispondi)
         Programma.Lavoro = Sub()
                                Dim Files As String() = Environment.GetEnvironmentVariable("LP_FILES").Split(" "c)
                                For Each F As String In Files : File.Delete(Path.Combine(WorkDirectory, F)) : Next
                                MDIMain.btnAggiungiVar.PerformClick()
                                If Terminale.Display <> "TEXT" Then
-                                   MDIMain.tsmToolVariabile.PerformClick() : Pagine.Trascina(50, 25, 50, 25)
+                                   MDIMain.tsmToolVariabile.PerformClick() : Pagine.Trascina(50, 25, 50, 25) : MDIMain.tsmToolGrafico.PerformClick() : Pagine.Trascina(100, 60, 180, 110) : MDIMain.tsmToolLinea.PerformClick() : Pagine.Trascina(10, 120, 60, 120)
+                                   MDIMain.tsmToolPulsanteTouch.PerformClick() : Pagine.Trascina(200, 20, 260, 50)
                                Else
                                    ' A click on row 1, column 4 of the display, then Enter places the variable there.
                                    Pagine.Mouse(MDIMain.DisplayPagine, "OnMouseDown", CInt(66 * nZoom), CInt(29 * nZoom))
@@ -48,6 +53,13 @@ Public Class Compila
                                    Programma.Ris(F, File.Exists(Path.Combine(WorkDirectory, F)) AndAlso
                                        File.ReadAllLines(Path.Combine(WorkDirectory, F)).Any(Function(L) Regex.IsMatch(L, "^S[123][0-9A-F]{2}0*" & Indirizzo.TrimStart("0"c))))
                                Next
+                               If Terminale.Display = "TEXT" Then Exit Sub
+                               ' Compiled page 0: the bytes PtrVars and PtrKeyS point at, and the text pointer table that the touch key's image pointer should lead to.
+                               Dim C = LogicPaint.My.MyProject.Forms.frmCompila
+                               Dim P = CType(GetType(LogicPaint.frmCompila).GetField("PaginaS20", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(C), List(Of LogicPaint.StrutturaPaginaS20))(0)
+                               Dim S = C.TrovaDimensionePaginaGrafica(0), Org = Convert.ToInt32(P.ORG, 16)
+                               Programma.Ris("pagina", S.Substring((Convert.ToInt32(P.PtrVars, 16) - Org) * 2, 2) & " " & S.Substring((Convert.ToInt32(P.PtrKeyS, 16) - Org) * 2, 2) & " " &
+                                   (S.Substring((Convert.ToInt32(P.Oggetto(3).KeyTouch(0).ImagePointer(0), 16) - Org) * 2, 8) = P.Oggetto(3).KeyTouch(0).PtrKeyText(0)))
                            End Sub
     End Sub
 

@@ -21,7 +21,7 @@ Public Class Strumenti
 
     ''' <summary>Answers as a user placing new objects: the file dialog gets the bitmap, an empty variable choice adds
     ''' a variable (an OBJ one gets the bitmap in the image editor first), the rest as Pagine.Rispondi.</summary>
-    Private Shared Function Rispondi(F As Form) As Boolean
+    Public Shared Function Rispondi(F As Form) As Boolean
         Dim D = TryCast(F.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance)?.GetValue(F), FileDialog)
         If D IsNot Nothing Then
             CType(GetType(FileDialog).GetField("fileNameComboBox", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(D), ComboBox).Text = Immagine
