@@ -250,7 +250,7 @@ Partial Public Class frmCompila
             For c As Integer = 0 To AllarmeS20(i).Oggetto.Count - 1
                 If FlgAnnulla Then Throw New ApplicationException(ResourcesLang(316)) ' Compilazione stoppata
                 If (AllarmeS20(i).Oggetto(c).Tipo = eOggetti.TNUM) Then ' VT_NUM nella grafica
-                    size += 6
+                    size += If(Terminale.DisplayColori, 8, 6)
                 End If
             Next
             ' The next alarm starts right after this one. An alarm with no objects takes 16 + 4 +

@@ -21,7 +21,7 @@ Public Class Compila
         Dim R = Programma.Esegui(AddressOf ScenarioCompila)
         Assert.Equal(If(Modello = "VTM_804", "1", "4") & "|2|True||frmCompila", R("esito"))
         ' Page 0's header points at its table of the two page variables and at its touch key count, the key at its texts
-        If Modello <> "VTM_804" Then Assert.Equal("02 01 True", R("pagina"))
+        If Modello <> "VTM_804" Then Assert.Equal("02 01 True", R("pagina")) : Assert.Equal("1 True", R("allarmi"))
         ' Each file is new and holds data records at the terminal's page (pages.s20) or program (plc/user.s20) address
         For Each F As String In Files.Split(" "c)
             Assert.Equal("True", R(F))
@@ -31,7 +31,7 @@ Public Class Compila
     Public Shared Sub ScenarioCompila()
         Programma.NuovoProgetto(Environment.GetEnvironmentVariable("LP_TERM"))
         Programma.Gestori.Add(Function(F) TypeOf F Is LogicPaint.frmCompila)
-        Programma.Gestori.Add(AddressOf Strumenti.Rispondi)
+        Programma.Gestori.Add(AddressOf Strumenti.Rispondi) : Strumenti.CreaImmagine()
         Programma.Lavoro = Sub()
                                Dim Files As String() = Environment.GetEnvironmentVariable("LP_FILES").Split(" "c)
                                For Each F As String In Files : File.Delete(Path.Combine(WorkDirectory, F)) : Next
@@ -46,6 +46,8 @@ Public Class Compila
                                    Programma.Premi(MDIMain, Keys.Enter)
                                End If
                                MDIMain.tsmAggiungi.PerformClick()
+                               ' Two new alarms, the first with an image
+                               If Terminale.Display <> "TEXT" Then PagineAllarmiPLC(1) : MDIMain.tsbAggiungi.PerformClick() : MDIMain.tsmToolImmagine.PerformClick() : Pagine.Trascina(20, 20, 20, 20) : MDIMain.tsbAggiungi.PerformClick()
                                MDIMain.tsmCompila.PerformClick()
                                Programma.Ris("esito", If(Terminale.Display = "TEXT", PaginaText(0).Variabili.Count, PaginaGraph(0).Oggetto.Count) & "|" & PaginaCount() & "|" & FlgOK & "|" & MsgCompila & "|" & Programma.Visti.Last)
                                For Each F As String In Files
@@ -58,6 +60,11 @@ Public Class Compila
                                Dim C = LogicPaint.My.MyProject.Forms.frmCompila
                                Dim P = CType(GetType(LogicPaint.frmCompila).GetField("PaginaS20", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(C), List(Of LogicPaint.StrutturaPaginaS20))(0)
                                Dim S = C.TrovaDimensionePaginaGrafica(0), Org = Convert.ToInt32(P.ORG, 16)
+                               ' The alarms are written back to back: the last one's pointer leads past the one before it, as written
+                               Dim Campo = Function(Nome As String) GetType(LogicPaint.frmCompila).GetField(Nome, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(C)
+                               Dim A = CType(Campo("AllarmeS20"), List(Of LogicPaint.StrutturaAllarmeS20))
+                               Dim N = A.Count - 1, Ptr = CType(Campo("ArrayListS20"), LogicPaint.StrutturaArrayListS20).PtrAlrm
+                               Programma.Ris("allarmi", A(N - 1).Oggetto.Count & " " & (Convert.ToInt32(Ptr(N), 16) - Convert.ToInt32(Ptr(N - 1), 16) = A(N - 1).Dimensione))
                                Programma.Ris("pagina", S.Substring((Convert.ToInt32(P.PtrVars, 16) - Org) * 2, 2) & " " & S.Substring((Convert.ToInt32(P.PtrKeyS, 16) - Org) * 2, 2) & " " &
                                    (S.Substring((Convert.ToInt32(P.Oggetto(3).KeyTouch(0).ImagePointer(0), 16) - Org) * 2, 8) = P.Oggetto(3).KeyTouch(0).PtrKeyText(0)))
                            End Sub

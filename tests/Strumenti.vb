@@ -9,7 +9,7 @@ Public Class Strumenti
 
     ''' <summary>A bitmap 24x16 (black top-left quarter) in a folder of its own; Mono's file dialog is set to open in
     ''' the folder above, which holds no picture (its thumbnail thread deadlocks when the dialog closes at once).</summary>
-    Private Shared Sub CreaImmagine()
+    Public Shared Sub CreaImmagine()
         Dim Cartella = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "lp_img_" & Guid.NewGuid().ToString("N"), "img")).FullName
         Immagine = Path.Combine(Cartella, "q.bmp")
         Using B As New Bitmap(24, 16)
