@@ -110,7 +110,7 @@ Partial Public Class frmCompila
                             PtrTemp += 1
                             'Aggiungo la conta di lingue dell'immagine
                             For tooo As Integer = 0 To PaginaS20(k).Oggetto(ptrPagConGraf).KeyTouch(0).TextTouch.Count - 1
-                                PtrTemp += 5 + PaginaS20(k).Oggetto(ptrPagConGraf).KeyTouch(0).TextTouch(tooo).Testo(jj).Testo.Length  '5 byte intestazione immagine
+                                PtrTemp += If(Terminale.DisplayColori, 7, 5) + PaginaS20(k).Oggetto(ptrPagConGraf).KeyTouch(0).TextTouch(tooo).Testo(jj).Testo.Length  '5 byte intestazione immagine, 7 on colour displays
                             Next
                             If (PaginaS20(k).Oggetto(i3).KeyTouch(0).PtrKeyText.Count > 0) Then
                                 Dim resEv As String = Hex(Convert.ToInt32(PaginaS20(k).Oggetto(i3).KeyTouch(0).ImagePointer(0), 16) + 4) '4 byte signIImg,'Lingue',NF,XF,YF
@@ -129,7 +129,7 @@ Partial Public Class frmCompila
                                 PtrTemp += 1
                                 'Aggiungo la conta di lingue dell'immagine
                                 For tooo As Integer = 0 To PaginaS20(k).Oggetto(i3).KeyTouch(0).TextTouch.Count - 1
-                                    PtrTemp += 5 + PaginaS20(k).Oggetto(i3).KeyTouch(0).TextTouch(tooo).Testo(j - 1).Testo.Length  '5 byte intestazione immagine
+                                    PtrTemp += If(Terminale.DisplayColori, 7, 5) + PaginaS20(k).Oggetto(i3).KeyTouch(0).TextTouch(tooo).Testo(j - 1).Testo.Length  '5 byte intestazione immagine, 7 on colour displays
                                 Next
                                 PaginaS20(k).Oggetto(i3).KeyTouch(0).PtrKeyText(j) = Hex(PtrTemp).PadLeft(8, "0")
                             Else
